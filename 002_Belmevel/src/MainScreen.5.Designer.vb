@@ -1,0 +1,4 @@
+Partial Class MainScreen
+    Inherits System.Windows.Forms.Form
+
+End Class

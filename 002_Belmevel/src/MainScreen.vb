@@ -1,0 +1,300 @@
+Partial Public Class MainScreen
+    Inherits System.Windows.Forms.Form
+
+    Private Sub ShowNewForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewWindowToolStripMenuItem.Click, NewToolStripButton.Click
+        ' Create a new instance of the form to be created.
+        Dim ChildForm As New System.Windows.Forms.Form
+        ' Make it a child of this MDI form before showing it.
+        ChildForm.MdiParent = Me
+        ' The counter only ever increases, so window titles run "Window 1", "Window 2" and so on,
+        ' and a number is never reused after its window closes.
+        m_ChildFormNumber += 1
+        ChildForm.Text = "Window " & m_ChildFormNumber
+
+        ChildForm.Show()
+    End Sub
+
+    Private Sub ToolBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolBarToolStripMenuItem.Click
+        ToolStrip.Visible = ToolBarToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub StatusBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusBarToolStripMenuItem.Click
+        StatusStrip.Visible = StatusBarToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub CascadeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CascadeToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.Cascade)
+    End Sub
+
+    Private Sub TileVerticalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TileVerticalToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.TileVertical)
+    End Sub
+
+    Private Sub TileHorizontalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TileHorizontalToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.TileHorizontal)
+    End Sub
+
+    Private Sub ArrangeIconsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArrangeIconsToolStripMenuItem.Click
+        Me.LayoutMdi(MdiLayout.ArrangeIcons)
+    End Sub
+
+    Private Sub CloseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseAllToolStripMenuItem.Click
+        ' Close all child forms of the parent.
+        For Each ChildForm As Form In Me.MdiChildren
+            ' MdiChildren returns an array, so closing forms inside the loop does not disturb the
+            ' enumeration.
+            ChildForm.Close()
+        Next
+    End Sub
+
+    Private Sub MainScreen_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+        ' db is closed only if it is open before it is disposed; dbMaster is closed without that
+        ' check.
+        If db.State = ConnectionState.Open Then db.Close()
+        db.Dispose()
+        dbMaster.Close()
+        dbMaster.Dispose()
+
+    End Sub
+
+    Private Sub MainScreen_Load(sender As Object, e As EventArgs)
+        ' Any error during the load jumps to PROC_ERR, which shows a message and then ends the
+        ' whole program with End, so a failed load never leaves a partly configured main window
+        ' running.
+        On Error GoTo PROC_ERR
+
+        If gCompAlias = "SH" Then
+            ToolStripButtonOLC.Text = "Bluefield Solutions"
+            ToolStripButtonOLC.BackColor = System.Drawing.Color.Green
+            ToolStripButtonOLC.ForeColor = System.Drawing.Color.White
+        End If
+        gReceiptDate = gServerDate
+        If gUser = "MASTER" Then
+            ' The reminder list opens modally only for MASTER, and only when ShowPDir.txt exists
+            ' in the application folder; the rest of the load waits until that dialog is closed.
+            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath + "\ShowPDir.txt") Then
+                frmreminderlist.ShowDialog()
+            End If
+        End If
+
+        ' MASTER skips this block and sees every menu and button; every other user loses the menu
+        ' strip and this fixed set of buttons, and the nested checks hide more.
+        If gUser <> "MASTER" Then
+            ' For this one staff account, the secondary toolbar is hidden as well.
+            If gStaffName = "ANIL-K" Then
+                ToolStrip1.Visible = False
+            End If
+            MenuStrip.Visible = False
+            ViewMenu.Visible = False
+            AdministratorMenu.Visible = False
+            TroubleshootingMenu.Visible = False
+            ToolsMenu.Visible = False
+            PersonalMenu.Visible = False
+            PersonalDirectoryMenu.Visible = False
+            GeneralRemindersMenu.Visible = False
+            ToolStripButtonMS.Visible = False
+            ToolStripButtonYS.Visible = False
+            ToolStripButtonGS.Visible = False
+            ToolStripButtonAM.Visible = False
+            ToolStripButtonSB.Visible = False
+            ToolStripButtonSA.Visible = False
+
+            ToolStripButtonTB.Visible = False
+            ToolStripButtonBS.Visible = False
+            ToolStripButtonML.Visible = False
+            ToolStripButtonBR.Visible = False
+            ToolStripButtonCD.Visible = False
+            ToolStripButtonYL.Visible = False
+            ToolStripButtonBP.Visible = False
+            ViewRemindersToolStrip.Visible = False
+            ToolStripButtonCS.Visible = False
+
+            ' SUPERVISOR keeps the due list and directory buttons; other non-MASTER users keep the
+            ' directory only when gGh4Staff is True.
+            If gUser <> "SUPERVISOR" Then
+                DueListToolStripButton7.Visible = False
+                If gGh4Staff = False Then
+                    ToolStripButtonDirectory.Visible = False
+                End If
+            End If
+            If gStaffPWD = "IT" Then
+                ExecutiveSummaryToolStripButton1.Visible = False
+                ToolStripButtonOLC.Visible = False
+            End If
+        End If
+
+        ' The TP and SP buttons stay visible only for MASTER and SUPERVISOR.
+        If gUser <> "MASTER" And gUser <> "SUPERVISOR" Then
+            ToolStripButtonTP.Visible = False
+            ToolStripButtonSP.Visible = False
+        End If
+
+        ' Visibility is set in both branches, so the result never depends on the designer default.
+        If gUser = "MASTER" Or gStaffName = "ADMIN" Or gGh4Staff = True Then
+            SalesPerformanceToolStripButton.Visible = True
+        Else
+            SalesPerformanceToolStripButton.Visible = False
+        End If
+
+        stsUser.Text = gUser
+
+        ' Dates use a two-digit day, abbreviated month name and four-digit year, as in the title
+        ' bar and the date label.
+        stsLocks.Text = "Sale: " & Format(gSaleLock, "dd-MMM-yyyy")
+
+        stsVersion.Text = "Ver: " & gVersion
+
+        Me.Text = "EasySol - " & gCompName & " [ " & Format(gFyearFrom, "dd-MMM-yyyy") & " - " & Format(gFyearTo, "dd-MMM-yyyy") & " ] - [ " & gStaffName & " ]"
+
+        stsDateTime.Text = Format(gServerDate, "dd-MMM-yyyy")
+
+        ' Ctrl+F11 is sent as a keystroke, so it goes to whichever window is active when it is
+        ' processed, not necessarily to this form.
+        SendKeys.Send("^{F11}")
+
+        Exit Sub
+
+PROC_ERR:
+        ' Only the "File not found." error gets the executable name prefixed, so the user can tell
+        ' which file is missing; every other error shows its raw description.
+        If Err.Description = "File not found." Then
+            MsgBox("< RandomNum.exe > " & Err.Description)
+        Else
+            MsgBox(Err.Description)
+        End If
+        End
+
+    End Sub
+
+    Private Sub BalanceSheetGroupsMenu_Click(sender As Object, e As EventArgs) Handles BalanceSheetGroupsMenu.Click
+        ' Each menu handler repeats the MASTER check, so the form opens only for MASTER whether or
+        ' not the menu item is visible.
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmGroupMstSearch, Me)
+    End Sub
+
+    Private Sub GeneralLedgerMenu_Click(sender As Object, e As EventArgs) Handles GeneralLedgerMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' frmLedgerSearch is one shared default instance used by four menus, so each handler sets
+        ' both GLType and Slcd before showing it; otherwise values left by the previous menu would
+        ' carry over.
+        frmLedgerSearch.GLType = "G"
+        frmLedgerSearch.Slcd = "GL"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub CashBankBooksMenu_Click(sender As Object, e As EventArgs) Handles CashBankBooksMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = "T"
+        frmLedgerSearch.Slcd = "TB"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub SaleLedgerMenu_Click(sender As Object, e As EventArgs) Handles SaleLedgerMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = ""
+        frmLedgerSearch.Slcd = "SA"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub PurchaseLedgerMenu_Click(sender As Object, e As EventArgs) Handles PurchaseLedgerMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = ""
+        frmLedgerSearch.Slcd = "PU"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub VoucherEntryMenu_Click(sender As Object, e As EventArgs) Handles VoucherEntryMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Mode must be set before ShowForm, because the shared default instance keeps the mode
+        ' from its last use.
+        frmVoucherEntry.Mode = "A"
+        ShowForm(frmVoucherEntry, Me)
+    End Sub
+
+    Private Sub CalculatorMenu_Click(sender As Object, e As EventArgs) Handles CalculatorMenu.Click
+
+
+    End Sub
+
+    Private Sub SettingsMenu_Click(sender As Object, e As EventArgs) Handles SettingsMenu.Click
+
+        If gUser = "MASTER" Then
+
+            ShowForm(frmSettings, Me)
+
+        End If
+
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+
+        If MsgBox("Want to exit", vbYesNo + vbQuestion) = vbYes Then
+            Me.Close()
+        End If
+
+    End Sub
+    Private Sub ExitMenu_Click(sender As Object, e As EventArgs) Handles ExitMenu.Click
+        ' Exit goes through Button1, so the same Yes/No confirmation applies to both ways of
+        ' closing.
+        Button1.PerformClick()
+    End Sub
+
+    Private Sub AboutMenu_Click(sender As Object, e As EventArgs)
+        frmAboutBox.ShowDialog()
+    End Sub
+
+    Private Sub UserMaintenanceMenu_Click(sender As Object, e As EventArgs) Handles UserMaintenanceMenu.Click
+        If gUser = "MASTER" Then
+
+            ShowForm(frmUserMaintenance, Me)
+        End If
+
+    End Sub
+
+    Private Sub CashDepositedWithdrawnFromBankMenu_Click(sender As Object, e As EventArgs) Handles CashDepositedWithdrawnFromBankMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmCashDepositedWithdrawn, Me)
+    End Sub
+
+    Private Sub HolidaysMaintenanceMenu_Click(sender As Object, e As EventArgs) Handles HolidaysMaintenanceMenu.Click
+
+        If gUser = "MASTER" Then
+
+            ShowForm(frmHolidaysMaintenance, Me)
+        End If
+
+    End Sub
+
+    Private Sub VoucherPrintingMenu_Click(sender As Object, e As EventArgs) Handles VoucherPrintingMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmVoucherPrinting, Me)
+    End Sub
+
+    Private Sub CashDepositWithdrawnPrintingMenu_Click(sender As Object, e As EventArgs) Handles CashDepositWithdrawnPrintingMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmCashDepositWithdrawnPrinting, Me)
+    End Sub
+
+    Private Sub BalanceSheetMenu_Click(sender As Object, e As EventArgs) Handles BalanceSheetMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmBalanceSheet, Me)
+    End Sub
+
+    Private Sub LedgerPrintingMenu_Click(sender As Object, e As EventArgs) Handles LedgerPrintingMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmLedgerPrinting, Me)
+    End Sub
+
+End Class

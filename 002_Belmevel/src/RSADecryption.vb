@@ -1,0 +1,31 @@
+Imports System.Security.Cryptography
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Text
+
+Public Class RSADecryption
+    ''' <summary>
+    ''' Expects Base64 from EncryptRSA; both sides use PKCS#1 v1.5 padding, so changing the padding
+    ''' on one side alone breaks decryption.
+    ''' </summary>
+    Public Shared Function DecryptRSA(encPayload As String, pfxFilePath As String, pfxPassword As String) As String
+        ' Verileri çözme (decryption) işlemi
+        Dim encryptedData As Byte() = Convert.FromBase64String(encPayload)
+
+        ' PFX dosyasını (p12) yükle
+        Dim cert As New X509Certificate2(pfxFilePath, pfxPassword)
+        ' PrivateKey is read only after this check, so a public-only certificate fails here with a
+        ' clear message.
+        If Not cert.HasPrivateKey Then
+            Throw New InvalidOperationException("The certificate does not contain a private key.")
+        End If
+
+        ' Özel anahtarı al
+        Dim rsaProvider As RSACryptoServiceProvider = CType(cert.PrivateKey, RSACryptoServiceProvider)
+
+        ' Verileri çöz
+        Dim decryptedData As Byte() = rsaProvider.Decrypt(encryptedData, False) ' OAEP kullanılmıyor
+
+        ' Çözülmüş veriyi string'e dönüştür
+        Return Encoding.UTF8.GetString(decryptedData)
+    End Function
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmCustomerMaster
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ESPLTBCityName As ESPLTextBox.ESPLTextBox
+    Friend WithEvents chkSQL As CheckBox
+    Friend WithEvents gpbContact As GroupBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents txtemail As TextBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents txtdivison As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents txtdesignation As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents txtmobile As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents btnContactSave As Button
+    Friend WithEvents txtname As TextBox
+    Friend WithEvents btnContactCancel As Button
+    Friend WithEvents btnAdd As Button
+    Friend WithEvents btnEdit As Button
+    Friend WithEvents Btndelete As Button
+    Friend WithEvents mName As DataGridViewTextBoxColumn
+    Friend WithEvents Mobile As DataGridViewTextBoxColumn
+    Friend WithEvents Desgn As DataGridViewTextBoxColumn
+    Friend WithEvents Division As DataGridViewTextBoxColumn
+    Friend WithEvents Email As DataGridViewTextBoxColumn
+    Friend WithEvents txtInvName As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents dtpInactiveDate As DateTimePicker
+    Friend WithEvents ChkInvName As CheckBox
+    Friend WithEvents txtInvAddress As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents txtInvAddress1 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents txtInvAddress2 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents txtCustName As TextBox
+    Friend WithEvents txtRemarks As TextBox
+    Friend WithEvents dtpRemarks As DateTimePicker
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents txtAddress As TextBox
+    Friend WithEvents txtAddress1 As TextBox
+    Friend WithEvents txtAddress2 As TextBox
+    Friend WithEvents txtPhone As TextBox
+    Friend WithEvents txtPhone1 As TextBox
+    Friend WithEvents lblDay As Label
+    Friend WithEvents txtAlias As TextBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents chkAutoGen As CheckBox
+    Friend WithEvents txtAmcqty As TextBox
+    Friend WithEvents Label39 As Label
+    Friend WithEvents txtGSTNo As TextBox
+    Friend WithEvents Label40 As Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmReceipt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gbUF As System.Windows.Forms.GroupBox
+    Friend WithEvents GridUF As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblPartyName As System.Windows.Forms.Label
+    Friend WithEvents gbEntry As System.Windows.Forms.GroupBox
+    Friend WithEvents ESPLTBNo As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblDay As System.Windows.Forms.Label
+    Friend WithEvents dtDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents rbAdjustment As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCash As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCheque As System.Windows.Forms.RadioButton
+    Friend WithEvents ESPLTBNarr8 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr7 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr6 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr5 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr4 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr3 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr2 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr1 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBAmount As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBNarr10 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr9 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents gbAdj As System.Windows.Forms.GroupBox
+    Friend WithEvents btnAdjSave As System.Windows.Forms.Button
+    Friend WithEvents GridAdj As System.Windows.Forms.DataGridView
+    Friend WithEvents ESPLTBAdjEntry As ESPLTextBox.ESPLTextBox
+    Friend WithEvents rbPettyCash As System.Windows.Forms.RadioButton
+    Friend WithEvents dtChq As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBChqNo As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblBalance As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBCustName As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBCustCode As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblCustomer As System.Windows.Forms.Label
+    Friend WithEvents Dt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TrnNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OsAmt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AdjAmt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SVtype As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SVno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PartyName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AdjSlcd As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AdjAcno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmSale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gbUF As System.Windows.Forms.GroupBox
+    Friend WithEvents GridUF As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblPartyName As System.Windows.Forms.Label
+    Friend WithEvents lblDetails As System.Windows.Forms.Label
+    Friend WithEvents gbEntry As System.Windows.Forms.GroupBox
+    Friend WithEvents ESPLTBNo As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblDay As System.Windows.Forms.Label
+    Friend WithEvents dtDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents rbAMC As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCash As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSale As System.Windows.Forms.RadioButton
+    Friend WithEvents ESPLTBNarr8 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr7 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr6 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr5 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr4 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr3 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr2 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr1 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBBillAmt As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBTaxAmt As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBAmt As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBRate As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBQty As ESPLTextBox.ESPLTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBNarr10 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents ESPLTBNarr9 As ESPLTextBox.ESPLTextBox
+    Friend WithEvents lblCentral As System.Windows.Forms.Label
+    Friend WithEvents lblTR As System.Windows.Forms.Label
+    Friend WithEvents tmTR As System.Windows.Forms.Timer
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents chkPDF As System.Windows.Forms.CheckBox
+    Friend WithEvents gbCancelled As System.Windows.Forms.GroupBox
+    Friend WithEvents GridCancelled As System.Windows.Forms.DataGridView
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents gbAdj As System.Windows.Forms.GroupBox
+    Friend WithEvents lblBalance As System.Windows.Forms.Label
+    Friend WithEvents ESPLTBAdjEntry As ESPLTextBox.ESPLTextBox
+End Class
