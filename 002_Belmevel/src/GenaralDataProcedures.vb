@@ -816,13 +816,13 @@ L1:
                 ReDim Preserve mTable(1, j)
             End While
             LData.Close()
-            ExecuteBCA("B")
+            ExecuteBCA("B", "")
             k = 0
             For k = 0 To j - 1
                 gStrSql = "update groupmst set balance = isnull(balance,0) + '" & Val(mTable(1, k)) & "' where code  = " & Val(mTable(0, k))
                 ExecuteBCA("", gStrSql)
             Next
-            ExecuteBCA("C")
+            ExecuteBCA("C", "")
             mMaxLevel = mMaxLevel - 1
             ReDim mTable(1, 1)
         Loop

@@ -1,8 +1,6 @@
 Partial Public Class frmCustomerMaster
     Inherits System.Windows.Forms.Form
 
-    Public Property Mode As String
-    Public Property Code As Long
 
     Private Sub PickMstDetails()
         Dim mSc As String

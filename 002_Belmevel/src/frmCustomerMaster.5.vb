@@ -11,7 +11,7 @@ Partial Public Class frmCustomerMaster
     ''' </summary>
     Private Function SetAMCDate(ByVal LDate As Date) As Date
         LDate = DateAdd(DateInterval.Year, 1, LDate)
-        If Day(LDate) > 20 Then LDate = DateAdd(DateInterval.Month, 1, LDate)
+        If DateAndTime.Day(LDate) > 20 Then LDate = DateAdd(DateInterval.Month, 1, LDate)
         ' Builds text such as "01/Apr/2024" and converts it back to a Date by implicit conversion,
         ' so the result depends on the current culture's date parsing.
         LDate = "01/" & MonthName(Month(LDate), True) & "/" & Year(LDate)

@@ -269,7 +269,7 @@ Partial Public Class frmDueList
             PanNo = Trim(Grid.Item(18, RCnt).Value)
             PhoneNo1 = Trim(Grid.Item(19, RCnt).Value)
             PhoneNo2 = Trim(Grid.Item(20, RCnt).Value)
-            CustRemarks = Left(Trim(Grid.Item("GrNarr", RCnt).Value), 255)
+            CustRemarks = Strings.Left(Trim(Grid.Item("GrNarr", RCnt).Value), 255)
             BankName = Trim(Grid.Item(21, RCnt).Value)
             BankName = BankName & "  " & PhoneNo1 & "  " & PhoneNo2
             ' The "# " prefix is added only when the bank or either phone is non-blank.

@@ -156,7 +156,7 @@ Partial Public Class frmLedger
                 dtpFrom.Value = LDate
             ElseIf LKey = Keys.Add Then
                 If LCtrl Then '========================= Month Add +/-
-                    If Day(dtpTo.Value) < 28 Then
+                    If DateAndTime.Day(dtpTo.Value) < 28 Then
                         LDate = DateAdd(DateInterval.Month, 1, dtpTo.Value)
                     Else
                         LDate = DateAdd(DateInterval.Month, 2, dtpTo.Value)
@@ -164,7 +164,7 @@ Partial Public Class frmLedger
                     LDate = CDate("01" & "-" & MonthName((LDate.Month), True) & "-" & LDate.Year.ToString)
                     dtpTo.Value = DateAdd(DateInterval.Day, -1, LDate)
                 Else '================================= Year Add +/-
-                    If Month(dtpTo.Value) = 3 And Day(dtpTo.Value) = 31 Then
+                    If Month(dtpTo.Value) = 3 And DateAndTime.Day(dtpTo.Value) = 31 Then
                         LDate = CDate("31-Mar-" & Year(dtpTo.Value) + 1)
                     Else
                         LDate = CDate("31-Mar-" & FinancialYear(dtpTo.Value) + 1)
