@@ -6,10 +6,10 @@ namespace CRQUERYENGINE
 
     /// <summary>
     /// The coclass interface and its class share one GUID, so "new QEConnection()" in C# creates a
-    /// QEConnectionClass through COM; ComSourceInterfaces lets managed handlers subscribe to
+    /// QEConnectionClass through COM; the class's ComSourceInterfaces lets managed handlers subscribe to
     /// _IQEConnectionEvents.
     /// </summary>
-    [ComImport, CoClass(typeof(QEConnectionClass)), Guid("B7E86068-329E-11D4-AAA2-00902741F1FC"), ComSourceInterfaces(typeof(_IQEConnectionEvents))]
+    [ComImport, CoClass(typeof(QEConnectionClass)), Guid("B7E86068-329E-11D4-AAA2-00902741F1FC")]
     public interface QEConnection : IQEConnection, _IQEConnectionEvents_Event, IQEPersist
     {
     }
