@@ -1,5 +1,19 @@
-' Stand-in for the vendor ESPLTextBox control (not to be had here): a TextBox with the
-' properties and enums the program's designers set. SKELETON - behaviour to be filled in.
+' Stand-in for the vendor ESPLTextBox control (ESPLTextBox.dll, not to be had here): a TextBox with
+' the properties and nested enums the program's designers set, doing what they say.
+' - CheckKey filters the typed characters: the number kinds take digits, one decimal point where
+'   AllowDecimalSeparator is set or the kind is a decimal kind (DecNumber, IsDecimal, Decimal), and
+'   a leading minus only where AllowMinus is set; TelephoneKey takes digits and + - ( ) , / space;
+'   Alphabet(s) take letters and space; Custom takes only the characters of CustomCharacterString;
+'   Date takes digits and puts in the DateSeparator after the day and the month (dd/MM/yyyy).
+'   The designers set DateSeparator on boxes of every kind (names, amounts, e-mail addresses), so
+'   it acts on Date boxes only; Date comes after the kinds the designers use, keeping their values.
+' - Enter moves to the next control, unless the form's own KeyDown handler marked the key handled
+'   or already moved the focus (many handlers send {Tab} or focus a control themselves).
+' - AutoSkip moves to the next control once the text reaches MaxLength.
+' - Mandatory, RegularExpression and ErrorMessage are kept as set: the forms mark boxes Mandatory
+'   that they leave empty on purpose (the cheque number of a cash receipt, the due-list limits read
+'   with Val, the dealer and salesman amounts of a sale), so the control refuses no empty box.
+' - AdditionalNextKey and AdditionalBackKey only have None ([Nothing]) as values: no key is added.
 Namespace ESPLTextBox
     Public Class ESPLTextBox
         Inherits TextBox
@@ -13,6 +27,7 @@ Namespace ESPLTextBox
             NoSeparator
             DefaultSeparator
         End Enum
+        ' The designers write CType(4, _CheckKey) for numeric boxes: 4 is NumericOnly.
         Public Enum _CheckKey
             None = 0
             Number
@@ -28,6 +43,7 @@ Namespace ESPLTextBox
             Alphabet
             Alphabets
             [Custom]
+            [Date] ' typed as a date: the DateSeparator goes in while typing
         End Enum
         Public Enum _AdditionalNextKey
             None = 0
@@ -40,6 +56,7 @@ Namespace ESPLTextBox
         Public Property RegularExpression As String = ""
         Public Property ErrorMessage As String
         Public Property CustomCharacterString As String
+        ' Written out: an auto-property's backing field _CheckKey would clash with the enum.
         Private mDateSeparator As _DateSeparator
         Public Property DateSeparator As _DateSeparator
             Get
@@ -80,5 +97,95 @@ Namespace ESPLTextBox
         Public Property Mandatory As Boolean
         Public Property AllowDecimalSeparator As Boolean
         Public Property AllowMinus As Boolean
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.Handled OrElse Multiline OrElse e.KeyCode <> Keys.Enter OrElse e.Modifiers <> Keys.None Then Exit Sub
+            ' Deferred, so that a {Tab} sent by the form's handler or a Focus it called comes first.
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf MoveNextIfStillHere))
+        End Sub
+
+        Private Sub MoveNextIfStillHere()
+            If Focused Then MoveNext()
+        End Sub
+
+        ' In the form's tab order, so a box in a GroupBox moves on out of it as Tab does.
+        Private Sub MoveNext()
+            Dim host As Control = FindForm()
+            If host Is Nothing Then host = Parent
+            If host IsNot Nothing Then host.SelectNextControl(Me, True, True, True, True)
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            If e.Handled OrElse Char.IsControl(e.KeyChar) Then Exit Sub
+            If Not Accepts(e.KeyChar) Then
+                e.Handled = True
+            ElseIf CheckKey = _CheckKey.Date AndAlso IsDigit(e.KeyChar) AndAlso Separator() <> "" _
+                    AndAlso SelectionStart = TextLength AndAlso (TextLength = 2 OrElse TextLength = 5) Then
+                ' dd and MM are complete: the separator goes in before the next digit.
+                SelectedText = Separator() & e.KeyChar
+                e.Handled = True
+            End If
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If AutoSkip AndAlso Focused AndAlso MaxLength > 0 AndAlso TextLength >= MaxLength Then MoveNext()
+        End Sub
+
+        Private Function Accepts(ch As Char) As Boolean
+            Select Case CheckKey
+                Case _CheckKey.None
+                    Return True
+                Case _CheckKey.Number, _CheckKey.Numbers, _CheckKey.Numeric, _CheckKey.NumericOnly, _CheckKey.AllNumeric,
+                     _CheckKey.PositiveNumeric, _CheckKey.DecNumber, _CheckKey.IsDecimal, _CheckKey.Decimal
+                    If IsDigit(ch) Then Return True
+                    If ch = "."c Then
+                        Return (AllowDecimalSeparator OrElse CheckKey = _CheckKey.DecNumber OrElse CheckKey = _CheckKey.IsDecimal OrElse CheckKey = _CheckKey.Decimal) AndAlso Not OtherText().Contains(".")
+                    End If
+                    If ch = "-"c Then
+                        Return AllowMinus AndAlso CheckKey <> _CheckKey.PositiveNumeric AndAlso SelectionStart = 0 AndAlso Not OtherText().Contains("-")
+                    End If
+                    Return False
+                Case _CheckKey.TelephoneKey
+                    Return IsDigit(ch) OrElse "+-(),/ ".IndexOf(ch) >= 0
+                Case _CheckKey.Alphabet, _CheckKey.Alphabets
+                    Return Char.IsLetter(ch) OrElse ch = " "c
+                Case _CheckKey.Custom
+                    Return CStr(CustomCharacterString).IndexOf(Cased(ch)) >= 0
+                Case _CheckKey.Date
+                    Return IsDigit(ch) OrElse (Separator() <> "" AndAlso CStr(ch) = Separator())
+            End Select
+            Return True
+        End Function
+
+        Private Shared Function IsDigit(ch As Char) As Boolean
+            Return ch >= "0"c AndAlso ch <= "9"c
+        End Function
+
+        ' The text as it will be once the typed character replaces the selection.
+        Private Function OtherText() As String
+            Return Text.Remove(SelectionStart, SelectionLength)
+        End Function
+
+        ' The character as CharacterCasing will store it, so "d" matches a Custom string "DW".
+        Private Function Cased(ch As Char) As Char
+            If CharacterCasing = CharacterCasing.Upper Then Return Char.ToUpper(ch)
+            If CharacterCasing = CharacterCasing.Lower Then Return Char.ToLower(ch)
+            Return ch
+        End Function
+
+        Private Function Separator() As String
+            Select Case DateSeparator
+                Case _DateSeparator.SLASH, _DateSeparator.DD_MM_YYYY
+                    Return "/"
+                Case _DateSeparator.Dash
+                    Return "-"
+                Case _DateSeparator.Automatic, _DateSeparator.DefaultSeparator
+                    Return System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.DateSeparator
+            End Select
+            Return ""
+        End Function
     End Class
 End Namespace
