@@ -101,6 +101,11 @@ Friend Module DeclarationAndConnect
 
     Public gSalaryExempt As Integer
     Public gTDSonSalary As Double
+    ''' <summary>
+    ''' The SQL quote character, for text the code builds into a quoted literal.
+    ''' </summary>
+    Public gp As String = "'"
+    Public gEditFlag As Integer
 
 
     Public gGSTStartDt As Date = "01-Jul-2017"

@@ -116,6 +116,14 @@ Module GenaralDataProcedures
         Dim vSubKey As RegistryKey
 
         t = Registry.Users.GetSubKeyNames
+        If UBound(t) < 0 Then
+            ' No Windows user hives (Mono): give this program's own culture the same short date format.
+            Dim lCulture As Globalization.CultureInfo = CType(Globalization.CultureInfo.CurrentCulture.Clone(), Globalization.CultureInfo)
+            lCulture.DateTimeFormat.ShortDatePattern = "dd-MMM-yyyy"
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = lCulture
+            Threading.Thread.CurrentThread.CurrentCulture = lCulture
+            Return True
+        End If
 
         Dim i As Byte
         For i = 0 To UBound(t)

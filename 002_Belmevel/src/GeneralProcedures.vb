@@ -36,7 +36,7 @@ err_handler:
         End Select
     End Sub
 
-    Private Sub ExecuteBCAWithParams(ByVal aSQLString As String, ByVal ParamArray aParams() As SqlClient.SqlParameter)
+    Public Sub ExecuteBCAWithParams(ByVal aSQLString As String, ByVal ParamArray aParams() As SqlClient.SqlParameter)
         On Error GoTo err_handler
         Dim SqlComm As SqlClient.SqlCommand
         SqlComm = New SqlClient.SqlCommand(aSQLString, db, gSqlTransaction)
@@ -55,7 +55,17 @@ err_handler:
         End Select
     End Sub
 
-    Private Function BCAParam(ByVal aName As String, ByVal aValue As Object) As SqlClient.SqlParameter
+    ''' <summary>A command on db (inside gSqlTransaction if one is open) with its values as parameters: name, value, name, value...</summary>
+    Public Function ParamCommand(ByVal aSQLString As String, ByVal ParamArray aParams() As Object) As SqlClient.SqlCommand
+        If db.State = ConnectionState.Closed Then Connect()
+        Dim lCmd As New SqlClient.SqlCommand(aSQLString, db, gSqlTransaction)
+        For i As Integer = 0 To UBound(aParams) - 1 Step 2
+            lCmd.Parameters.AddWithValue(aParams(i), aParams(i + 1))
+        Next
+        Return lCmd
+    End Function
+
+    Public Function BCAParam(ByVal aName As String, ByVal aValue As Object) As SqlClient.SqlParameter
         Return New SqlClient.SqlParameter(aName, If(aValue, CObj("")))
     End Function
 

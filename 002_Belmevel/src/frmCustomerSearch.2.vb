@@ -33,4 +33,101 @@ Partial Public Class frmCustomerSearch
         End Get
     End Property
 
+    ''' <summary>
+    ''' Called back by the area, city, dealer, salesman, state and type searches with the code they
+    ''' picked. mFlag names the search that was opened, with the values frmCustomerMaster uses ("AR",
+    ''' "CT", "DL", "SM", "TY", and "ST" for state); the code becomes that filter of the list.
+    ''' </summary>
+    Public Function Pick(ByVal LCode As Long) As Boolean
+        Pick = True
+        Select Case mFlag
+            Case "AR" : mArea = LCode
+            Case "CT" : mCity = LCode
+            Case "DL" : mDealer = LCode
+            Case "SM" : mSman = LCode
+            Case "ST" : mState = LCode
+            Case "TY" : mType = LCode
+            Case Else : Pick = False
+        End Select
+        Reset()
+        PickDetails(False)
+    End Function
+
+    ''' <summary>
+    ''' Called back by the searches when they close without a pick.
+    ''' </summary>
+    Public Sub Reset()
+        txtSearch.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the customer grid (CL accounts) from the search text and the filters Pick sets. Every
+    ''' caller passes False and nothing in the code shows what True would change, so the flag
+    ''' changes nothing here.
+    ''' </summary>
+    Public Sub PickDetails(ByVal lFlag As Boolean)
+        Dim lRow As Integer = 0
+        Dim lSearch As String = Trim(txtSearch.Text)
+        Dim lLike As String
+        Dim RsTemp As SqlDataReader
+        Dim cmd As SqlCommand
+        Grid.RowCount = 0
+        Grid.RowCount = 30
+        ' "AB" finds names with a later word starting AB ("% AB%"); names starting with it are found
+        ' by the trimname test, as in the other search screens.
+        If lSearch.Contains(" ") Then
+            lLike = "%"
+        Else
+            lLike = "% "
+        End If
+        lLike = lLike & Replace(lSearch, " ", "% ") & "%"
+        gStrSql = "Select a.code,a.name,a.trimname,a.closingbal,isnull(a.mtag,'') as mtag,a.cunit,a.invinmain,a.amcamount,a.addons,a.groupcode," &
+                  "ar.name as aname,c.name as cname,s.name as sname,t.name as tname,sm.name as smname,d.name as dname from acm a " &
+                  "left join area ar on a.area=ar.code left join city c on a.city=c.code left join state s on a.state=s.code " &
+                  "left join type t on a.package=t.code left join sman sm on a.sman=sm.code left join dealer d on a.dealer=d.code " &
+                  "where a.slcd = 'CL'"
+        If lSearch <> "" Then gStrSql = gStrSql & " and (a.name like @Like or a.trimname like @Trim or a.code = @Code)"
+        If mArea <> 0 Then gStrSql = gStrSql & " and a.area = " & mArea
+        If mCity <> 0 Then gStrSql = gStrSql & " and a.city = " & mCity
+        If mDealer <> 0 Then gStrSql = gStrSql & " and a.dealer = " & mDealer
+        If mSman <> 0 Then gStrSql = gStrSql & " and a.sman = " & mSman
+        If mState <> 0 Then gStrSql = gStrSql & " and a.state = " & mState
+        If mType <> 0 Then gStrSql = gStrSql & " and a.package = " & mType
+        gStrSql = gStrSql & " order by case when a.trimname like @Trim then 0 else 1 end,case when a.status = '*' then 1 else 0 end,a.name"
+        Using Conn As New SqlConnection
+            Conn.ConnectionString = db.ConnectionString
+            Conn.Open()
+            cmd = New SqlCommand(gStrSql, Conn)
+            cmd.Parameters.AddWithValue("@Trim", TrimText(lSearch, "") & "%")
+            If lSearch <> "" Then
+                cmd.Parameters.AddWithValue("@Like", lLike)
+                cmd.Parameters.AddWithValue("@Code", CLng(Val(lSearch)))
+            End If
+            RsTemp = cmd.ExecuteReader()
+            Do While RsTemp.Read()
+                ' Filling the last row adds another, so one blank row always follows the data.
+                If lRow = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
+                Grid.Item("PName", lRow).Value = RsTemp.Item("name").ToString
+                Grid.Item("Area", lRow).Value = RsTemp.Item("aname").ToString
+                Grid.Item("City", lRow).Value = RsTemp.Item("cname").ToString
+                Grid.Item("State", lRow).Value = RsTemp.Item("sname").ToString
+                Grid.Item("SD", lRow).Value = RsTemp.Item("smname").ToString
+                Grid.Item("Type", lRow).Value = RsTemp.Item("tname").ToString
+                If Val(RsTemp.Item("closingbal").ToString) <> 0 Then Grid.Item("Due", lRow).Value = Format(Val(RsTemp.Item("closingbal").ToString), gDecPlaces)
+                Grid.Item("Code", lRow).Value = RsTemp.Item("code").ToString
+                Grid.Item("TrimName", lRow).Value = RsTemp.Item("trimname").ToString
+                Grid.Item("Tag", lRow).Value = RsTemp.Item("mtag").ToString
+                Grid.Item("Cunit", lRow).Value = RsTemp.Item("cunit").ToString
+                Grid.Item("Column6", lRow).Value = RsTemp.Item("invinmain").ToString
+                Grid.Item("Column7", lRow).Value = RsTemp.Item("amcamount").ToString
+                Grid.Item("Dealer", lRow).Value = RsTemp.Item("dname").ToString
+                Grid.Item("AddOns", lRow).Value = RsTemp.Item("addons").ToString
+                Grid.Item("GroupCode", lRow).Value = RsTemp.Item("groupcode").ToString
+                lRow = lRow + 1
+            Loop
+            RsTemp.Close()
+        End Using
+        lblCount.Text = lRow
+    End Sub
+
 End Class

@@ -73,4 +73,20 @@ Partial Public Class frmLedgerMasterStaff
             MyBase.Dispose(disposing)
         End Try
     End Sub
+    Public Property Mode() As String
+        Get
+            Return mMode
+        End Get
+        Set(ByVal value As String)
+            mMode = value
+        End Set
+    End Property
+    Public Property Code() As Long
+        Get
+            Return mCode
+        End Get
+        Set(ByVal value As Long)
+            mCode = value
+        End Set
+    End Property
 End Class

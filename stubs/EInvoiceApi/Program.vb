@@ -1,0 +1,150 @@
+' Stand-in for the e-invoice API (GSP) that ProjectLorneTo's frmEInvoice posts invoices to:
+' https://api.gstcaffe.com/einvoice/generate (not to be had here). A setting of this machine
+' (/etc/hosts) points that host name at 127.0.0.1, so this serves HTTPS on 127.0.0.1:<port> (443 for
+' the program as written) with a self-signed certificate for that host, made at the first start and
+' kept in <dataFolder>; einvoice-api.crt there is what the machine must trust (cert-sync --user).
+' The invoices themselves are checked and registered in EInvoice.vb.
+' Usage: dotnet EInvoiceApi.dll <port> <dataFolder>
+Module Program
+
+    Public Const HostName As String = "api.gstcaffe.com"
+    Public Const GeneratePath As String = "/einvoice/generate"
+
+    Sub Main(args As String())
+        If args.Length < 2 Then
+            Console.Error.WriteLine("usage: EInvoiceApi <port> <dataFolder>")
+            Environment.Exit(2)
+        End If
+        Dim port = CInt(args(0))
+        Dim dataFolder = Path.GetFullPath(args(1))
+        Directory.CreateDirectory(dataFolder)
+        Dim certificate = LoadOrCreateCertificate(dataFolder)
+        Dim api As New EInvoice(Path.Combine(dataFolder, "issued-irns.json"), certificate)
+        Dim listener As New TcpListener(IPAddress.Loopback, port)
+        listener.Start()
+        Console.WriteLine("listening on https://127.0.0.1:" & port & " as " & HostName)
+        Do
+            Dim client = listener.AcceptTcpClient()
+            Dim worker As New Thread(Sub() Serve(client, certificate, api))
+            worker.IsBackground = True
+            worker.Start()
+        Loop
+    End Sub
+
+    ' The key is kept so that a restarted server keeps the certificate the machine already trusts.
+    Private Function LoadOrCreateCertificate(dataFolder As String) As X509Certificate2
+        Dim pfxFile = Path.Combine(dataFolder, "einvoice-api.pfx")
+        If Not File.Exists(pfxFile) Then
+            Using rsa = System.Security.Cryptography.RSA.Create(2048)
+                Dim request As New CertificateRequest("CN=" & HostName, rsa, HashAlgorithmName.SHA256, RSASignaturePadding.Pkcs1)
+                Dim names As New SubjectAlternativeNameBuilder()
+                names.AddDnsName(HostName)
+                names.AddDnsName("localhost")
+                names.AddIpAddress(IPAddress.Loopback)
+                request.CertificateExtensions.Add(names.Build())
+                ' Its own issuer (CA, may sign certificates), as "openssl req -x509" makes it: without that,
+                ' clients that build the chain strictly (Mono's TLS) do not take it as a trusted root.
+                request.CertificateExtensions.Add(New X509BasicConstraintsExtension(True, False, 0, True))
+                request.CertificateExtensions.Add(New X509KeyUsageExtension(X509KeyUsageFlags.KeyCertSign Or X509KeyUsageFlags.DigitalSignature Or X509KeyUsageFlags.KeyEncipherment, True))
+                request.CertificateExtensions.Add(New X509EnhancedKeyUsageExtension(New OidCollection From {New Oid("1.3.6.1.5.5.7.3.1")}, False))
+                Using created = request.CreateSelfSigned(DateTimeOffset.Now.AddDays(-1), DateTimeOffset.Now.AddYears(5))
+                    File.WriteAllBytes(pfxFile, created.Export(X509ContentType.Pfx, ""))
+                    File.WriteAllText(Path.Combine(dataFolder, "einvoice-api.crt"), created.ExportCertificatePem() & vbLf)
+                End Using
+            End Using
+        End If
+        Return X509CertificateLoader.LoadPkcs12FromFile(pfxFile, "", X509KeyStorageFlags.Exportable)
+    End Function
+
+    ' One request per connection (answered with Connection: close).
+    Private Sub Serve(client As TcpClient, certificate As X509Certificate2, api As EInvoice)
+        Try
+            Using client
+                Using tls As New SslStream(client.GetStream(), False)
+                    tls.AuthenticateAsServer(certificate, False, False)
+                    Dim head = ReadHead(tls)
+                    If head Is Nothing Then Exit Sub
+                    Dim lines = head.Split(New String() {vbCrLf}, StringSplitOptions.None)
+                    Dim requestLine = lines(0).Split(" "c)
+                    Dim headers As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                    For Each line In lines.Skip(1)
+                        Dim colon = line.IndexOf(":"c)
+                        If colon > 0 Then headers(line.Substring(0, colon).Trim()) = line.Substring(colon + 1).Trim()
+                    Next
+                    If requestLine.Length < 3 Then
+                        Respond(tls, 400, EInvoice.ErrorAnswer("400", "Bad request line"))
+                        Exit Sub
+                    End If
+                    Dim target = requestLine(1)
+                    If target.Contains("?"c) Then target = target.Substring(0, target.IndexOf("?"c))
+                    If Not String.Equals(target.TrimEnd("/"c), GeneratePath, StringComparison.OrdinalIgnoreCase) Then
+                        Respond(tls, 404, EInvoice.ErrorAnswer("404", "No such resource: " & target))
+                        Exit Sub
+                    End If
+                    If requestLine(0) <> "POST" Then
+                        Respond(tls, 405, EInvoice.ErrorAnswer("405", "Use POST"))
+                        Exit Sub
+                    End If
+                    Dim length As Integer
+                    If Not headers.ContainsKey("Content-Length") OrElse Not Integer.TryParse(headers("Content-Length"), length) OrElse length < 0 Then
+                        Respond(tls, 411, EInvoice.ErrorAnswer("411", "Content-Length required"))
+                        Exit Sub
+                    End If
+                    If headers.ContainsKey("Expect") AndAlso headers("Expect").Equals("100-continue", StringComparison.OrdinalIgnoreCase) Then
+                        Dim goOn = Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
+                        tls.Write(goOn, 0, goOn.Length)
+                        tls.Flush()
+                    End If
+                    Dim body(length - 1) As Byte
+                    Dim got = 0
+                    While got < length
+                        Dim n = tls.Read(body, got, length - got)
+                        If n = 0 Then Exit Sub
+                        got += n
+                    End While
+                    Dim status As Integer
+                    Dim answer As String
+                    Try
+                        answer = api.Generate(Encoding.UTF8.GetString(body, 0, length), status)
+                    Catch ex As Exception
+                        status = 500
+                        answer = EInvoice.ErrorAnswer("500", ex.Message)
+                    End Try
+                    Console.WriteLine(DateTime.Now.ToString("HH:mm:ss") & " POST " & target & " -> " & status)
+                    Respond(tls, status, answer)
+                End Using
+            End Using
+        Catch ex As Exception
+            Console.Error.WriteLine("connection: " & ex.Message)
+        End Try
+    End Sub
+
+    ' Reads up to the blank line that ends the request head, byte by byte so no body byte is taken.
+    Private Function ReadHead(stream As Stream) As String
+        Dim head As New List(Of Byte)
+        Do
+            Dim b = stream.ReadByte()
+            If b < 0 Then Return Nothing
+            head.Add(CByte(b))
+            Dim n = head.Count
+            If n >= 4 AndAlso head(n - 4) = 13 AndAlso head(n - 3) = 10 AndAlso head(n - 2) = 13 AndAlso head(n - 1) = 10 Then
+                Return Encoding.ASCII.GetString(head.ToArray(), 0, n - 4)
+            End If
+            If n > 65536 Then Return Nothing
+        Loop
+    End Function
+
+    Private Sub Respond(stream As Stream, status As Integer, json As String)
+        Dim reason = New Dictionary(Of Integer, String) From {{200, "OK"}, {400, "Bad Request"}, {404, "Not Found"}, {405, "Method Not Allowed"}, {411, "Length Required"}, {500, "Internal Server Error"}}
+        Dim body = Encoding.UTF8.GetBytes(json)
+        Dim head = "HTTP/1.1 " & status & " " & If(reason.ContainsKey(status), reason(status), "Error") & vbCrLf &
+                   "Content-Type: application/json; charset=utf-8" & vbCrLf &
+                   "Content-Length: " & body.Length & vbCrLf &
+                   "Connection: close" & vbCrLf & vbCrLf
+        Dim headBytes = Encoding.ASCII.GetBytes(head)
+        stream.Write(headBytes, 0, headBytes.Length)
+        stream.Write(body, 0, body.Length)
+        stream.Flush()
+    End Sub
+
+End Module
