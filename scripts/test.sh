@@ -1,14 +1,19 @@
 #!/usr/bin/env bash
-# Builds the solution and runs every test under mono + Xvfb. Prints "N passed, N failed" last.
+# Builds the solution and runs every test under mono + Xvfb, against stand-ins started fresh
+# (a new, empty company database created from the shipped schema). Prints "N passed, N failed" last.
 set -eu
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all LANG=en_US.UTF-8
+BELMEVEL_DATA=$(mktemp -d)
+. scripts/standins.sh
 dotnet build Belmevel.sln -nologo -v q
-runner=$(ls -d ~/.nuget/packages/xunit.runner.console/*/tools/net48 | sort -V | tail -n 1)/xunit.console.exe
-out=$(mktemp -d)
+start_standins
+bin=tests/bin/Debug/net48
+# The runner sits beside the tests so that the program's start folder is the test folder.
+cp -n "$(ls -d ~/.nuget/packages/xunit.runner.console/*/tools/net48 | sort -V | tail -n 1)"/* "$bin"/
+[ -f "$bin/RandomValue/RandomNum.txt" ] || { mkdir -p "$bin/RandomValue"; cp 002_Belmevel/src/bin/Debug/net48/RandomValue/RandomNum.exe "$bin/RandomValue/"; mono "$bin/RandomValue/RandomNum.exe"; }
 status=0
-xvfb-run -a mono "$runner" tests/bin/Debug/net48/Belmevel.Tests.dll -parallel none -noappdomain -xml "$out/results.xml" || status=$?
-python3 - "$out/results.xml" <<'PY'
+(cd "$bin" && xvfb-run -a mono xunit.console.exe Belmevel.Tests.dll -parallel none -noappdomain -xml "$BELMEVEL_DATA/results.xml") || status=$?
+python3 - "$BELMEVEL_DATA/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")
 print(f"{a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors'))} failed, {a.get('skipped')} skipped")

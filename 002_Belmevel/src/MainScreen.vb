@@ -47,7 +47,7 @@ Partial Public Class MainScreen
         Next
     End Sub
 
-    Private Sub MainScreen_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainScreen_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' db is closed only if it is open before it is disposed; dbMaster is closed without that
         ' check.
         If db.State = ConnectionState.Open Then db.Close()
@@ -57,7 +57,7 @@ Partial Public Class MainScreen
 
     End Sub
 
-    Private Sub MainScreen_Load(sender As Object, e As EventArgs)
+    Private Sub MainScreen_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Any error during the load jumps to PROC_ERR, which shows a message and then ends the
         ' whole program with End, so a failed load never leaves a partly configured main window
         ' running.
