@@ -297,4 +297,227 @@ PROC_ERR:
         ShowForm(frmLedgerPrinting, Me)
     End Sub
 
+
+    Private Sub CustomerMenu_Click(sender As Object, e As EventArgs) Handles CustomerMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmCustomerSearch, Me)
+    End Sub
+
+    Private Sub AreaMenuItem_Click(sender As Object, e As EventArgs) Handles AreaMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmAreaSearch, Me)
+    End Sub
+
+    Private Sub CityMenuItem_Click(sender As Object, e As EventArgs) Handles CityMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmCitySearch, Me)
+    End Sub
+
+    Private Sub DealerMenuItem_Click(sender As Object, e As EventArgs) Handles DealerMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmDealerSearch, Me)
+    End Sub
+
+    Private Sub SManMenu_Click(sender As Object, e As EventArgs) Handles SManMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmSManSearch, Me)
+    End Sub
+
+    Private Sub StateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StateToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmStateSearch, Me)
+    End Sub
+
+    Private Sub TypeMenuItem_Click(sender As Object, e As EventArgs) Handles TypeMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmTypeSearch, Me)
+    End Sub
+
+    Private Sub AllLedgerMenu_Click(sender As Object, e As EventArgs) Handles AllLedgerMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = ""
+        frmLedgerSearch.Slcd = "GL"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub IncomeMenu_Click(sender As Object, e As EventArgs) Handles IncomeMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = "I"
+        frmLedgerSearch.Slcd = "GL"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub ExpenceMenu_Click(sender As Object, e As EventArgs) Handles ExpenceMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = "E"
+        frmLedgerSearch.Slcd = "GL"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub FixedAssetsMenu_Click(sender As Object, e As EventArgs) Handles FixedAssetsMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = "F"
+        frmLedgerSearch.Slcd = "GL"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub StaffMenu_Click(sender As Object, e As EventArgs) Handles StaffMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = "S"
+        frmLedgerSearch.Slcd = "GL"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub PLedger_Click(sender As Object, e As EventArgs) Handles PLedger.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = ""
+        frmLedgerSearch.Slcd = "PA"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub PTransactionBooks_Click(sender As Object, e As EventArgs) Handles PTransactionBooks.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedgerSearch.GLType = "T"
+        frmLedgerSearch.Slcd = "PA"
+        ShowForm(frmLedgerSearch, Me)
+    End Sub
+
+    Private Sub PVoucherEntry_Click(sender As Object, e As EventArgs) Handles PVoucherEntry.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmVoucherEntry.Mode = "A"
+        frmVoucherEntry.mSLCD = "PA"
+        ShowForm(frmVoucherEntry, Me)
+    End Sub
+
+    Private Sub MergeAccToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MergeAccToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmAreaMerge, Me)
+    End Sub
+
+    Private Sub Annxre2BToolStripMenu_Click(sender As Object, e As EventArgs) Handles Annxre2BToolStripMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmRepDVat3031, Me)
+    End Sub
+
+    Private Sub SrlUptoReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SrlUptoReportToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(FrmRepSrl, Me)
+    End Sub
+
+    Private Sub MonthlySaleSummaryMenu_Click(sender As Object, e As EventArgs) Handles MonthlySaleSummaryMenu.Click, ToolStripButtonMS.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmRepMonthlySalesSumm, Me)
+    End Sub
+
+    Private Sub MisMatchTrnToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MisMatchTrnToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmTrialMisMatch, Me)
+    End Sub
+
+    Private Sub RegenerateTrimNameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegenerateTrimNameToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        GenTrimName()
+    End Sub
+
+    Private Sub JVNarrationsMenu_Click(sender As Object, e As EventArgs) Handles JVNarrationsMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmJVNarrations, Me)
+    End Sub
+
+    Private Sub ViewRemindersToolStrip_Click(sender As Object, e As EventArgs) Handles ViewRemindersToolStrip.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmreminderlist, Me)
+    End Sub
+
+    Private Sub GeneralRemindersMenu_Click(sender As Object, e As EventArgs) Handles GeneralRemindersMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmgremindersearch, Me)
+    End Sub
+
+    Private Sub SalaryGenerationMenu_Click(sender As Object, e As EventArgs) Handles SalaryGenerationMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmSalary, Me)
+    End Sub
+
+    Private Sub DueListMenu_Click(sender As Object, e As EventArgs) Handles DueListMenu.Click, DueListToolStripButton7.Click
+        ShowForm(frmRepDueList, Me)
+    End Sub
+
+    Private Sub ToolStripButtonBS_Click(sender As Object, e As EventArgs) Handles ToolStripButtonBS.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmBalanceSheet, Me)
+    End Sub
+
+    Private Sub ToolStripButtonTB_Click(sender As Object, e As EventArgs) Handles ToolStripButtonTB.Click, ToolStripMenuItem8.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmTrialGroupwise, Me)
+    End Sub
+
+    Private Sub ToolStripButtonCD_Click(sender As Object, e As EventArgs) Handles ToolStripButtonCD.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmCashDepositedWithdrawn, Me)
+    End Sub
+
+    Private Sub CommisionPaymentDueToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CommisionPaymentDueToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmrepCommPaymentDetail, Me)
+    End Sub
+
+    Private Sub ToolStripButtonOLC_Click(sender As Object, e As EventArgs) Handles ToolStripButtonOLC.Click
+        ShowForm(frmCallReportHistory, Me)
+    End Sub
+
+    Private Sub ToolStripButtonTP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonTP.Click
+        frmPassword.mPswd = "TP"
+        frmPassword.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButtonSP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonSP.Click
+        frmPassword.mPswd = "SP"
+        frmPassword.ShowDialog()
+    End Sub
+
+    Private Sub SundryDebtorsMenu_Click(sender As Object, e As EventArgs) Handles SundryDebtorsMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmTrialBalance.RepType = "CL"
+        ShowForm(frmTrialBalance, Me)
+    End Sub
+
+    Private Sub SundryCreditorsMenu_Click(sender As Object, e As EventArgs) Handles SundryCreditorsMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmTrialBalance.RepType = "SL"
+        ShowForm(frmTrialBalance, Me)
+    End Sub
+
 End Class
