@@ -1,18 +1,21 @@
 #!/usr/bin/env bash
 # Builds the solution and runs every test under mono + Xvfb, against stand-ins started fresh
 # (a new, empty company database created from the shipped schema). Prints "N passed, N failed" last.
+# Extra arguments go to the xunit runner (e.g. -class Belmevel.Tests.LoginTests).
 set -eu
 cd "$(dirname "$0")/.."
 BELMEVEL_DATA=$(mktemp -d)
 . scripts/standins.sh
 dotnet build Belmevel.sln -nologo -v q
 start_standins
-bin=tests/bin/Debug/net48
+bin=$(out Belmevel.Tests net48 tests)
 # The runner sits beside the tests so that the program's start folder is the test folder.
 cp -n "$(ls -d ~/.nuget/packages/xunit.runner.console/*/tools/net48 | sort -V | tail -n 1)"/* "$bin"/
-[ -f "$bin/RandomValue/RandomNum.txt" ] || { mkdir -p "$bin/RandomValue"; cp 002_Belmevel/src/bin/Debug/net48/RandomValue/RandomNum.exe "$bin/RandomValue/"; mono "$bin/RandomValue/RandomNum.exe"; }
+sed -i "1s/.*/127.0.0.1,$SQL_PORT\r/" "$bin/ServerName.txt"
+mkdir -p "$bin/RandomValue"; cp -n "$(out Belmevel net48 002_Belmevel/src)/RandomValue/RandomNum.exe" "$bin/RandomValue/"
+[ -f "$bin/RandomValue/RandomNum.txt" ] || mono "$bin/RandomValue/RandomNum.exe"
 status=0
-(cd "$bin" && xvfb-run -a mono xunit.console.exe Belmevel.Tests.dll -parallel none -noappdomain -xml "$BELMEVEL_DATA/results.xml") || status=$?
+(cd "$bin" && xvfb-run -a mono xunit.console.exe Belmevel.Tests.dll -parallel none -noappdomain -xml "$BELMEVEL_DATA/results.xml" "$@") || status=$?
 python3 - "$BELMEVEL_DATA/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")
