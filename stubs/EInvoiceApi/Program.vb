@@ -4,7 +4,7 @@
 ' the program as written) with a self-signed certificate for that host, made at the first start and
 ' kept in <dataFolder>; einvoice-api.crt there is what the machine must trust (cert-sync --user).
 ' The invoices themselves are checked and registered in EInvoice.vb.
-' Usage: dotnet EInvoiceApi.dll <port> <dataFolder>
+' Usage: dotnet EInvoiceApi.dll <port> <dataFolder> [loopback address, default 127.0.0.1]
 Module Program
 
     Public Const HostName As String = "api.gstcaffe.com"
@@ -20,9 +20,10 @@ Module Program
         Directory.CreateDirectory(dataFolder)
         Dim certificate = LoadOrCreateCertificate(dataFolder)
         Dim api As New EInvoice(Path.Combine(dataFolder, "issued-irns.json"), certificate)
-        Dim listener As New TcpListener(IPAddress.Loopback, port)
+        Dim address = If(args.Length > 2, IPAddress.Parse(args(2)), IPAddress.Loopback)
+        Dim listener As New TcpListener(address, port)
         listener.Start()
-        Console.WriteLine("listening on https://127.0.0.1:" & port & " as " & HostName)
+        Console.WriteLine("listening on https://" & address.ToString() & ":" & port & " as " & HostName)
         Do
             Dim client = listener.AcceptTcpClient()
             Dim worker As New Thread(Sub() Serve(client, certificate, api))
