@@ -144,10 +144,16 @@ CREATE TABLE Acm (
     maxuser         nvarchar(10)   NULL DEFAULT '',
     multiuser       nvarchar(10)   NULL DEFAULT '',
     lockautogen     nvarchar(1)    NULL DEFAULT '',
+    -- subscription year of each app service (negative until paid; frmReceipt makes it positive)
+    pcappyear       int            NULL DEFAULT 0,
+    ordappyear      int            NULL DEFAULT 0,
+    websnsyear      int            NULL DEFAULT 0,
+    ordwebyear      int            NULL DEFAULT 0,
+    smanappyear     int            NULL DEFAULT 0,
     sca             nvarchar(1)    NULL DEFAULT '',
     mtag            nvarchar(10)   NULL DEFAULT '',
     srlupto         datetime       NULL,
-    dataseptill     datetime       NULL,
+    dataseptill     int            NULL,
     inactivedate    datetime       NULL,
     namechange      nvarchar(100)  NULL DEFAULT '',
     ncdate          datetime       NULL,
@@ -544,7 +550,7 @@ CREATE TABLE Pdir (
     sbday           datetime       NULL,
     c1bday          datetime       NULL,
     c2bday          datetime       NULL,
-    mdate           datetime       NULL,
+    mdate           date           NULL,
     minterval       int            NULL DEFAULT 0,
     notebook        nvarchar(max)  NULL DEFAULT ''
 )
@@ -995,7 +1001,7 @@ INSERT INTO Control (Compname1, Address, Address1, Tel, Email, GSTNo, CINNo, HSN
                      EmailOutlook, eMailCount, SmsAPI1, SmsAPI2, SmsAPI3, CGSTPer, SGSTPer, IGSTPer,
                      MinWage, PFPer, ESIPer, CompPFPer, CompESIPer, MaxBasicPF, ESILimit,
                      SalaryExempt, TDSonSalary, Version, AppVersion)
-VALUES (N'DEMO TRADERS PVT LTD', N'A-1, SAMPLE MARKET', N'NEW DELHI - 110063', N'', N'', N'07AAAAA0000A1Z5', N'', N'998313',
+VALUES (N'DEMO TRADERS PVT LTD', N'A-1, SAMPLE MARKET', N'NEW DELHI - 110063', N'', N'', N'07AAAAA0000A1Z4', N'', N'998313',
         2026, '01-Apr-2026', '31-Mar-2027', '31-Mar-2026', '31-Mar-2026', '31-Mar-2026', '31-Mar-2026', '31-Mar-2026',
         '01-Apr-2026', '01-Apr-2027', 3170, N'C', N'', N'', 0,
         N'N', 0, N'', N'', N'', 9, 9, 18,
@@ -1149,6 +1155,11 @@ INSERT INTO JVNarr (nKey, Narr) VALUES (N'A3', N'')
 INSERT INTO JVNarr (nKey, Narr) VALUES (N'R1', N'')
 INSERT INTO JVNarr (nKey, Narr) VALUES (N'R2', N'')
 INSERT INTO JVNarr (nKey, Narr) VALUES (N'R3', N'')
+GO
+
+-- The company's UPI QR account with the bank (frmSale asks the bank for a QR of each new sale
+-- bill): merchant id and terminal id (5411, the merchant category code the QR string carries).
+INSERT INTO TPSettings (tpname, UserID, Pword) VALUES (N'ICICIBANKQR', N'400001', N'5411')
 GO
 
 -- System users ADMIN (signs in as SUPERVISOR) and STAFF-C (signs in as USER without a staff
