@@ -23,7 +23,7 @@ Partial Public Class frmCustomerMaster
         End Set
     End Property
 
-    Private Sub frmCustomerMaster_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomerMaster_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         ' An asterisk in the status field marks an inactive customer, so the inactive-date picker
         ' is shown only then.
@@ -39,7 +39,7 @@ Partial Public Class frmCustomerMaster
         End If
     End Sub
 
-    Private Sub frmCustomerMaster_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmCustomerMaster_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing this form gives the search form its buttons back by rank: Add for everyone, Edit
         ' for MASTER or SUPERVISOR only, and Delete for MASTER only.
         With frmCustomerSearch
@@ -49,7 +49,7 @@ Partial Public Class frmCustomerMaster
         End With
     End Sub
 
-    Private Sub frmCustomerMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomerMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call FillCategoryCmb() ' Category Combo
 
         If Mode = "A" Then

@@ -341,7 +341,7 @@ Partial Public Class frmCustomerMaster
         mDealer = 0
     End Sub
 
-    Private Sub ESPLTBTIN_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ESPLTBTIN_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtGSTNo.Validating
         ' An empty TIN is allowed; 1 to 10 characters keeps focus in the box, and 11 or more
         ' passes.
         If Len(sender.text) > 0 And Len(sender.text) < 11 Then

@@ -39,18 +39,22 @@ Partial Public Class frmCustomerSearch
     ''' "CT", "DL", "SM", "TY", and "ST" for state); the code becomes that filter of the list.
     ''' </summary>
     Public Function Pick(ByVal LCode As Long) As Boolean
+        Dim lButton As Button = Nothing
         Pick = True
         Select Case mFlag
-            Case "AR" : mArea = LCode
-            Case "CT" : mCity = LCode
-            Case "DL" : mDealer = LCode
-            Case "SM" : mSman = LCode
-            Case "ST" : mState = LCode
-            Case "TY" : mType = LCode
+            Case "AR" : mArea = LCode : lButton = btnArea
+            Case "CT" : mCity = LCode : lButton = btnCity
+            Case "DL" : mDealer = LCode : lButton = btnDealer
+            Case "SM" : mSman = LCode : lButton = btnSMan
+            Case "ST" : mState = LCode : lButton = btnState
+            Case "TY" : mType = LCode : lButton = btnType
             Case Else : Pick = False
         End Select
+        ' The button of a filter in force is olive; a code of 0 clears the filter.
+        If lButton IsNot Nothing Then lButton.BackColor = IIf(LCode <> 0, Color.Olive, Color.White)
         Reset()
         PickDetails(False)
+        PickMstDetails()
     End Function
 
     ''' <summary>
@@ -86,23 +90,63 @@ Partial Public Class frmCustomerSearch
                   "left join area ar on a.area=ar.code left join city c on a.city=c.code left join state s on a.state=s.code " &
                   "left join type t on a.package=t.code left join sman sm on a.sman=sm.code left join dealer d on a.dealer=d.code " &
                   "where a.slcd = 'CL'"
-        If lSearch <> "" Then gStrSql = gStrSql & " and (a.name like @Like or a.trimname like @Trim or a.code = @Code)"
-        If mArea <> 0 Then gStrSql = gStrSql & " and a.area = " & mArea
-        If mCity <> 0 Then gStrSql = gStrSql & " and a.city = " & mCity
-        If mDealer <> 0 Then gStrSql = gStrSql & " and a.dealer = " & mDealer
-        If mSman <> 0 Then gStrSql = gStrSql & " and a.sman = " & mSman
-        If mState <> 0 Then gStrSql = gStrSql & " and a.state = " & mState
-        If mType <> 0 Then gStrSql = gStrSql & " and a.package = " & mType
-        gStrSql = gStrSql & " order by case when a.trimname like @Trim then 0 else 1 end,case when a.status = '*' then 1 else 0 end,a.name"
+        ' The Search By buttons pick the field the text is looked for in; Name and Split Name
+        ' search the name as above (Old Name adds the name before a name change).
+        If lSearch <> "" Then
+            If rbCode.Checked Then
+                gStrSql = gStrSql & " and (a.altercode like @Text or a.code = @Code)"
+            ElseIf rbAddress.Checked Then
+                gStrSql = gStrSql & " and (a.address like @Any or a.address1 like @Any or a.address2 like @Any)"
+            ElseIf rbPhone.Checked Then
+                gStrSql = gStrSql & " and (a.telephone like @Any or a.telephone1 like @Any or a.mobile like @Any)"
+            ElseIf rbCName.Checked Then
+                gStrSql = gStrSql & " and exists (select * from AcmContact c where c.slcd='CL' and c.acno=a.code and c.name like @Any)"
+            ElseIf rbCMobile.Checked Then
+                gStrSql = gStrSql & " and exists (select * from AcmContact c where c.slcd='CL' and c.acno=a.code and cast(c.mobile as nvarchar(20)) like @Any)"
+            ElseIf rbGSTIN.Checked Then
+                gStrSql = gStrSql & " and a.gstno like @Any"
+            Else
+                gStrSql = gStrSql & " and (a.name like @Like or a.trimname like @Trim or a.code = @Code" & IIf(chkOldName.Checked, " or a.namechange like @Any", "") & ")"
+            End If
+        End If
+        If mArea <> 0 Then gStrSql = gStrSql & " and a.area = @Area"
+        If mCity <> 0 Then gStrSql = gStrSql & " and a.city = @City"
+        If mDealer <> 0 Then gStrSql = gStrSql & " and a.dealer = @Dealer"
+        If mSman <> 0 Then gStrSql = gStrSql & " and a.sman = @SMan"
+        If mState <> 0 Then gStrSql = gStrSql & " and a.state = @State"
+        If mType <> 0 Then gStrSql = gStrSql & " and a.package = @Type"
+        If chkActiveOnly.Checked Then gStrSql = gStrSql & " and a.status <> '*'"
+        If chkHalfYearlyAMC.Checked Then gStrSql = gStrSql & " and a.gltype = 'Y'"
+        If pSupportCatCode <> 0 Then gStrSql = gStrSql & " and a.sysrec = @SupportCat"
+        If mGroupUnitName <> "" Then gStrSql = gStrSql & " and a.groupname = @GroupName"
+        ' The warranty counter lists the customers renewed at least mWarrantyCtrNo times.
+        If mRenewalHistory Then gStrSql = gStrSql & " and (select count(*) from WarrantyHistory w where w.acno = a.code) >= @WarrantyCtr"
+        If mPCAppActivated Then gStrSql = gStrSql & " and a.pcappyear <> 0"
+        If mOrdAppActivated Then gStrSql = gStrSql & " and a.ordappyear <> 0"
+        If mWebSNSActivated Then gStrSql = gStrSql & " and a.websnsyear <> 0"
+        If mOrdWebActivated Then gStrSql = gStrSql & " and a.ordwebyear <> 0"
+        If mSManAppActivated Then gStrSql = gStrSql & " and a.smanappyear <> 0"
+        gStrSql = gStrSql & " order by case when a.code = @Code then 0 else 1 end,case when a.trimname like @Trim then 0 else 1 end,case when a.status = '*' then 1 else 0 end,a.name"
         Using Conn As New SqlConnection
             Conn.ConnectionString = db.ConnectionString
             Conn.Open()
             cmd = New SqlCommand(gStrSql, Conn)
             cmd.Parameters.AddWithValue("@Trim", TrimText(lSearch, "") & "%")
+            cmd.Parameters.AddWithValue("@Code", CLng(Val(lSearch)))
             If lSearch <> "" Then
                 cmd.Parameters.AddWithValue("@Like", lLike)
-                cmd.Parameters.AddWithValue("@Code", CLng(Val(lSearch)))
+                cmd.Parameters.AddWithValue("@Text", lSearch & "%")
+                cmd.Parameters.AddWithValue("@Any", "%" & lSearch & "%")
             End If
+            cmd.Parameters.AddWithValue("@GroupName", If(mGroupUnitName, ""))
+            cmd.Parameters.AddWithValue("@Area", mArea)
+            cmd.Parameters.AddWithValue("@City", mCity)
+            cmd.Parameters.AddWithValue("@Dealer", mDealer)
+            cmd.Parameters.AddWithValue("@SMan", mSman)
+            cmd.Parameters.AddWithValue("@State", mState)
+            cmd.Parameters.AddWithValue("@Type", mType)
+            cmd.Parameters.AddWithValue("@SupportCat", CStr(pSupportCatCode))
+            cmd.Parameters.AddWithValue("@WarrantyCtr", mWarrantyCtrNo)
             RsTemp = cmd.ExecuteReader()
             Do While RsTemp.Read()
                 ' Filling the last row adds another, so one blank row always follows the data.
@@ -128,6 +172,7 @@ Partial Public Class frmCustomerSearch
             RsTemp.Close()
         End Using
         lblCount.Text = lRow
+        Grid.CurrentCell = Grid.Item("PName", 0)
     End Sub
 
 End Class
