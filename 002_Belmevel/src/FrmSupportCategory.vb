@@ -48,7 +48,7 @@ Public Class FrmSupportCategory
             Do While DR.Read
                 If I = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
                 Grid.Item("Grcode", I).Value = DR("Code").ToString
-                Grid.Item("GrName", I).Value = DR("Name").ToString
+                Grid.Item("Grname", I).Value = DR("Name").ToString
                 I = I + 1
             Loop
         ElseIf pGbName = "MacID" Then
@@ -147,11 +147,11 @@ Public Class FrmSupportCategory
                 e.SuppressKeyPress = True
                 ' Arrow keys are handled here so the text boxes follow the new row. The index
                 ' stays within 0 to RowCount - 1.
-                If Grid.CurrentRow.Index < Grid.RowCount - 1 Then Grid.CurrentCell = Grid.Item("GrName", Grid.CurrentRow.Index + 1)
+                If Grid.CurrentRow.Index < Grid.RowCount - 1 Then Grid.CurrentCell = Grid.Item("Grname", Grid.CurrentRow.Index + 1)
                 PickMstDetails()
             Case Keys.Up
                 e.SuppressKeyPress = True
-                If Grid.CurrentRow.Index > 0 Then Grid.CurrentCell = Grid.Item("GrName", Grid.CurrentRow.Index - 1)
+                If Grid.CurrentRow.Index > 0 Then Grid.CurrentCell = Grid.Item("Grname", Grid.CurrentRow.Index - 1)
                 PickMstDetails()
             Case Keys.Enter
                 e.SuppressKeyPress = True
@@ -185,7 +185,7 @@ Public Class FrmSupportCategory
 
     Private Sub PickMstDetails()
         If pGbName = "SuppCat" Then
-            txtName.Text = Grid.Item("GrName", Grid.CurrentRow.Index).Value
+            txtName.Text = Grid.Item("Grname", Grid.CurrentRow.Index).Value
         ElseIf pGbName = "MacID" Then
             txtMacName.Text = GridMacID.Item("MacName", GridMacID.CurrentRow.Index).Value
             txtMacID.Text = GridMacID.Item("MacID", GridMacID.CurrentRow.Index).Value
