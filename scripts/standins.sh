@@ -27,5 +27,13 @@ start_standins() {
     wait_for "$BELMEVEL_DATA/einvoice.log"
     cert-sync --quiet --user "$BELMEVEL_DATA/einvoice/einvoice-api.crt" >/dev/null 2>&1 || true
   fi
+  # mail server (frmEmail, SendEmailMessage): smtp.gmail.com -> 127.0.0.3:25 (STARTTLS); mail kept in $BELMEVEL_DATA/smtp/mail
+  map_host smtp.gmail.com 127.0.0.3
+  if ! ss -ltn 2>/dev/null | grep -q "127.0.0.3:25 "; then
+    OPENSSL_CONF="$root/stubs/SmtpServer/openssl.cnf" dotnet "$(out SmtpServer net10.0 stubs/SmtpServer)/SmtpServer.dll" 25 "$BELMEVEL_DATA/smtp" 127.0.0.3 >"$BELMEVEL_DATA/smtp.log" 2>&1 &
+    STANDIN_PIDS="$STANDIN_PIDS $!"
+    wait_for "$BELMEVEL_DATA/smtp.log"
+    cert-sync --quiet --user "$BELMEVEL_DATA/smtp/mail-server.crt" >/dev/null 2>&1 || true
+  fi
   wait_for "$BELMEVEL_DATA/sqlserver.log"
 }

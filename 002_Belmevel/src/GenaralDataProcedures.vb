@@ -12,7 +12,12 @@ Module GenaralDataProcedures
     Public Sub ShowForm(ByRef Lform As Form, ByRef LMDI As Form)
 
         Lform.MdiParent = LMDI
+        ' Mono raises Activated before Load for a new maximized MDI child (Windows raises Load
+        ' first), so a new form is shown in its normal state and maximized after Load.
+        Dim lState As FormWindowState = Lform.WindowState
+        If Not Lform.IsHandleCreated Then Lform.WindowState = FormWindowState.Normal
         Lform.Show()
+        If Lform.WindowState = FormWindowState.Normal Then Lform.WindowState = lState
 
     End Sub
 
@@ -985,7 +990,6 @@ CommandButton1_Click_err:
             End If
 
             Dim SmtpMail As New SmtpClient("smtp.gmail.com")
-            SmtpMail.UseDefaultCredentials = True
             SmtpMail.EnableSsl = True
             SmtpMail.Credentials = New System.Net.NetworkCredential("billing@mail.example", "<SMTP_PASSWORD>")
             SmtpMail.Send(MessageMail)

@@ -18,7 +18,7 @@ Module Program
         Dim port = CInt(args(0))
         Dim dataFolder = Path.GetFullPath(args(1))
         Directory.CreateDirectory(dataFolder)
-        Dim certificate = LoadOrCreateCertificate(dataFolder)
+        Dim certificate = SelfSignedCertificate.LoadOrCreate(dataFolder, "einvoice-api", HostName)
         Dim api As New EInvoice(Path.Combine(dataFolder, "issued-irns.json"), certificate)
         Dim address = If(args.Length > 2, IPAddress.Parse(args(2)), IPAddress.Loopback)
         Dim listener As New TcpListener(address, port)
@@ -32,30 +32,6 @@ Module Program
         Loop
     End Sub
 
-    ' The key is kept so that a restarted server keeps the certificate the machine already trusts.
-    Private Function LoadOrCreateCertificate(dataFolder As String) As X509Certificate2
-        Dim pfxFile = Path.Combine(dataFolder, "einvoice-api.pfx")
-        If Not File.Exists(pfxFile) Then
-            Using rsa = System.Security.Cryptography.RSA.Create(2048)
-                Dim request As New CertificateRequest("CN=" & HostName, rsa, HashAlgorithmName.SHA256, RSASignaturePadding.Pkcs1)
-                Dim names As New SubjectAlternativeNameBuilder()
-                names.AddDnsName(HostName)
-                names.AddDnsName("localhost")
-                names.AddIpAddress(IPAddress.Loopback)
-                request.CertificateExtensions.Add(names.Build())
-                ' Its own issuer (CA, may sign certificates), as "openssl req -x509" makes it: without that,
-                ' clients that build the chain strictly (Mono's TLS) do not take it as a trusted root.
-                request.CertificateExtensions.Add(New X509BasicConstraintsExtension(True, False, 0, True))
-                request.CertificateExtensions.Add(New X509KeyUsageExtension(X509KeyUsageFlags.KeyCertSign Or X509KeyUsageFlags.DigitalSignature Or X509KeyUsageFlags.KeyEncipherment, True))
-                request.CertificateExtensions.Add(New X509EnhancedKeyUsageExtension(New OidCollection From {New Oid("1.3.6.1.5.5.7.3.1")}, False))
-                Using created = request.CreateSelfSigned(DateTimeOffset.Now.AddDays(-1), DateTimeOffset.Now.AddYears(5))
-                    File.WriteAllBytes(pfxFile, created.Export(X509ContentType.Pfx, ""))
-                    File.WriteAllText(Path.Combine(dataFolder, "einvoice-api.crt"), created.ExportCertificatePem() & vbLf)
-                End Using
-            End Using
-        End If
-        Return X509CertificateLoader.LoadPkcs12FromFile(pfxFile, "", X509KeyStorageFlags.Exportable)
-    End Function
 
     ' One request per connection (answered with Connection: close).
     Private Sub Serve(client As TcpClient, certificate As X509Certificate2, api As EInvoice)
