@@ -121,7 +121,7 @@ Public Class frmAreaSearch
     Sub PickDetails()
         Dim I As Integer
         Dim mySqlRdr As SqlClient.SqlDataReader
-        Dim mTrimText As String = Replace(Trim(txtSearch.Text), "'", "''")
+        Dim mTrimText As String = Trim(txtSearch.Text).Replace("'", "''")
         Dim mSearch As String
         ' With no space, the leading "% " lets the name LIKE hit only words after a space; names
         ' starting with the text are found by the trimname test. Example: "MAIN" gives "% MAIN%",

@@ -62,9 +62,9 @@ Public Class frmGroupMstSearch
         With Grid
             .Columns(0).HeaderText = "NAME"
             .Columns(0).Width = 747
-            ' Column 1 holds the group code. It is hidden at width 0 but is still read through
-            ' Cells(1) everywhere.
-            .Columns(1).Width = 0
+            ' Column 1 holds the group code. It is narrowed to its minimum width (Windows clamps a
+            ' width of 0 to it, Mono refuses 0) but is still read through Cells(1) everywhere.
+            .Columns(1).Width = .Columns(1).MinimumWidth
             .Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
         End With
     End Sub

@@ -93,7 +93,7 @@ Public Class frmStateSearch
         grid.RowCount = 0
         grid.RowCount = 35
 
-        mE1 = Replace(Trim(txtSearch.Text), "'", "''")
+        mE1 = Trim(txtSearch.Text).Replace("'", "''")
         If mE1.Contains(" ") = True Then
             mE2 = "%"
         Else

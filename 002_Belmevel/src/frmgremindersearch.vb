@@ -25,7 +25,7 @@ Public Class frmGremindersearch
         Grid.RowCount = 33
         Dim LReader As SqlDataReader
         ' Quotes are doubled because the text is spliced into the SQL string.
-        Dim lSearchString As String = Replace(Trim(txtSearch.Text), "'", "''")
+        Dim lSearchString As String = Trim(txtSearch.Text).Replace("'", "''")
         Dim stB As String
         ' Without a space, "AB" becomes "% AB%", so name matches only where a later word starts
         ' with AB. With a space, "AB CD" becomes "%AB% CD%". Matches at the start of the name come

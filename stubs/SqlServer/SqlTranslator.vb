@@ -678,6 +678,7 @@ Friend Class SqlTranslator
         Dim ct = Cat(t), cx = Cat(x.Type)
         Select Case ct
             Case "d"
+                If BaseType(t) = "date" Then Return "(substr(" & ToDate(x).Sql & ", 1, 10) || ' 00:00:00.000')"
                 Return ToDate(x).Sql
             Case "i"
                 If BaseType(t) = "bit" AndAlso BaseType(x.Type) <> "bit" Then Return If(x.Lit IsNot Nothing, If(IntOf(x.Lit) <> 0, "1", "0"), "tsql_bit(" & x.Sql & ")")
