@@ -46,6 +46,103 @@ Partial Public Class frmLedgerMasterStaff
         rbMarried.Checked = False
     End Sub
 
+    Private Sub frmLedgerMasterStaff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Mode = "A" Then
+            ClearForm()
+        Else
+            PickMstDetails()
+        End If
+    End Sub
+
+    Private Sub frmLedgerMasterStaff_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        ' The leaving-date picker shows only for a staff ledger marked "*".
+        DtpLeave.Visible = (Trim(txtStatus.Text) = "*")
+    End Sub
+
+    ''' <summary>
+    ''' Fills the form from the staff ledger Code, each field from the acm column btnSave writes it to.
+    ''' </summary>
+    Private Sub PickMstDetails()
+        Dim RsTemp As SqlClient.SqlDataReader
+        RsTemp = ParamCommand("Select * from acm where slcd = 'GL' and code = @Code", "@Code", Code).ExecuteReader
+        Do While RsTemp.Read()
+            txtName.Text = RsTemp("Name").ToString
+            txtAltercode.Text = RsTemp("Altercode").ToString
+            txtABOP.Text = Val(RsTemp("Abop").ToString)
+            cmbDC.SelectedIndex = IIf(RsTemp("DC").ToString = "C", 1, 0)
+            If Not IsDBNull(RsTemp("JoinDt")) Then dtpJoinDt.Value = RsTemp("JoinDt")
+            If Not IsDBNull(RsTemp("AppDt")) Then dtpAppdt.Value = RsTemp("AppDt")
+            If Not IsDBNull(RsTemp("DOB")) Then dtpdobdt.Value = RsTemp("DOB")
+            If Not IsDBNull(RsTemp("LeaveDt")) Then DtpLeave.Value = RsTemp("LeaveDt")
+            chkProbation.Checked = Not IsDBNull(RsTemp("Central")) AndAlso CBool(RsTemp("Central"))
+            ESPLTBBasic.Text = Val(RsTemp("Basic").ToString)
+            txtHRA.Text = Val(RsTemp("HRA").ToString)
+            txtCCA.Text = Val(RsTemp("CCA").ToString)
+            ESPLTBConveyance.Text = Val(RsTemp("Conveyance").ToString)
+            ESPLTBDeduction.Text = Val(RsTemp("Deduction").ToString)
+            txtAddress1.Text = RsTemp("Address").ToString
+            txtAddress2.Text = RsTemp("Address1").ToString
+            txtAddress3.Text = RsTemp("Address2").ToString
+            txtPhone1.Text = RsTemp("Telephone").ToString
+            txtPhone2.Text = RsTemp("Telephone1").ToString
+            txtEmail.Text = RsTemp("EMail").ToString
+            txtFax.Text = RsTemp("CreditCard").ToString
+            txtpan.Text = RsTemp("Fax").ToString
+            txtAadhar.Text = RsTemp("Aadhar").ToString
+            txtStatus.Text = RsTemp("Status").ToString
+            txtRemarks.Text = RsTemp("Remarks").ToString
+            txtdesignation.Text = RsTemp("Designation").ToString
+            chkPF.Checked = (RsTemp("PF").ToString = "Y")
+            chkESI.Checked = (RsTemp("ESI").ToString = "Y")
+            txtFatherName.Text = RsTemp("FatherName").ToString
+            rbMarried.Checked = (RsTemp("MaritalStatus").ToString = "M")
+            rbSingle.Checked = Not rbMarried.Checked
+            rbFemale.Checked = (RsTemp("Gender").ToString = "F")
+            rbMale.Checked = Not rbFemale.Checked
+            txtIdMark.Text = RsTemp("MaxUser").ToString
+            txtLeaves.Text = Val(RsTemp("CCCharges").ToString)
+            txtBankName.Text = RsTemp("Bank").ToString
+            txtBankBranch.Text = RsTemp("Branch").ToString
+            txtBankAcno.Text = RsTemp("BankAcno").ToString
+            txtESINo.Text = RsTemp("ESINo").ToString
+            txtEPFNo.Text = RsTemp("EPFNo").ToString
+            txtTDS.Text = Val(RsTemp("TDS").ToString)
+            txtSeq.Text = Val(RsTemp("ChqClearType").ToString)
+            txtQual.Text = RsTemp("Qualification").ToString
+            txtPwd.Text = RsTemp("GSTNo").ToString
+            txtAddonPF.Text = Val(RsTemp("AddonPF").ToString)
+            chkWeekendOff.Checked = (RsTemp("WeekendOff").ToString = "Y")
+            txtConvDaily.Text = Val(RsTemp("ConvD").ToString)
+            txtConvMonthly.Text = Val(RsTemp("ConvM").ToString)
+            chkSupervisor.Checked = (RsTemp("Type").ToString = "S")
+        Loop
+        RsTemp.Close()
+        DtpLeave.Visible = (Trim(txtStatus.Text) = "*")
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        ' Refreshes the staff list before closing; Save reaches here through PerformClick.
+        frmLedgerSearch.PickDetails()
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves on like Tab; on the check boxes and radio buttons the arrow keys move like Tab and
+    ''' Shift+Tab.
+    ''' </summary>
+    Private Sub AllCtrlKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chkESI.KeyDown, chkPF.KeyDown, chkProbation.KeyDown, cmbDC.KeyDown, dtpAppdt.KeyDown, dtpJoinDt.KeyDown, dtpdobdt.KeyDown, rbFemale.KeyDown, rbMale.KeyDown, rbMarried.KeyDown, rbSingle.KeyDown, txtIdMark.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Return
+                e.Handled = True
+                SelectNextControl(sender, True, True, True, True)
+            Case Keys.Up, Keys.Down
+                If TypeOf sender Is CheckBox Or TypeOf sender Is RadioButton Then
+                    SelectNextControl(sender, e.KeyCode = Keys.Down, True, True, True)
+                    e.SuppressKeyPress = True
+                End If
+        End Select
+    End Sub
+
     Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
         Dim rsTemp As SqlClient.SqlDataReader
         If Trim(txtPwd.Text) <> "" Then

@@ -68,7 +68,7 @@ Partial Public Class frmLedgerMasterStaff
 
         ' The minimum-wage warning applies only to probation staff and is skipped when txtFax is
         ' "#".
-        If chkProbation.Checked = True And CDbl(ESPLTBBasic.Text) < min And txtFax.Text <> "#" Then
+        If chkProbation.Checked = True And Val(ESPLTBBasic.Text) < min And txtFax.Text <> "#" Then
             MsgBox("Basic Salary shouldn't be less then Min Wages..", MsgBoxStyle.Information)
             ESPLTBBasic.Focus()
         End If
@@ -88,11 +88,11 @@ Partial Public Class frmLedgerMasterStaff
     End Sub
 
 
-    Private Sub txtLeaves_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtLeaves_GotFocus(sender As Object, e As EventArgs) Handles txtLeaves.GotFocus
         txtLeaves.BackColor = Color.LemonChiffon
     End Sub
 
-    Private Sub txtLeaves_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtLeaves_LostFocus(sender As Object, e As EventArgs) Handles txtLeaves.LostFocus
         txtLeaves.BackColor = Color.LightCyan
     End Sub
 
@@ -108,11 +108,11 @@ Partial Public Class frmLedgerMasterStaff
         Checkkeyvalue(e)
     End Sub
 
-    Private Sub txtPwd_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtPwd_GotFocus(sender As Object, e As EventArgs) Handles txtPwd.GotFocus
         txtPwd.BackColor = Color.LemonChiffon
     End Sub
 
-    Private Sub txtPwd_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtPwd_LostFocus(sender As Object, e As EventArgs) Handles txtPwd.LostFocus
         txtPwd.BackColor = Color.LightCyan
     End Sub
 
@@ -131,13 +131,13 @@ Partial Public Class frmLedgerMasterStaff
     ''' Only one of monthly and daily conveyance stays positive; a zero or blank entry leaves the
     ''' other as it is.
     ''' </summary>
-    Private Sub txtConvMonthly_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtConvMonthly_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtConvMonthly.Validating
         If Val(txtConvMonthly.Text) > 0 Then
             txtConvDaily.Text = 0
         End If
     End Sub
 
-    Private Sub txtConvDaily_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtConvDaily_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtConvDaily.Validating
         If Val(txtConvDaily.Text) > 0 Then
             txtConvMonthly.Text = 0
         End If

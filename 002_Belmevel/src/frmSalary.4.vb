@@ -273,28 +273,28 @@ Partial Public Class frmSalary
         ' earlier file.
         FileName = "SALARY SHEET For " & Format(dtMonth.Value, "MMM-yyyy")
 
-        If FSO.FolderExists("D:\EsTemp") = False Then
-            FSO.CreateFolder("D:\EsTemp")
+        If FSO.FolderExists("\EsTemp") = False Then
+            FSO.CreateFolder("\EsTemp")
         End If
 
-        If FSO.FolderExists("D:\EsTemp\Reports") = False Then
-            FSO.CreateFolder("D:\EsTemp\Reports")
+        If FSO.FolderExists("\EsTemp\Reports") = False Then
+            FSO.CreateFolder("\EsTemp\Reports")
         End If
 
         ' Deleting an existing file first keeps SaveAs from stopping at Excel's overwrite prompt.
-        If FSO.FileExists("D:\EsTemp\Reports\" & FileName & ".xlsx") = True Then
+        If FSO.FileExists("\EsTemp\Reports\" & FileName & ".xlsx") = True Then
             ' Delete File
-            FSO.DeleteFile("D:\EsTemp\Reports\" & FileName & ".xlsx")
+            FSO.DeleteFile("\EsTemp\Reports\" & FileName & ".xlsx")
         End If
 
         'Attach File
         '------------
-        oBook.SaveAs("D:\EsTemp\Reports\" & FileName & ".xlsx")
+        oBook.SaveAs("\EsTemp\Reports\" & FileName & ".xlsx")
 
         ' When mailing, the workbook is closed so the saved file can be attached. Otherwise Excel
         ' is left open and visible for the user.
         If SendMail = True Then
-            oBook.Close("D:\EsTemp\Reports\" & FileName & ".xlsx")
+            oBook.Close("\EsTemp\Reports\" & FileName & ".xlsx")
         Else
             oExcel.Visible = True
         End If

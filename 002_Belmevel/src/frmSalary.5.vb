@@ -244,13 +244,13 @@ Partial Public Class frmSalary
                 ToExcel()
                 Dim lFNm = "SALARY SHEET For " & Format(dtMonth.Value, "MMM-yyyy")
                 ' The file name uses MMM-yyyy, while the mail caption below uses dd-MMM-yyyy.
-                mPath = "D:\EsTemp\Reports\" & lFNm & ".xlsx"
+                mPath = "\EsTemp\Reports\" & lFNm & ".xlsx"
                 frmEmail.pDonotCovToPDF = True  'Send only file as attachment
                 LCaption = "SALARY SHEET For " & Format(dtMonth.Value, "dd-MMM-yyyy")
             ElseIf mbtn = "ExcelBankToMail" Then
                 ExcelForBank()
                 Dim lFNm = "Belmevel Salary For " & Format(dtMonth.Value, "MMM-yyyy")
-                mPath = "D:\EsTemp\Reports\" & lFNm & ".xlsx"
+                mPath = "\EsTemp\Reports\" & lFNm & ".xlsx"
                 frmEmail.pDonotCovToPDF = True  'Send only file as attachment
                 LCaption = lFNm
             End If

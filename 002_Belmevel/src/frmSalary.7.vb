@@ -100,8 +100,8 @@ Partial Public Class frmSalary
             Grid.Item(14, lRow).Value = Format(Val(.Item("TDSPybl").ToString), "#0.00")
             Grid.Item(15, lRow).Value = Format(Val(.Item("Deduction").ToString), "#0.00")
             Grid.Item(16, lRow).Value = Format(Val(.Item("FinalAmount").ToString), "#0.00")
-            Grid.Item(23, lRow).Value = IIf(IsDBNull(.Item("joindt")), "", Format(.Item("joindt"), "dd-MMM-yyyy"))
-            Grid.Item(24, lRow).Value = IIf(IsDBNull(.Item("leavedt")), "", Format(.Item("leavedt"), "dd-MMM-yyyy"))
+            Grid.Item(23, lRow).Value = If(IsDBNull(.Item("joindt")), "", Format(.Item("joindt"), "dd-MMM-yyyy"))
+            Grid.Item(24, lRow).Value = If(IsDBNull(.Item("leavedt")), "", Format(.Item("leavedt"), "dd-MMM-yyyy"))
             Grid.Item(25, lRow).Value = .Item("Mode").ToString
             Grid.Item(26, lRow).Value = Trim(.Item("name").ToString & " " & .Item("invname").ToString)
             Grid.Item(27, lRow).Value = ""
@@ -112,8 +112,8 @@ Partial Public Class frmSalary
             Grid.Item(32, lRow).Value = Format(Val(.Item("Conveyance").ToString), "#0.00")
             Grid.Item(33, lRow).Value = Format(Val(.Item("HRAPybl").ToString), "#0.00")
             Grid.Item(34, lRow).Value = Format(Val(.Item("CCAPybl").ToString), "#0.00")
-            Grid.Item(35, lRow).Value = IIf(IsDBNull(.Item("dob")), "", Format(.Item("dob"), "dd-MMM-yyyy"))
-            Grid.Item(36, lRow).Value = IIf(IsDBNull(.Item("appdt")), "", Format(.Item("appdt"), "dd-MMM-yyyy"))
+            Grid.Item(35, lRow).Value = If(IsDBNull(.Item("dob")), "", Format(.Item("dob"), "dd-MMM-yyyy"))
+            Grid.Item(36, lRow).Value = If(IsDBNull(.Item("appdt")), "", Format(.Item("appdt"), "dd-MMM-yyyy"))
             Grid.Item(37, lRow).Value = Format(Val(.Item("ConvPybl").ToString), "#0.00")
             Grid.Item(38, lRow).Value = .Item("PFFlag").ToString
             Grid.Item(39, lRow).Value = .Item("ESIFlag").ToString
@@ -203,7 +203,7 @@ Partial Public Class frmSalary
         txtTotESIAmt.Text = Format(lESI, "#0")
         txtCompPFamt.Text = Format(Math.Round(lPFOn * lCompPFPer / 100), "#0")
         txtCompESIamt.Text = Format(Math.Ceiling(lESIOn * lCompESIPer / 100), "#0")
-        txtComPF.Text = Format(Val(txtCompPFamt.Text) + lPF, "#0")
+        txtComPF.Text = Format(Val(txtCompPFamt.Text) + lPF + Val(txtAdminchg.Text), "#0")
 
         If lRow >= 0 And lRow < Grid.RowCount Then Grid.CurrentCell = Grid.Item(4, lRow)
     End Sub
@@ -269,7 +269,7 @@ Partial Public Class frmSalary
     ''' <summary>
     ''' Bank transfer sheet of the month: every staff row with a bank account and a net amount that
     ''' is not paid in cash or left on credit, saved as "Belmevel Salary For MMM-yyyy.xlsx" in
-    ''' D:\EsTemp\Reports. When mailing, the workbook is closed so the file can be attached.
+    ''' \EsTemp\Reports. When mailing, the workbook is closed so the file can be attached.
     ''' </summary>
     Private Sub ExcelForBank()
         On Error GoTo ErrPart
@@ -332,19 +332,19 @@ Partial Public Class frmSalary
         End With
 
         FileName = "Belmevel Salary For " & Format(dtMonth.Value, "MMM-yyyy")
-        If FSO.FolderExists("D:\EsTemp") = False Then
-            FSO.CreateFolder("D:\EsTemp")
+        If FSO.FolderExists("\EsTemp") = False Then
+            FSO.CreateFolder("\EsTemp")
         End If
-        If FSO.FolderExists("D:\EsTemp\Reports") = False Then
-            FSO.CreateFolder("D:\EsTemp\Reports")
+        If FSO.FolderExists("\EsTemp\Reports") = False Then
+            FSO.CreateFolder("\EsTemp\Reports")
         End If
-        If FSO.FileExists("D:\EsTemp\Reports\" & FileName & ".xlsx") = True Then
-            FSO.DeleteFile("D:\EsTemp\Reports\" & FileName & ".xlsx")
+        If FSO.FileExists("\EsTemp\Reports\" & FileName & ".xlsx") = True Then
+            FSO.DeleteFile("\EsTemp\Reports\" & FileName & ".xlsx")
         End If
-        oBook.SaveAs("D:\EsTemp\Reports\" & FileName & ".xlsx")
+        oBook.SaveAs("\EsTemp\Reports\" & FileName & ".xlsx")
 
         If SendMail = True Then
-            oBook.Close("D:\EsTemp\Reports\" & FileName & ".xlsx")
+            oBook.Close("\EsTemp\Reports\" & FileName & ".xlsx")
         Else
             oExcel.Visible = True
         End If

@@ -7,7 +7,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class frmSalaryLdgrPartyWiseSumm
 
-    Private Sub frmSalaryLdgrPartyWiseSumm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmSalaryLdgrPartyWiseSumm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillGrid()
     End Sub
 
