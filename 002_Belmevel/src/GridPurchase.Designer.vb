@@ -106,6 +106,9 @@ Partial Class GridPurchase
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.GridExpenses.DefaultCellStyle = DataGridViewCellStyle2
         Me.GridExpenses.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.GridExpenses.ReadOnly = True
         Me.GridExpenses.Location = New System.Drawing.Point(6, 52)
         Me.GridExpenses.MultiSelect = False
         Me.GridExpenses.Name = "GridExpenses"
@@ -167,6 +170,9 @@ Partial Class GridPurchase
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.GridIncome.DefaultCellStyle = DataGridViewCellStyle1
         Me.GridIncome.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.GridIncome.ReadOnly = True
         Me.GridIncome.Location = New System.Drawing.Point(6, 52)
         Me.GridIncome.MultiSelect = False
         Me.GridIncome.Name = "GridIncome"

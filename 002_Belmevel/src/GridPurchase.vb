@@ -68,8 +68,8 @@ Public Class GridPurchase
             .Columns(0).Width = 400
             .Columns(1).HeaderText = "Amount"
             .Columns(1).Width = 200
-            .Columns(2).Width = 0
-            .Columns(3).Width = 0
+            .Columns(2).Width = .Columns(2).MinimumWidth
+            .Columns(3).Width = .Columns(3).MinimumWidth
             .Columns(0).DefaultCellStyle.Font = New Font(GridExpenses.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Font = New Font(GridExpenses.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -87,8 +87,8 @@ Public Class GridPurchase
             .Columns(0).Width = 400
             .Columns(1).HeaderText = "Amount"
             .Columns(1).Width = 200
-            .Columns(2).Width = 0
-            .Columns(3).Width = 0
+            .Columns(2).Width = .Columns(2).MinimumWidth
+            .Columns(3).Width = .Columns(3).MinimumWidth
             .Columns(0).DefaultCellStyle.Font = New Font(GridIncome.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Font = New Font(GridIncome.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -441,8 +441,12 @@ Public Class GridPurchase
                         .Slcd = lobj.Item(3, lobj.CurrentRow.Index).Value
                         .DtFrom = DtFrom
                         .DtTo = DtTo
-                        .lblGroupDebit.Text = Format(Math.Abs(Val(lobj.Item(1, lobj.CurrentRow.Index).Value)), "#0.00")
-                        .lblGroupCredit.Text = Format(Math.Abs(Val(lobj.Item(2, lobj.CurrentRow.Index).Value)), "#0.00")
+                        ' The amount is column 1 (column 2 is the code), on its side as for a group above.
+                        If (lobj.Name = GridExpenses.Name And lobj.Item(1, lobj.CurrentRow.Index).Value > 0) Or (lobj.Name = GridIncome.Name And lobj.Item(1, lobj.CurrentRow.Index).Value < 0) Then
+                            .lblGroupDebit.Text = Format(Math.Abs(Val(lobj.Item(1, lobj.CurrentRow.Index).Value)), "#0.00")
+                        Else
+                            .lblGroupCredit.Text = Format(Math.Abs(Val(lobj.Item(1, lobj.CurrentRow.Index).Value)), "#0.00")
+                        End If
                         .PickDetails()
                         .MdiParent = MainScreen
                         .Show()

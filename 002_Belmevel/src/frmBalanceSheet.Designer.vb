@@ -136,6 +136,9 @@ Partial Class frmBalanceSheet
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.GridLiabilities.DefaultCellStyle = DataGridViewCellStyle1
         Me.GridLiabilities.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.GridLiabilities.ReadOnly = True
         Me.GridLiabilities.Location = New System.Drawing.Point(6, 44)
         Me.GridLiabilities.MultiSelect = False
         Me.GridLiabilities.Name = "GridLiabilities"
@@ -203,6 +206,9 @@ Partial Class frmBalanceSheet
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.GridAssets.DefaultCellStyle = DataGridViewCellStyle2
         Me.GridAssets.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.GridAssets.ReadOnly = True
         Me.GridAssets.Location = New System.Drawing.Point(5, 43)
         Me.GridAssets.MultiSelect = False
         Me.GridAssets.Name = "GridAssets"

@@ -33,7 +33,7 @@ Public Class frmBalanceSheet
                 e.SuppressKeyPress = True
         End Select
     End Sub
-    Private Sub dtpTo_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub dtpTo_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles dtpTo.Validating
         Exit Sub
     End Sub
     Private Sub dtpTo_LostFocus(sender As Object, e As System.EventArgs) Handles dtpTo.LostFocus
@@ -96,7 +96,7 @@ Public Class frmBalanceSheet
             .Columns(0).Width = 475
             .Columns(1).HeaderText = "Amount"
             .Columns(1).Width = 125
-            .Columns(2).Width = 0
+            .Columns(2).Width = .Columns(2).MinimumWidth
             .Columns(0).DefaultCellStyle.Font = New Font(GridAssets.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Font = New Font(GridAssets.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -115,13 +115,13 @@ Public Class frmBalanceSheet
         ExecuteBCA("", gStrSql, 0)
         ' Nets the opening balances of all CL ledgers, with debit positive. Example: debit 800 and
         ' credit 300 give 500, written to GL code 1 as 500 with Dc 'D'. A zero net is written with
-        ' 'C'.
+        ' 'C', and so is the null sum of a company without customers, read as 0.
         gStrSql = "select sum(isnull(case when acm.dc='D' then abop else -abop end,0)) AS NetAbop,case when sum(case when acm.dc='D' then abop else -abop end) > 0 then 'D' else 'C' end  as DrCr " &
        " from acm where acm.slcd = 'CL'"
         Dim dr As SqlDataReader
         dr = gClsDA.GetRecords(gStrSql, gSqlTransaction)
         While dr.Read
-            gStrSql = "update acm set abop = " & Math.Abs(Val(dr("NetAbop"))) & ",Dc = '" & dr("DrCr") & "' where code = 1 and slcd = 'GL'"
+            gStrSql = "update acm set abop = " & Math.Abs(Val(dr("NetAbop").ToString)) & ",Dc = '" & dr("DrCr") & "' where code = 1 and slcd = 'GL'"
             ExecuteBCA("", gStrSql, 0)
         End While
         ' Same netting for SL ledgers, written to GL code 2.
@@ -520,8 +520,12 @@ MonthlyLedger:
             .Slcd = Grid.Item(4, Grid.CurrentRow.Index).Value
             .DtFrom = dtpFrom.Value
             .DtTo = dtpTo.Value
-            .lblGroupDebit.Text = Format(Math.Abs(Val(Grid.Item(1, Grid.CurrentRow.Index).Value)), "#0.00")
-            .lblGroupCredit.Text = Format(Math.Abs(Val(Grid.Item(2, Grid.CurrentRow.Index).Value)), "#0.00")
+            ' The amount is column 1 (column 2 is the code), on its side as for a group above.
+            If (Grid.Name = GridLiabilities.Name And Grid.Item(1, Grid.CurrentRow.Index).Value < 0) Or (Grid.Name = GridAssets.Name And Grid.Item(1, Grid.CurrentRow.Index).Value > 0) Then
+                .lblGroupDebit.Text = Format(Math.Abs(Val(Grid.Item(1, Grid.CurrentRow.Index).Value)), "#0.00")
+            Else
+                .lblGroupCredit.Text = Format(Math.Abs(Val(Grid.Item(1, Grid.CurrentRow.Index).Value)), "#0.00")
+            End If
             .Assets = Grid.Name = GridAssets.Name
             .PickDetails()
             .MdiParent = MainScreen
@@ -542,7 +546,9 @@ Collapse:
         mKCol = Len(Grid.Item(0, I).Value.ToString) - Len(LTrim(Grid.Item(0, I).Value.ToString))
         I = Grid.CurrentRow.Index + 1
         While (Len(Grid.Item(0, I).Value.ToString) - Len(LTrim(Grid.Item(0, I).Value.ToString))) > mKCol
-            Grid.Rows.RemoveAt(I)
+            ' The bound row goes through its DataRowView, as Windows' RemoveAt does (Mono's RemoveAt
+            ' leaves a bound row in place).
+            CType(Grid.Rows(I).DataBoundItem, DataRowView).Delete()
             I = Grid.CurrentRow.Index + 1
         End While
         ' Table 0 is liabilities and table 1 is assets. After removal the table is topped up to 35

@@ -131,6 +131,9 @@ Partial Class frmGroupDisplay
     DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
     Me.Grid.DefaultCellStyle = DataGridViewCellStyle2
     Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+    ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+    ' the keys for the form, as on Windows.
+    Me.Grid.ReadOnly = True
     Me.Grid.Location = New System.Drawing.Point(12, 37)
     Me.Grid.MultiSelect = False
     Me.Grid.Name = "Grid"

@@ -113,8 +113,8 @@ Public Class frmGroupDisplay
       .Columns(1).Width = 300
       .Columns(2).HeaderText = "Credit"
       .Columns(2).Width = 300
-      .Columns(3).Width = 0
-      .Columns(4).Width = 0
+      .Columns(3).Width = .Columns(3).MinimumWidth
+      .Columns(4).Width = .Columns(4).MinimumWidth
 
       .Columns(0).DefaultCellStyle.Font = New Font(Grid.Font, FontStyle.Bold)
       .Columns(1).DefaultCellStyle.Font = New Font(Grid.Font, FontStyle.Bold)
@@ -240,6 +240,11 @@ Public Class frmGroupDisplay
     Return True
   End Function
 
+  Private Sub frmGroupDisplay_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    ' The callers fill the grid before showing the form; Mono makes the bound columns again when
+    ' it shows, so their layout is set again here.
+    InitGrid()
+  End Sub
   ''' <summary>
   ''' Removes this screen's report rows when the form is disposed.
   ''' </summary>

@@ -119,6 +119,9 @@ Partial Class frmLedgerPrinting
         DataGridViewCellStyle12.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Grid.DefaultCellStyle = DataGridViewCellStyle12
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.Grid.ReadOnly = True
         Me.Grid.EnableHeadersVisualStyles = False
         Me.Grid.Location = New System.Drawing.Point(454, 7)
         Me.Grid.MultiSelect = False

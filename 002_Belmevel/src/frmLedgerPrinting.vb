@@ -138,8 +138,8 @@ Public Class frmLedgerPrinting
             .Columns(0).Width = 197
             .Columns(1).HeaderText = "Name"
             .Columns(1).Width = 606
-            .Columns(2).Width = 0
-            .Columns(3).Width = 0
+            .Columns(2).Width = .Columns(2).MinimumWidth
+            .Columns(3).Width = .Columns(3).MinimumWidth
 
 
             .RowsDefaultCellStyle.Font = New Font("Courier New", 12, FontStyle.Bold)

@@ -166,6 +166,9 @@ Partial Class frmMonthyLedger
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Grid.DefaultCellStyle = DataGridViewCellStyle2
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.Grid.ReadOnly = True
         Me.Grid.Location = New System.Drawing.Point(12, 67)
         Me.Grid.MultiSelect = False
         Me.Grid.Name = "Grid"
@@ -318,6 +321,9 @@ Partial Class frmMonthyLedger
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.gridGraph.DefaultCellStyle = DataGridViewCellStyle4
         Me.gridGraph.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.gridGraph.ReadOnly = True
         Me.gridGraph.Location = New System.Drawing.Point(1002, 398)
         Me.gridGraph.MultiSelect = False
         Me.gridGraph.Name = "gridGraph"

@@ -147,7 +147,7 @@ Public Class frmMonthyLedger
 
             ' Column 5 is hidden and holds the calendar month number of each row, read back on
             ' Enter, in the totals and when printing.
-            .Columns(5).Width = 0
+            .Columns(5).Width = .Columns(5).MinimumWidth
             .Columns(0).DefaultCellStyle.Font = New Font(Grid.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Font = New Font(Grid.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -245,14 +245,14 @@ Public Class frmMonthyLedger
                             If Month(DtFrom) = Val(Grid.Item(5, Grid.CurrentRow.Index).Value) Then
                                 dtF = DtFrom
                             Else
-                                ' The date is built as month/01/year text, so its conversion
-                                ' relies on the current culture reading dates month first.
-                                dtF = Val(Grid.Item(5, Grid.CurrentRow.Index).Value).ToString & "/01/" & (FinancialYear(DtFrom) + IIf((Val(Grid.Item(5, Grid.CurrentRow.Index).Value) = 12 Or Val(Grid.Item(5, Grid.CurrentRow.Index).Value) < 4), 1, 0)).ToString
+                                ' The first of the month; January to March fall in the next
+                                ' calendar year of the financial year.
+                                dtF = DateSerial(FinancialYear(DtFrom) + IIf(Val(Grid.Item(5, Grid.CurrentRow.Index).Value) < 4, 1, 0), Val(Grid.Item(5, Grid.CurrentRow.Index).Value), 1)
                             End If
                             If Month(DtTo) = Val(Grid.Item(5, Grid.CurrentRow.Index).Value) Then
                                 dtT = DtTo
                             Else
-                                dtT = IIf(Val(Grid.Item(5, Grid.CurrentRow.Index).Value) = 12, 1, Val(Grid.Item(5, Grid.CurrentRow.Index).Value) + 1).ToString & "/01/" & (FinancialYear(DtFrom) + IIf((Val(Grid.Item(5, Grid.CurrentRow.Index).Value) = 12 Or Val(Grid.Item(5, Grid.CurrentRow.Index).Value) < 4), 1, 0)).ToString
+                                dtT = DateSerial(FinancialYear(DtFrom) + IIf((Val(Grid.Item(5, Grid.CurrentRow.Index).Value) = 12 Or Val(Grid.Item(5, Grid.CurrentRow.Index).Value) < 4), 1, 0), IIf(Val(Grid.Item(5, Grid.CurrentRow.Index).Value) = 12, 1, Val(Grid.Item(5, Grid.CurrentRow.Index).Value) + 1), 1)
                                 ' The end date is the first day of the next month less one day;
                                 ' December rolls over to January.
                                 dtT = DateAdd(DateInterval.Day, -1, dtT)

@@ -106,6 +106,9 @@ Partial Class frmTradingAc
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Gridpurchase.DefaultCellStyle = DataGridViewCellStyle1
         Me.Gridpurchase.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.Gridpurchase.ReadOnly = True
         Me.Gridpurchase.Location = New System.Drawing.Point(5, 46)
         Me.Gridpurchase.MultiSelect = False
         Me.Gridpurchase.Name = "Gridpurchase"
@@ -167,6 +170,9 @@ Partial Class frmTradingAc
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.GridSale.DefaultCellStyle = DataGridViewCellStyle2
         Me.GridSale.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.GridSale.ReadOnly = True
         Me.GridSale.Location = New System.Drawing.Point(5, 47)
         Me.GridSale.MultiSelect = False
         Me.GridSale.Name = "GridSale"

@@ -79,10 +79,10 @@ Public Class frmTradingAc
             .Columns(0).Width = 400
             .Columns(1).HeaderText = "Amount"
             .Columns(1).Width = 200
-            ' Columns 2 and 3 carry the code and sub-ledger code that Enter uses. A width of 0
-            ' keeps them off screen.
-            .Columns(2).Width = 0
-            .Columns(3).Width = 0
+            ' Columns 2 and 3 carry the code and sub-ledger code that Enter uses. The minimum
+            ' width (Windows clamps a width of 0 to it, Mono refuses 0) keeps them nearly off screen.
+            .Columns(2).Width = .Columns(2).MinimumWidth
+            .Columns(3).Width = .Columns(3).MinimumWidth
             .Columns(0).DefaultCellStyle.Font = New Font(Gridpurchase.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Font = New Font(Gridpurchase.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -99,8 +99,8 @@ Public Class frmTradingAc
             .Columns(0).Width = 400
             .Columns(1).HeaderText = "Amount"
             .Columns(1).Width = 200
-            .Columns(2).Width = 0
-            .Columns(3).Width = 0
+            .Columns(2).Width = .Columns(2).MinimumWidth
+            .Columns(3).Width = .Columns(3).MinimumWidth
             .Columns(0).DefaultCellStyle.Font = New Font(GridSale.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Font = New Font(GridSale.Font, FontStyle.Bold)
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -224,6 +224,9 @@ Partial Class frmTrialBalance
         Me.Grid.BackgroundColor = System.Drawing.Color.CadetBlue
         Me.Grid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.Grid.ReadOnly = True
         Me.Grid.EnableHeadersVisualStyles = False
         Me.Grid.Location = New System.Drawing.Point(5, 80)
         Me.Grid.MultiSelect = False

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Party-wise trial balance of the customer ledger (RepType "CL") or the sale ledger ("SL") over
+''' Party-wise trial balance of the customer ledger (RepType "CL") or the supplier ledger ("SL") over
 ''' dtpFrom to dtpTo: opening, period debits and credits, and closing of every account. With Tag
 ''' "ML" the openings are the MONTHLEDGER rows that frmMonthyLedger writes to TempReportTable.
 ''' </summary>
@@ -40,7 +40,7 @@ Public Class frmTrialBalance
 
         If mRepType <> "SL" Then mRepType = "CL"
         mSlcd = mRepType
-        lblCaption.Text = IIf(mRepType = "CL", "CUSTOMER LEDGER", "SALE LEDGER")
+        lblCaption.Text = IIf(mRepType = "CL", "CUSTOMER LEDGER", "SUPPLIER LEDGER")
 
         ExecuteBCA("B", "", 0)
         ExecuteBCAWithParams("delete from TempReportTable where SysMark = @SysMark and RepMark = @RepMark", _

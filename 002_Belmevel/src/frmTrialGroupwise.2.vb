@@ -387,7 +387,7 @@ Err1:
         Grid.CurrentCell = Grid.Item(1, 0)
     End Sub
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' LUnder above 0 means the user is inside a group. Exit then climbs one level instead of
         ' closing.
         If LUnder > 0 Then

@@ -23,7 +23,7 @@ Partial Public Class frmTrialGroupwise
         lblExpense.Text = "0"
         lblProfit.Text = "0"
     End Sub
-    Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.DoubleClick
         If IsDBNull(Grid.Item(8, Grid.CurrentRow.Index).Value) = True Then Exit Sub
         If Grid.Item(1, Grid.CurrentRow.Index).Value = "" Then Exit Sub
         ' Column 13 holds the child count set on expansion, so double-click toggles. 107 is
@@ -34,7 +34,7 @@ Partial Public Class frmTrialGroupwise
             GridKeydown(109, False)
         End If
     End Sub
-    Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         mCtrl = e.Modifiers = Keys.Control
         ' The row type is read here, before GridKeydown may rebind the grid. Enter on a non-group
         ' row and End are marked handled so the grid does not move the current cell.
@@ -154,7 +154,7 @@ lBackup:
         Grid.DataSource = lds.Tables(0)
         InitGrid()
     End Sub
-    Private Sub dtpTo_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtpTo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpTo.Validated
         ' Changing the To date moves the From date to the start of that date's financial year. It
         ' also becomes the lower bound checked in dtpFrom_Validating.
         mFromDt = "01-Apr-" & GenaralDataProcedures.FinancialYear(dtpTo.Value)
@@ -162,7 +162,7 @@ lBackup:
         dtpFrom.Value = mFromDt
         mDefFromDt = mFromDt
     End Sub
-    Private Sub dtpFrom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub dtpFrom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtpFrom.Validating
         mFromDt = dtpFrom.Value
         If dtpFrom.Value > dtpTo.Value Or dtpFrom.Value < mDefFromDt Then
             MsgBox("Invalid Date")
@@ -285,7 +285,9 @@ lBackup:
                     ' 3 loses every following row at 6, 9 and so on, and the loop stops at the
                     ' next indent-3 row or at a blank padding row, whose indent is 0.
                     While ((Len(Grid.Item(1, J).Value.ToString) - Len(LTrim(Grid.Item(1, J).Value.ToString))) > temCode)
-                        Grid.Rows.RemoveAt(J)
+                        ' The bound row goes through its DataRowView, as Windows' RemoveAt does (Mono's
+                        ' RemoveAt leaves a bound row in place).
+                        CType(Grid.Rows(J).DataBoundItem, DataRowView).Delete()
                         J = Grid.CurrentRow.Index + 1
                     End While
                     mAllGrpOpened = False
@@ -353,7 +355,9 @@ L1:
         If mSREader.HasRows Then
             Do While mSREader.Read
                 gStrSql = "Update " & mTable & " Set GrpRoot=" & mRoot & ",GrpLevel=" & mLevel + 1 & " Where Code=" & mSREader.Item("Code")
-                GeneralProcedures.ExecuteBCA("A", gStrSql, 0)
+                ' Without a transaction of its own: "A" closes db, and with it the reader still walking
+                ' this level.
+                GeneralProcedures.ExecuteBCA("", gStrSql, 0)
                 SetGroupLevel(mTable, mSREader.Item("Code"), mRoot, mLevel + 1)
             Loop
         End If

@@ -56,7 +56,7 @@ Partial Public Class frmTrialGroupwise
 
     End Function
 
-    Private Sub btnPrint_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
 
         Grid.Focus()
         PrintAll()

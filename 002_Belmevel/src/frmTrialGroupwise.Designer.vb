@@ -328,6 +328,9 @@ Partial Class frmTrialGroupwise
         Me.Grid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Grid.ColumnHeadersVisible = False
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.Grid.ReadOnly = True
         Me.Grid.EnableHeadersVisualStyles = False
         Me.Grid.Location = New System.Drawing.Point(5, 120)
         Me.Grid.MultiSelect = False

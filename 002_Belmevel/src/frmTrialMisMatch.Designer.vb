@@ -78,6 +78,9 @@ Partial Class frmTrialMisMatch
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Grid.DefaultCellStyle = DataGridViewCellStyle2
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        ' Mono starts editing on a click or key despite EditProgrammatically; read-only keeps
+        ' the keys for the form, as on Windows.
+        Me.Grid.ReadOnly = True
         Me.Grid.EnableHeadersVisualStyles = False
         Me.Grid.Location = New System.Drawing.Point(159, 78)
         Me.Grid.Name = "Grid"
