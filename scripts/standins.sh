@@ -39,5 +39,13 @@ start_standins() {
     STANDIN_PIDS="$STANDIN_PIDS $!"
     wait_for "$BELMEVEL_DATA/smtp.log"
   fi
+  # the bank's UPI QR API (frmSale): https://apibankingone.icicibank.com -> 127.0.0.4:443
+  map_host apibankingone.icicibank.com 127.0.0.4
+  if ! ss -ltn 2>/dev/null | grep -q "127.0.0.4:443 "; then
+    mkdir -p "$BELMEVEL_DATA/bankqr"; cp -n "$root"/stubs/BankQrApi/upi-qr-api.* "$BELMEVEL_DATA/bankqr/"
+    dotnet "$(out BankQrApi net10.0 stubs/BankQrApi)/BankQrApi.dll" 443 "$BELMEVEL_DATA/bankqr" 127.0.0.4 >"$BELMEVEL_DATA/bankqr.log" 2>&1 &
+    STANDIN_PIDS="$STANDIN_PIDS $!"
+    wait_for "$BELMEVEL_DATA/bankqr.log"
+  fi
   wait_for "$BELMEVEL_DATA/sqlserver.log"
 }

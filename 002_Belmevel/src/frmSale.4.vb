@@ -3,7 +3,8 @@ Imports ESPLTextBox
 Partial Public Class frmSale
     Inherits System.Windows.Forms.Form
 
-    Private mMode As Object
+    ' A new bill ("A") until PickBillDetails opens a saved one for change ("M").
+    Private mMode As Object = "A"
 
     ''' <summary>
     ''' Loads one bill by type, date and number into the form. When mInvoked is set it also enters

@@ -141,7 +141,7 @@ Partial Public Class frmSale
         Do While True
             LSaleNo = 0
             gStrSql = "select aVtype,aVdt,aVno,Amt from adjustment where vtype = '" & oldVtype & "' and vdt = '" & oldVdt & "' and vno = " & oldVno
-            Lrd = gClsDA.GetRecords(gStrSql)
+            Lrd = gClsDA.GetRecords(gStrSql, gSqlTransaction)
             Do While Lrd.Read()
                 LSaleType = Lrd("Avtype").ToString
                 LSaleNo = Lrd("Avno")

@@ -1376,6 +1376,7 @@ Partial Class frmSale
         '
         Me.TAG.HeaderText = ""
         Me.TAG.Name = "TAG"
+        Me.TAG.ReadOnly = True
         Me.TAG.Width = 30
         '
         'btnDelete
