@@ -993,6 +993,8 @@ CommandButton1_Click_err:
             SmtpMail.EnableSsl = True
             SmtpMail.Credentials = New System.Net.NetworkCredential("billing@mail.example", "<SMTP_PASSWORD>")
             SmtpMail.Send(MessageMail)
+            ' Closes the attached files, so the report can be exported again under the same name.
+            MessageMail.Attachments.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message.ToString)

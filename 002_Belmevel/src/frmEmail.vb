@@ -393,13 +393,13 @@ Public Class frmEmail
         If LCaption <> "" Then LFileName = "D:\Estemp\Reports\" & LCaption & ".pdf" Else LFileName = "D:\Estemp\Reports\" & lFName & ".pdf"
         ' GenDsn and RemoveDSN bracket the export of gRPT.
         Call GenDsn()
-        ' This path has no drive letter, so it resolves on the current directory's drive.
-        If My.Computer.FileSystem.DirectoryExists("\EsTemp\Reports\") = False Then
-            My.Computer.FileSystem.CreateDirectory("\EsTemp\Reports\")
+        ' The folder of the file to be written (D:\Estemp\Reports), made when missing.
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.GetDirectoryName(LFileName)) = False Then
+            My.Computer.FileSystem.CreateDirectory(IO.Path.GetDirectoryName(LFileName))
         End If
         ' Any earlier export with the same name is removed before writing.
         If FileIO.FileSystem.FileExists(LFileName) Then
-            FileIO.FileSystem.DeleteFile(LFileName)
+            IO.File.Delete(LFileName)
         End If
         gRPT.ExportToDisk(ExportFormatType.PortableDocFormat, LFileName)
 

@@ -152,7 +152,7 @@ Final:
         Grid.Focus()
     End Sub
 
-    Private Sub AllCrtlKeydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub AllCrtlKeydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ESPLTBDesc.KeyDown, chkFixed.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{Tab}")
         End If

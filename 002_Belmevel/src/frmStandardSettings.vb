@@ -160,7 +160,7 @@ Public Class frmStandardSettings
         End If
     End Sub
 
-    Private Sub txtBankBalDys_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtBankBalDys_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHSNCode.KeyPress
         If IsNumeric(e.KeyChar) = True Or e.KeyChar = Chr(Keys.Enter) Or e.KeyChar = Chr(Keys.Back) Then
             e.Handled = False
         Else

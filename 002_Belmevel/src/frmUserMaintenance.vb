@@ -120,7 +120,7 @@ Public Class frmUserMaintenance
 
     End Sub
 
-    Private Sub AllCrtlKeydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub AllCrtlKeydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ESPLTBName.KeyDown, ESPLTBPass.KeyDown, ESPLTBConfirm.KeyDown
         If e.KeyCode = 13 Then
             System.Windows.Forms.SendKeys.Send("{Tab}")
         End If
