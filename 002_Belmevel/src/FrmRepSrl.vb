@@ -14,7 +14,7 @@ Public Class frmRepSrl
         ExecuteBCA("B", gStrSql)
         ' The lock date is matched to the first day of the picked month only, so a pick of 15 Mar
         ' 2024 selects accounts whose srlupto is exactly 2024/03/01.
-        gStrSql = "insert into tempreporttable (sysmark,repmark,strfield1,strfield2,dtfield1,decfield1,decfield2,strfield3,strfield4,strfield5,strfield6,strfield7,intfield1)" _
+        gStrSql = "insert into tempreporttable (sysmark,repmark,strfield1,strfield2,dtfield1,decfield1,strfield3,strfield4,strfield5,strfield6,strfield7,intfield1)" _
                   & " select '" & gMachineName & sysip & "','" & Me.Name & "',acm.name,Area.Name,acm.regdate,acm.closingbal,acm.address,acm.address1,acm.address2,acm.telephone,acm.telephone1,acm.code" _
                   & " from acm left join Area on (Acm.Area=Area.Code)" _
                   & " where acm.srlupto='" & Format(dtp1.Value, "yyyy/MM/01") & "' and acm.status<> '*' and acm.status<>'NULL' and slcd='cl'"

@@ -72,7 +72,7 @@ Public Class frmRepDVat3031
         ChangeFromToDate()
         CmbMonth_Change()
     End Sub
-    Private Sub CmbYear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbYear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbYear.SelectedIndexChanged
         CmbMonth_Change()
     End Sub
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click

@@ -20,7 +20,7 @@ Partial Public Class frmRepMonthlySalesSumm
             ChkListSb.SetItemChecked(1, True)
         End If
     End Sub
-    Private Sub frmRepMonthlySalesSumm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmRepMonthlySalesSumm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Assigning a string to Value relies on the current culture parsing the dd-MMM-yyyy form.
         dtpfrom.Value = "01-Apr-" & FinancialYear(gServerDate)
         setchklb()

@@ -27,7 +27,7 @@ Partial Public Class frmRepMonthlySalesSumm
             lGrid.Columns("Type").Width = 80
             lGrid.Columns("Reg.Date").Width = 90
             lGrid.Columns("Amt.").Width = 80
-            lGrid.Columns("Received").Width = 0
+            lGrid.Columns("Received").Visible = False
             lGrid.Columns("Balance").Width = 80
             lGrid.Columns("SCA").Width = 40
             lGrid.Columns("Bill No.").Width = 90
@@ -50,7 +50,7 @@ Partial Public Class frmRepMonthlySalesSumm
             lGrid.Columns("Party Name").Width = 300
             lGrid.Columns("Mode").Width = 55
             lGrid.Columns("Amt.").Width = 95
-            If lGrid.Name = "GridDetRT" Then lGrid.Columns("code").Width = 0
+            If lGrid.Name = "GridDetRT" Then lGrid.Columns("code").Visible = False
         ElseIf lGrid.Name = "GridGltype" Then
             lGrid.Columns("gltype").Width = 5
             lGrid.Columns("Type").Width = 310

@@ -117,7 +117,9 @@ Partial Public Class frmRepMonthlySalesSumm
 
     Private Sub btnMonthlySumm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonthlySumm.Click
         SetgbMonthlySumm()
-        Dim ds As DataSet = gClsDA.GetRecordsGrid(mstr2)
+        ' mstr2 is the GL type's month-wise query; its values are the type (mstr1) and the mode (mstr).
+        Dim ds As New DataSet
+        Call New SqlClient.SqlDataAdapter(ParamCommand(mstr2, "@GLType", mstr1, "@Status", mstr)).Fill(ds)
         ' This pads the table to twelve rows so the monthly grid always shows one row per month
         ' slot. For example, 3 rows add rows 3 to 11, giving 12. Twelve or more rows are not
         ' padded.

@@ -23,21 +23,24 @@ Partial Public Class frmRepMonthlySalesSumm
         ExecuteBCAWithParams("delete from tempreporttable where SysMark = @SysMark and RepMark = @RepMark", _
                           New SqlParameter("@SysMark", gMachineName & sysip), New SqlParameter("@RepMark", Name))
         ' dtfield1 bill date, decfield1 amount, decfield5 bill amount, decfield6 received, decfield7
-        ' tax; strfield13 Sale or CS (S0), strfield11 the class New, Oth. or AMC, strfield18 the
-        ' module (first narration line); the int/str pairs are type, salesman, dealer, state and city.
+        ' tax; strfield13 Sale or CS (S0), strfield11 the class New (a first or NEW bill), AMC or
+        ' Oth., strfield18 the module (first narration line), strfield15-17 the other narration
+        ' lines, strfield2 the area, strfield14 the SCA mark; the int/str pairs are type, salesman,
+        ' dealer, state and city.
         ExecuteBCAWithParams("insert into tempreporttable(SysMark,RepMark,dtfield1,dtfield2,intfield1,strfield1,strfield3,intfield2," & _
-                          "decfield1,decfield5,decfield6,decfield7,strfield13,strfield11,strfield18," & _
+                          "decfield1,decfield5,decfield6,decfield7,strfield13,strfield11,strfield18,strfield15,strfield16,strfield17,strfield2,strfield14," & _
                           "intfield4,strfield9,intfield5,strfield5,intfield6,strfield6,intfield7,strfield12,intfield10,strfield10) " & _
                           "select @SysMark,@RepMark,s.vdt,a.regdate,s.acno,a.name,s.vtype,s.vno," & _
                           "isnull(s.amt,0),isnull(s.billamt,0),isnull(s.amtrecd,0),isnull(s.taxamt,0)," & _
                           "case when s.vtype = 'S0' then 'CS' else 'Sale' end," & _
-                          "case when s.firsttrn = 1 then 'New' when s.status in ('AMC','NEW') then 'AMC' else 'Oth.' end,isnull(s.narr1,'')," & _
+                          "case when s.firsttrn = 1 or s.status = 'NEW' then 'New' when s.status = 'AMC' then 'AMC' else 'Oth.' end,isnull(s.narr1,'')," & _
+                          "isnull(s.narr2,''),isnull(s.narr3,''),isnull(s.narr4,''),isnull(ar.name,''),isnull(a.sca,'')," & _
                           "isnull(a.package,0),isnull(ty.name,''),isnull(s.sman,0),isnull(sm.name,''),isnull(s.dealer,0),isnull(d.name,'')," & _
                           "isnull(a.state,0),isnull(st.name,''),isnull(a.city,0),isnull(c.name,'') " & _
                           "from sale1 s inner join acm a on a.code = s.acno and a.slcd = s.slcd " & _
                           "left join type ty on ty.code = a.package left join sman sm on sm.code = s.sman " & _
                           "left join dealer d on d.code = s.dealer left join state st on st.code = a.state " & _
-                          "left join city c on c.code = a.city " & _
+                          "left join city c on c.code = a.city left join area ar on ar.code = a.area " & _
                           "where s.vtype in (@SB,@S0) and s.vdt between @From and @To and isnull(s.status,'') <> 'C' " & _
                           "and (@PaymentRecd = 0 or isnull(s.amtrecd,0) <> 0)", _
                           New SqlParameter("@SysMark", gMachineName & sysip), New SqlParameter("@RepMark", Name), _

@@ -91,7 +91,9 @@ Namespace Excel
         End Function
         Public Function Open(Filename As String) As Workbook
             Dim book As New Workbook(App, Filename, LeafName(Filename))
-            If File.Exists(Filename) Then book.Sheets(1).ReadText(Filename)
+            ' Backslashes are separators, as File.Copy and the writes here take them.
+            Dim lPath = Filename.Replace("\"c, Path.DirectorySeparatorChar)
+            If File.Exists(lPath) Then book.Sheets(1).ReadText(lPath)
             Items.Add(book)
             Return book
         End Function

@@ -8,11 +8,12 @@ Namespace Scripting
         Public Function FileExists(FileSpec As String) As Boolean
             Return File.Exists(FileSpec)
         End Function
+        ' A Windows path's backslashes are separators here too, as the File calls already take them.
         Public Function FolderExists(FolderSpec As String) As Boolean
-            Return Directory.Exists(FolderSpec)
+            Return Directory.Exists(FolderSpec.Replace("\"c, IO.Path.DirectorySeparatorChar))
         End Function
         Public Sub CreateFolder(Path As String)
-            Directory.CreateDirectory(Path)
+            Directory.CreateDirectory(Path.Replace("\"c, IO.Path.DirectorySeparatorChar))
         End Sub
         Public Sub CopyFile(Source As String, Destination As String, Optional OverWriteFiles As Boolean = True)
             File.Copy(Source, Destination, OverWriteFiles)

@@ -694,15 +694,40 @@ CREATE TABLE StaffCheckIn (
 )
 GO
 
+-- Customer calls (frmCallReportHistory): CallType 1 online, 2 call back, 3 corporate; CallStatus
+-- '' waiting, 'S' started by StartExec, 'C' closed by ExecName.
 CREATE TABLE CallReport (
     acno            int            NULL,
-    CallDate        datetime       NULL
+    CallDate        datetime       NULL,
+    ComplaintNo     int            NULL DEFAULT 0,
+    CallTime        nvarchar(10)   NULL DEFAULT '',
+    CallType        int            NULL DEFAULT 2,
+    ProblemType     nvarchar(100)  NULL DEFAULT '',
+    CallFor         nvarchar(100)  NULL DEFAULT '',
+    Remark          nvarchar(250)  NULL DEFAULT '',
+    ProjectType     nvarchar(50)   NULL DEFAULT '',
+    Mobile1         nvarchar(50)   NULL DEFAULT '',
+    Mobile2         nvarchar(50)   NULL DEFAULT '',
+    Offline         nvarchar(1)    NULL DEFAULT '',
+    Branch          nvarchar(100)  NULL DEFAULT '',
+    CompName        nvarchar(100)  NULL DEFAULT '',
+    CallStatus      nvarchar(1)    NULL DEFAULT '',
+    StartExec       nvarchar(100)  NULL DEFAULT '',
+    ExecName        nvarchar(100)  NULL DEFAULT '',
+    CloseDate       datetime       NULL,
+    CloseTime       nvarchar(10)   NULL DEFAULT '',
+    ExecRemarks     nvarchar(250)  NULL DEFAULT ''
 )
 GO
 
+-- Calls back to a customer on a complaint that went unattended.
 CREATE TABLE CallBackDt (
     acno            int            NULL,
-    CallDate        datetime       NULL
+    CallDate        datetime       NULL,
+    ComplaintNo     int            NULL DEFAULT 0,
+    CallTime        nvarchar(10)   NULL DEFAULT '',
+    Executive       nvarchar(100)  NULL DEFAULT '',
+    Description     nvarchar(250)  NULL DEFAULT ''
 )
 GO
 
