@@ -159,6 +159,9 @@ ErrHand:
         ' RemoveDSN.
         If gUser = "MASTER" Then
             Dim sw As IO.FileStream
+            ' The Documents folder named by gDSNPath is made when this machine lacks it (the folder
+            ' of the file's full path, as File.Create below resolves it).
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(gDSNPath + "\Dorretra.dsn")))
             ' File.Create makes or empties the file. Its stream is closed before StreamWriter
             ' reopens the same path, which would fail while the first handle was still open.
             sw = IO.File.Create(gDSNPath + "\Dorretra.dsn")

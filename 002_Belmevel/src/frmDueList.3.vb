@@ -306,7 +306,7 @@ AcMas:
     ''' <summary>
     ''' Deletes this form's temp report rows for this machine.
     ''' </summary>
-    Private Sub frmDueList_Disposed(sender As Object, e As EventArgs)
+    Private Sub frmDueList_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         gStrSql = "delete from TempReportTable where SysMark = '" & gMachineName & sysip & "' and RepMark = '" & Me.Name & "'"
         ExecuteBCA("A", gStrSql, 0)
     End Sub
@@ -315,7 +315,7 @@ AcMas:
     ''' Users other than MASTER lose printing, filters and transfers. SUPERVISOR keeps the ledger
     ''' button.
     ''' </summary>
-    Private Sub frmDueList_Load(sender As Object, e As EventArgs)
+    Private Sub frmDueList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If gUser = "MASTER" Then
         Else
             btnPrint.Visible = False

@@ -20,6 +20,7 @@ Partial Public Class frmDueList
         ' kept.
         gRPT.DataDefinition.FormulaFields("Filters").Text = "'" & Mid(Trim(lblFilters.Text), 1, 20) & "'"
         btnPrint.Enabled = True
+        btnMail.Enabled = True
         Grid.Focus()
         With frmViewReport
             .crvView.ReportSource = gRPT
@@ -30,10 +31,10 @@ Partial Public Class frmDueList
     ''' <summary>
     ''' Cancel holds focus while the G value exceeds L; Val reads blank text as 0.
     ''' </summary>
-    Private Sub DaysValidating(ByVal sender As Object, ByVal e As CancelEventArgs)
+    Private Sub DaysValidating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles ESPLTBDaysG.Validating, ESPLTBDaysL.Validating
         e.Cancel = Val(ESPLTBDaysG.Text) > Val(ESPLTBDaysL.Text)
     End Sub
-    Private Sub DebitValidating(ByVal sender As Object, ByVal e As CancelEventArgs)
+    Private Sub DebitValidating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles ESPLTBDebitG.Validating, ESPLTBDebitL.Validating
         e.Cancel = Val(ESPLTBDebitG.Text) > Val(ESPLTBDebitL.Text)
     End Sub
 End Class

@@ -87,10 +87,10 @@ Partial Public Class frmDueList
                 .Item(20, i).Value = lRd("Telephone1").ToString
                 .Item(21, i).Value = IIf(Val(lRd("Mobile").ToString) = 0, "", lRd("Mobile").ToString)
                 .Item(22, i).Value = lRd("ContactName").ToString
-                .Item(23, i).Value = IIf(IsDBNull(lRd("RegDate")), "", Format(lRd("RegDate"), "dd-MMM-yyyy"))
-                .Item(24, i).Value = IIf(IsDBNull(lRd("AMCDate")), "", Format(lRd("AMCDate"), "dd-MMM-yyyy"))
+                .Item(23, i).Value = If(IsDBNull(lRd("RegDate")), "", Format(lRd("RegDate"), "dd-MMM-yyyy"))
+                .Item(24, i).Value = If(IsDBNull(lRd("AMCDate")), "", Format(lRd("AMCDate"), "dd-MMM-yyyy"))
                 .Item(25, i).Value = Trim(lRd("DealerName").ToString & IIf(lRd("SManName").ToString <> "", " / " & lRd("SManName").ToString, ""))
-                .Item("GrSrlUpTo", i).Value = IIf(IsDBNull(lRd("SrlUpto")), "", Format(lRd("SrlUpto"), "dd-MMM-yyyy"))
+                .Item("GrSrlUpTo", i).Value = If(IsDBNull(lRd("SrlUpto")), "", Format(lRd("SrlUpto"), "dd-MMM-yyyy"))
                 .Item("EMailID", i).Value = lRd("Email").ToString
                 .Item("GrCode", i).Value = lRd("Code")
                 .Item("GrRemarks", i).Value = lRd("RemarksMsg").ToString
@@ -146,7 +146,8 @@ Partial Public Class frmDueList
     End Sub
 
     ''' <summary>
-    ''' Fills the detail labels for the customer in the current row's GrCode.
+    ''' Fills the detail labels for the customer in the current row's GrCode, with the count of its
+    ''' call reports.
     ''' </summary>
     Private Sub pickmstdetails()
         Dim lRd As SqlDataReader
@@ -181,6 +182,7 @@ Partial Public Class frmDueList
             lblMailID.Text = lRd("Email").ToString
         End While
         lRd.Close()
+        lblCalls.Text = "Calls : " & ParamCommand("Select count(*) from CallReport where Acno = @Code", "@Code", lCode).ExecuteScalar
     End Sub
 
 End Class

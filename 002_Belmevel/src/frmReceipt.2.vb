@@ -250,7 +250,7 @@ EndInsert:
         End Select
         ' abs() turns a negative year positive and leaves a positive one as it is.
         gStrSql = "update acm set " & lFieldName & "=abs(" & lFieldName & ") where code = " & Code
-        ExecuteBCA("A", gStrSql, 0)
+        ExecuteBCA("", gStrSql, 0)
 
     End Sub
 

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmReceipt
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnBrUpdate_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrUpdate_Click(sender As Object, e As EventArgs) Handles btnBrUpdate.Click
         Dim DrQ As SqlDataReader, Vtype As String = "", StVType As String
         Dim Acno As Long, Rcptamt As Double, Narr1 As String, Narr2 As String, Vno As Long
         Dim Vdt As Date, VVdt As Date, ICICIUPi As Long
@@ -55,7 +55,7 @@ Partial Public Class frmReceipt
         Me.Close() : frmCustomerSearch.PickDetails(False)
     End Sub
 
-    Private Sub GridICICIRecon_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub GridICICIRecon_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GridICICIRecon.CellMouseClick
         If GridICICIRecon.CurrentCell.ColumnIndex = Me.BrTag.Index Then
             If GridICICIRecon.CurrentRow.Cells(Me.BrTag.Index).Value = CheckState.Unchecked Then
                 GridICICIRecon.CurrentRow.Cells(Me.BrTag.Index).Value = CheckState.Checked

@@ -31,8 +31,8 @@ Partial Public Class frmReceipt
 
     ''' <summary>
     ''' Loads one receipt (RT or R0) by type, date and number. When invoked, as from a ledger, the
-    ''' entry is shown read-only, and any part of it not yet adjusted is offered against the party's
-    ''' open bills.
+    ''' entry is shown read-only with Delete, and any part of it not yet adjusted is offered against
+    ''' the party's open bills.
     ''' </summary>
     Public Sub PickBillDetails(ByVal LVtype As String, ByVal LVdt As Date, ByVal LVno As Long)
         Dim lRd As SqlDataReader
@@ -51,6 +51,7 @@ Partial Public Class frmReceipt
             lblPartyName.Text = lRd("PName").ToString
             dtDate.Value = LVdt
             ESPLTBNo.Text = LVno
+            lblDay.Text = WeekdayName(Weekday(LVdt))
             mBillAmt = Val(lRd("BillAmt").ToString)
             ESPLTBAmount.Text = Format(mBillAmt, "#0.00")
             lBalance = mBillAmt - Val(lRd("AmtRecd").ToString)
@@ -92,6 +93,7 @@ Partial Public Class frmReceipt
             gbUF.Enabled = False
             gbEntry.Enabled = False
             gbAdj.Enabled = False
+            btnDelete.Visible = True
             If lBalance > 0 And lStatus <> "C" And lStatus <> "R" Then
                 FillAdj(Code, Slcd, 0, False)
                 gbAdj.Enabled = True
@@ -106,19 +108,28 @@ Partial Public Class frmReceipt
     ''' Settles amt of receipt vtype/vdt/vno against bill avtype/avdt/avno of party slcd/acno, inside
     ''' the caller's transaction: the Adjustment row (status is the receipt type, as the "******"
     ''' cheque writes it), the bill's AmtRecd, and the receipt's ledger rows, the party credited and
-    ''' bankAcno debited. R0 rows are cash rows and carry no debit, as in btnSave.
+    ''' bankAcno debited. R0 rows are cash rows and carry no debit, as in btnSave. The bill takes at
+    ''' most billAmt (what btnSave passes from GridUF: what the bill owes; 0 when not known), as an
+    ''' adjustment entry is kept to the bill's outstanding amount; the rest of the receipt stays open
+    ''' for adjustment.
     ''' </summary>
     Private Sub SaveAdj(ByVal LVtype As String, ByVal LVdt As Date, ByVal LVno As Long, ByVal LAVtype As String, ByVal LAVdt As Date, ByVal LAVno As Long,
                         ByVal LAmt As Double, ByVal LNarr As String, ByVal LBankAcno As Long, ByVal LSlcd As String, ByVal LAcno As Long,
                         ByVal LBillAmt As Double, ByVal LFirstTrn As Integer, ByVal LServiceAmt As Double, ByVal LTDSAmt As Double, ByVal LDelFlag As String,
                         ByVal LNarr2 As String, ByVal LSManCode As Long, ByVal LSManCommPer As Double, ByVal LDealerCode As Long, ByVal LDealerCommPer As Double,
                         ByVal LLSBType As String)
+        Dim LAdjAmt As Double = IIf(LBillAmt > 0 And LAmt > LBillAmt, LBillAmt, LAmt)
+
         gStrSql = "insert into Adjustment(vtype,vno,vdt,avtype,avno,avdt,amt,slcd,acno,status) values(@Vtype,@Vno,@Vdt,@AVtype,@AVno,@AVdt,@Amt,@Slcd,@Acno,@Status)"
         ExecuteBCAWithParams(gStrSql, BCAParam("@Vtype", LVtype), BCAParam("@Vno", LVno), BCAParam("@Vdt", LVdt), BCAParam("@AVtype", LAVtype), BCAParam("@AVno", LAVno), BCAParam("@AVdt", LAVdt),
-                             BCAParam("@Amt", LAmt), BCAParam("@Slcd", LSlcd), BCAParam("@Acno", LAcno), BCAParam("@Status", LLSBType))
+                             BCAParam("@Amt", LAdjAmt), BCAParam("@Slcd", LSlcd), BCAParam("@Acno", LAcno), BCAParam("@Status", LLSBType))
 
         gStrSql = "update Sale1 set AmtRecd = isnull(AmtRecd,0) + @Amt where vtype = @AVtype and vdt = @AVdt and vno = @AVno"
-        ExecuteBCAWithParams(gStrSql, BCAParam("@Amt", LAmt), BCAParam("@AVtype", LAVtype), BCAParam("@AVdt", LAVdt), BCAParam("@AVno", LAVno))
+        ExecuteBCAWithParams(gStrSql, BCAParam("@Amt", LAdjAmt), BCAParam("@AVtype", LAVtype), BCAParam("@AVdt", LAVdt), BCAParam("@AVno", LAVno))
+        If LAdjAmt < LAmt Then
+            gStrSql = "update Sale1 set AmtRecd = isnull(AmtRecd,0) - @Amt where vtype = @Vtype and vdt = @Vdt and vno = @Vno"
+            ExecuteBCAWithParams(gStrSql, BCAParam("@Amt", LAmt - LAdjAmt), BCAParam("@Vtype", LVtype), BCAParam("@Vdt", LVdt), BCAParam("@Vno", LVno))
+        End If
 
         gStrSql = "insert into Trn(vtype,vno,vdt,slcd,acno,amt,dc,narr,status,Crslcd,Cracno,Cash) values(@Vtype,@Vno,@Vdt,@Slcd,@Acno,@Amt,'Cr',@Narr,'S','GL',@BankAcno,@Cash)"
         ExecuteBCAWithParams(gStrSql, BCAParam("@Vtype", LVtype), BCAParam("@Vno", LVno), BCAParam("@Vdt", LVdt), BCAParam("@Slcd", LSlcd), BCAParam("@Acno", LAcno), BCAParam("@Amt", LAmt),
