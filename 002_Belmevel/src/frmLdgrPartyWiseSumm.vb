@@ -7,7 +7,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class frmLdgrPartyWiseSumm
 
-    Private Sub frmLdgrPartyWiseSumm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmLdgrPartyWiseSumm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillGrid()
     End Sub
 

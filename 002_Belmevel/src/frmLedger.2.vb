@@ -14,7 +14,7 @@ Partial Public Class frmLedger
 
 #Region "Button Event"
 
-    Private Sub btnChkreturnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChkreturnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChkreturnsave.Click
         Dim mVno As Integer : Dim mIndx As Integer
         Dim mAmt As Double
         Dim mCash As Double
@@ -125,7 +125,7 @@ Partial Public Class frmLedger
 
 #Region "DateTimePicker Event"
 
-    Private Sub DateTimePicker1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DateTimePicker1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTp1.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 SendKeys.Send("{tab}")
@@ -136,7 +136,7 @@ Partial Public Class frmLedger
 
 #Region "Grid Event"
 
-    Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.DoubleClick
         If Me.Grid.Item(1, Me.Grid.CurrentRow.Index).Value = "" Or gUser <> "MASTER" Then
             Exit Sub
         End If
@@ -144,7 +144,7 @@ Partial Public Class frmLedger
         Call btnEdit_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Grid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         Dim mVtype As String
         Dim mVDate As Date
         Dim mVno As Long
@@ -295,11 +295,11 @@ Partial Public Class frmLedger
 
     End Sub
 
-    Private Sub Grid_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grid.Click
         Call PickGridDetail()
     End Sub
 
-    Private Sub Grid_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Grid_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyUp
         Call PickGridDetail()
     End Sub
 

@@ -61,11 +61,11 @@ Partial Public Class frmLedger
             i = i + 1
         End While
     End Sub
-    Private Sub DTp1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub DTp1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DTp1.Validating
         If DTp1.Value > CDate(Grid(16, Grid.CurrentRow.Index).Value) Then Exit Sub
         DTp1.Focus()
     End Sub
-    Private Sub BtnBankReconSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnBankReconSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBankReconSave.Click
         gStrSql = "update trn set Passdt='" & dtpBankRecon.Value.ToShortDateString & "' where vdt='" & Grid(8, Grid.CurrentRow.Index).Value & "' and vtype='" & Grid(7, Grid.CurrentRow.Index).Value.ToString & "' and vno=" & Val(Grid(9, Grid.CurrentRow.Index).Value) & " and acno=" & Grid(11, Grid.CurrentRow.Index).Value
         ExecuteBCA("B", gStrSql, 0)
         gStrSql = "update trn set Passdt='" & dtpBankRecon.Value.ToShortDateString & "' where vdt='" & Grid(8, Grid.CurrentRow.Index).Value & "' and vtype='" & Grid(7, Grid.CurrentRow.Index).Value.ToString & "' and vno=" & Val(Grid(9, Grid.CurrentRow.Index).Value) & " and acno=" & Grid(14, Grid.CurrentRow.Index).Value
@@ -76,7 +76,7 @@ Partial Public Class frmLedger
         GpbBankRecon.Visible = False
         Grid.Focus() : Call SendKeys.Send("{down}")
     End Sub
-    Private Sub btnBankRecon_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBankRecon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBankRecon.Click
         Grid.Focus()
         If (gUser <> "MASTER" Or Grid(0, Grid.CurrentRow.Index).Value = "") Then Exit Sub
         If Grid(20, Grid.CurrentRow.Index).Value.ToString = "" Then
@@ -92,10 +92,10 @@ Partial Public Class frmLedger
             End If
         End If
     End Sub
-    Private Sub dtpBankRecon_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtpBankRecon_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpBankRecon.KeyDown
         If e.KeyCode = Keys.Enter Then BtnBankReconSave.Focus()
     End Sub
-    Private Sub GpbBankRecon_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GpbBankRecon_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GpbBankRecon.VisibleChanged
         If GpbBankRecon.Visible = True Then
             If BtnBankReconSave.Text = "Pass" Then
                 dtpBankRecon.Visible = True
@@ -106,12 +106,12 @@ Partial Public Class frmLedger
             End If
         End If
     End Sub
-    Private Sub btnExitBankRecon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExitBankRecon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExitBankRecon.Click
         GpbBankRecon.Visible = False : Grid.Focus()
     End Sub
-    Private Sub btnExitBankRecon_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnExitBankRecon_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnExitBankRecon.KeyDown
     End Sub
-    Private Sub cmdSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSummary.Click
         Grid.Focus()
         mBtn = "Summary"
         FillTempTable()
@@ -130,14 +130,14 @@ Partial Public Class frmLedger
         End If
 
     End Sub
-    Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
         If dtpTo.Value < dtpFrom.Value Then
             MsgBox("Please Select a Valid Date !!! ", vbInformation) : dtpTo.Focus()
         Else
             PickDetails() : Grid.Focus()
         End If
     End Sub
-    Private Sub lblSubtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblSubtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblSubtract.Click
         Call AddSubtract(Keys.Subtract)
     End Sub
     Private Sub AddSubtract(ByRef LKey As Keys)
@@ -176,7 +176,7 @@ Partial Public Class frmLedger
         End If
 
     End Sub
-    Private Sub lblAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblAdd.Click
         Call AddSubtract(Keys.Add)
     End Sub
 End Class

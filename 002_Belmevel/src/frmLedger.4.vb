@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmLedger
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdExcel_Click(sender As Object, e As EventArgs)
+    Private Sub cmdExcel_Click(sender As Object, e As EventArgs) Handles cmdExcel.Click
         ' Focus returns to the ledger grid before the export starts.
         Grid.Focus()
         LedgerToExcel()

@@ -7,12 +7,12 @@ Partial Public Class frmLedger
         If Grid.CurrentRow.Cells("GrVouNo").Value = "" Then : Exit Sub : End If
         LdgrToExcelWithItems()
     End Sub
-    Private Sub btnFind_Click(sender As Object, e As EventArgs)
+    Private Sub btnFind_Click(sender As Object, e As EventArgs) Handles btnFind.Click
         gbFind.Visible = True
         txtFind.Focus()
         mFindNext = False
     End Sub
-    Private Sub btnFindNext_Click(sender As Object, e As EventArgs)
+    Private Sub btnFindNext_Click(sender As Object, e As EventArgs) Handles btnFindNext.Click
         mFindNext = True
         SearchGrid()
     End Sub
@@ -59,20 +59,20 @@ Partial Public Class frmLedger
             Grid.Focus()
         End If
     End Sub
-    Private Sub txtFind_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtFind_GotFocus(sender As Object, e As EventArgs) Handles txtFind.GotFocus
         txtFind.SelectAll()
     End Sub
-    Private Sub txtFind_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtFind_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFind.KeyPress
         ' Keys are uppercased because InStr compares case-sensitively by default.
         e.KeyChar = UCase(e.KeyChar)
         If e.KeyChar = Chr(13) Then SearchGrid()
         If e.KeyChar = Chr(27) Then gbFind.Visible = False
     End Sub
-    Private Sub btnCancel_Click(sender As Object, e As EventArgs)
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         gbFind.Visible = False
         Grid.Focus()
     End Sub
-    Private Sub btnOk_Click(sender As Object, e As EventArgs)
+    Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         mFindNext = False
         SearchGrid()
     End Sub
@@ -93,7 +93,7 @@ Partial Public Class frmLedger
         End If
     End Sub
 
-    Private Sub btnTdsSumm_Click(sender As Object, e As EventArgs)
+    Private Sub btnTdsSumm_Click(sender As Object, e As EventArgs) Handles btnTdsSumm.Click
         Grid.Focus()
         btnTdsSumm.Cursor = Cursors.AppStarting
         TDSExcel()

@@ -4,7 +4,17 @@ Partial Public Class frmLedger
 
     Private n As String
 
+    ''' <summary>
+    ''' The account the callers open; it is the same store as mCode, which the ledger reads.
+    ''' </summary>
     Public Property Code As Long
+        Get
+            Code = mCode
+        End Get
+        Set(ByVal value As Long)
+            mCode = value
+        End Set
+    End Property
     Public Property Type As String
 
     Private Sub DtDate_KeyDown(sender As Object, e As KeyEventArgs)
@@ -12,7 +22,7 @@ Partial Public Class frmLedger
         ' field to return to.
         If e.KeyCode = Keys.Enter Then SendKeys.Send("{tab}") Else If e.KeyCode = Keys.Up And sender.name <> "DtDate" Then SendKeys.Send("+{tab}")
     End Sub
-    Private Sub btnExit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExit1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit1.Click
         If Gpb1.Visible = True Then
             Gpb1.Visible = False
             Grid.Focus()

@@ -19,6 +19,84 @@ Partial Public Class frmLedger
     End Property
 
     ''' <summary>
+    ''' The callers set Code, mSlcd, Caption and Type (and the period with pWithValues) before
+    ''' showing the ledger; without a period it opens on the financial year.
+    ''' </summary>
+    Private Sub frmLedger_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Not pWithValues Then
+            dtpFrom.Value = gFyearFrom
+            dtpTo.Value = gFyearTo
+        End If
+        PickDetails()
+    End Sub
+
+    ''' <summary>
+    ''' A voucher, bill or receipt saved or deleted from this ledger sets gLedgerRefresh; the ledger
+    ''' reloads once on return and keeps the cursor on its row.
+    ''' </summary>
+    Private Sub frmLedger_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        Dim lRow As Integer
+        If gLedgerRefresh And Grid.CurrentRow IsNot Nothing Then
+            lRow = Grid.CurrentRow.Index
+            gLedgerRefresh = False
+            PickDetails()
+            If lRow < Grid.RowCount Then Grid.CurrentCell = Grid(0, lRow)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Exit (and Escape, the form's CancelButton) first closes an open panel, then the ledger.
+    ''' </summary>
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+        If Gpb1.Visible Or GrpCopyVoucher.Visible Or GrpSaleReturn.Visible Or gbTR.Visible Or gbRTDateChange.Visible Then
+            btnExit1_Click(Nothing, Nothing)
+            btnCopyVouCancel_Click(Nothing, Nothing)
+            btnSaleRtCancel_Click(Nothing, Nothing)
+            btnCancelTR_Click(Nothing, Nothing)
+            btnRTDCCancel_Click(Nothing, Nothing)
+        Else
+            Me.Close()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the cheque return panel for the receipt under the cursor; btnChkreturnsave posts it.
+    ''' </summary>
+    Private Sub btnChkReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChkReturn.Click
+        lblChqNo.Text = "Cheque No. " & Mid(lblNarration.Text, 6, 6)
+        lblChqAmount.Text = "Cheque Amount " & Grid(19, Grid.CurrentRow.Index).Value
+        DTp1.Value = gServerDate
+        Gpb1.Visible = True
+        DTp1.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The dealer of the bill under the cursor, shown in the dealer search.
+    ''' </summary>
+    Private Sub lblDealer_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDealer.DoubleClick
+        If lblDealer.Text = "" Or lblDealer.Text = "-" Then Exit Sub
+        frmDealerSearch.txtSearch.Text = lblDealer.Text
+        ShowForm(frmDealerSearch, MainScreen)
+    End Sub
+
+    ''' <summary>
+    ''' Changes the salesman's or the dealer's commission percentage on the bill under the cursor.
+    ''' </summary>
+    Private Sub lblSManCommPer_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSManCommPer.DoubleClick, lblDealerCommPer.DoubleClick
+        Dim lCol As String = IIf(sender Is lblSManCommPer, "SManCommPer", "DealerCommPer")
+        Dim lPer As String
+        If gUser <> "MASTER" Or sender.Text = "" Or sender.Text = "-" Then Exit Sub
+        lPer = InputBox("Commission %", lblAcName.Text, Val(sender.Text))
+        If Trim(lPer) = "" Then Exit Sub
+        ExecuteBCA("B", "", 0)
+        ExecuteBCAWithParams("update Sale1 set " & lCol & " = @Per where Vtype = @Vtype and Vdt = @Vdt and Vno = @Vno", BCAParam("@Per", Val(lPer)), BCAParam("@Vtype", Grid(7, Grid.CurrentRow.Index).Value),
+                             BCAParam("@Vdt", CDate(Grid(8, Grid.CurrentRow.Index).Value)), BCAParam("@Vno", Grid(9, Grid.CurrentRow.Index).Value))
+        ExecuteBCA("C", "", 0)
+        Grid(lCol, Grid.CurrentRow.Index).Value = Val(lPer)
+        PickGridDetail()
+    End Sub
+
+    ''' <summary>
     ''' Reloads the grid for Code and mSlcd over dtpFrom to dtpTo: the opening balance goes to the Op.
     ''' labels, one row per trn line with its running balance, and the closing balance to the Cl.
     ''' labels. Codes -1 and -2 show the whole customer or supplier ledger, as GetOpBal reads them.
@@ -30,7 +108,6 @@ Partial Public Class frmLedger
         Dim lOpBal, lBal, lAmt As Double
         Dim i As Integer
 
-        mCode = Code
         If mCode = -1 Then lSlcd = "CL"
         If mCode = -2 Then lSlcd = "SL"
         lWhole = (mCode = -1 Or mCode = -2)
@@ -85,7 +162,7 @@ Partial Public Class frmLedger
                 .Item(5, i).Value = Format(Math.Abs(lBal), "#0.00") & IIf(lBal >= 0, " Dr", " Cr")
                 .Item(6, i).Value = lRd("Narr").ToString
                 .Item(7, i).Value = lRd("Vtype").ToString
-                .Item(8, i).Value = Format(lRd("Vdt"), "dd-MMM-yyyy")
+                .Item(8, i).Value = lRd("Vdt")
                 .Item(9, i).Value = lRd("Vno")
                 .Item(10, i).Value = lRd("Slcd").ToString
                 .Item(11, i).Value = lRd("Acno")
@@ -109,7 +186,7 @@ Partial Public Class frmLedger
                 .Item(29, i).Value = lRd("DealerName").ToString
                 .Item(30, i).Value = lRd("PTVtype").ToString
                 .Item(31, i).Value = lRd("PTVno")
-                .Item(32, i).Value = IIf(IsDBNull(lRd("PTVdt")), "", Format(lRd("PTVdt"), "dd-MMM-yyyy"))
+                .Item(32, i).Value = If(IsDBNull(lRd("PTVdt")), "", Format(lRd("PTVdt"), "dd-MMM-yyyy"))
                 .Item(33, i).Value = lRd("RefVno")
                 .Item(34, i).Value = lRd("NoOfUser").ToString
                 .Item(35, i).Value = lRd("S1Mode").ToString

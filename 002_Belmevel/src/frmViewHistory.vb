@@ -35,7 +35,7 @@ Public Class frmViewHistory
                                  IIf(lRd("Dc").ToString = "Dr", Format(lRd("Amt"), "#0.00"), ""),
                                  IIf(lRd("Dc").ToString = "Dr", "", Format(lRd("Amt"), "#0.00")),
                                  lRd("Narr").ToString,
-                                 IIf(IsDBNull(lRd("Passdt")), "", Format(lRd("Passdt"), "dd-MMM-yyyy")))
+                                 If(IsDBNull(lRd("Passdt")), "", Format(lRd("Passdt"), "dd-MMM-yyyy")))
         End While
         lRd.Close()
 

@@ -232,6 +232,7 @@ Public Class frmVoucherEntry
         Dim lVno As Long
         Dim i, j, lContra As Integer
         Dim lMax As Double
+        Dim lSql As String
 
         If Grid.RowCount < 2 Then
             MsgBox("Enter at least one debit and one credit line", MsgBoxStyle.Information)
@@ -268,7 +269,8 @@ Public Class frmVoucherEntry
 
         ' Each row names in Crslcd/Cracno the largest line on the other side, so a two-line
         ' voucher pairs its rows as the contra entry does.
-        gStrSql = "insert into Trn(Vtype,Vno,Vdt,Slcd,Acno,Amt,Dc,Narr,Status,Crslcd,Cracno,Cash,Srlno) values(@Vtype,@Vno,@Vdt,@Slcd,@Acno,@Amt,@Dc,@Narr,'',@Crslcd,@Cracno,@Cash,@Srlno)"
+        ' Kept apart from gStrSql, which ExecuteBCAWithParams clears after each row.
+        lSql = "insert into Trn(Vtype,Vno,Vdt,Slcd,Acno,Amt,Dc,Narr,Status,Crslcd,Cracno,Cash,Srlno) values(@Vtype,@Vno,@Vdt,@Slcd,@Acno,@Amt,@Dc,@Narr,'',@Crslcd,@Cracno,@Cash,@Srlno)"
         For i = 0 To Grid.RowCount - 1
             lContra = i : lMax = 0
             For j = 0 To Grid.RowCount - 1
@@ -277,7 +279,7 @@ Public Class frmVoucherEntry
                     lContra = j
                 End If
             Next
-            ExecuteBCAWithParams(gStrSql, BCAParam("@Vtype", lVtype), BCAParam("@Vno", lVno), BCAParam("@Vdt", dtDate.Value.Date), BCAParam("@Slcd", Grid.Item(5, i).Value),
+            ExecuteBCAWithParams(lSql, BCAParam("@Vtype", lVtype), BCAParam("@Vno", lVno), BCAParam("@Vdt", dtDate.Value.Date), BCAParam("@Slcd", Grid.Item(5, i).Value),
                                  BCAParam("@Acno", CLng(Grid.Item(6, i).Value)), BCAParam("@Amt", LineAmt(i)), BCAParam("@Dc", Grid.Item(0, i).Value), BCAParam("@Narr", Trim(ESPLTBNarration.Text)),
                                  BCAParam("@Crslcd", Grid.Item(5, lContra).Value), BCAParam("@Cracno", CLng(Grid.Item(6, lContra).Value)), BCAParam("@Cash", IIf(chkPA.Checked, "Y", "N")),
                                  BCAParam("@Srlno", i + 1))
