@@ -277,9 +277,9 @@ Step_2:
         Dim eDI As Short 'Encryption/Decryption indicator
 
         Ed_Str_ = ""
-        If Len(LMask) < Len(LText) Then
+        Do While Len(LMask) < Len(LText)
             LMask = LMask & "QAZEDCTGBUJMILP" ' Update Password to avoid loop and compare shorter length string to longer length string, which was causing - Err.Description = "Data is Null. This method or property is not available."
-        End If
+        Loop
         eDI = IIf(ED = True, 1, -1)
 
         For iStr1 = 1 To Len(LText)
@@ -622,7 +622,7 @@ Step_2:
 
             End If
             LParty = Replace(LParty, "/", "")
-            LPdfPath = "D:\EsTemp\InvoicePDF\" & LParty & "_" & LVno & ".pdf"
+            LPdfPath = "\EsTemp\InvoicePDF\" & LParty & "_" & LVno & ".pdf"
 
             If Not My.Computer.FileSystem.DirectoryExists("\EsTemp") Then
                 My.Computer.FileSystem.CreateDirectory("\EsTemp")

@@ -139,7 +139,7 @@ SkipMacidCheck:
             If mReader.Item("maxuser").ToString <> "" Then gStaffName = gStaffName & " (" & mReader.Item("maxuser").ToString & ")"
         End While
         mReader.Close()
-        If gUser = "SUPERVISOR" And tType <> "S" Then gUser = "USER"
+        If gStaffName <> "" And gUser = "SUPERVISOR" And tType <> "S" Then gUser = "USER"
 
 
     End Sub

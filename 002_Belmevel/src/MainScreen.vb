@@ -499,11 +499,15 @@ PROC_ERR:
     Private Sub ToolStripButtonTP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonTP.Click
         frmPassword.mPswd = "TP"
         frmPassword.ShowDialog()
+        ' frmPassword disposes itself while closing, and Mono then leaves this window disabled.
+        Me.Enabled = True
     End Sub
 
     Private Sub ToolStripButtonSP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonSP.Click
         frmPassword.mPswd = "SP"
         frmPassword.ShowDialog()
+        ' frmPassword disposes itself while closing, and Mono then leaves this window disabled.
+        Me.Enabled = True
     End Sub
 
     Private Sub SundryDebtorsMenu_Click(sender As Object, e As EventArgs) Handles SundryDebtorsMenu.Click
@@ -518,6 +522,289 @@ PROC_ERR:
 
         frmTrialBalance.RepType = "SL"
         ShowForm(frmTrialBalance, Me)
+    End Sub
+
+    Private Sub AMCBillGenarationMenu_Click(sender As Object, e As EventArgs) Handles AMCBillGenarationMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' A challan (GenerateChallan) for the AMC amount of every customer whose AMC falls in this
+        ' month and whom frmSale marked to be billed for AMC in future (SCA 'A'); a half-yearly AMC
+        ' (GLType 'Y', running from April) is billed half in April and half in October. A customer
+        ' who already has an AMC challan this month gets none.
+        Dim lRd As SqlClient.SqlDataReader
+        Dim lFrom As Date = New Date(gServerDate.Year, gServerDate.Month, 1)
+        Dim lAcno As New List(Of Long), lRate As New List(Of Double)
+        If MsgBox("Want to Generate AMC Bills for " & Format(gServerDate, "MMM-yyyy"), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        lRd = ParamCommand("Select code,case when gltype = 'Y' then amcamount / 2 else amcamount end as rate from acm" &
+                           " where slcd = 'CL' and sca = 'A' and isnull(status,'') <> '*' and amcamount > 0" &
+                           " and (month(amcdate) = @Month or (gltype = 'Y' and month(amcdate) + 6 = @Month))" &
+                           " and not exists (select * from sale1 s where s.vtype = 'S0' and s.slcd = 'CL' and s.acno = acm.code and s.status = 'AMC' and s.vdt between @From and @To)",
+                           "@Month", gServerDate.Month, "@From", lFrom, "@To", lFrom.AddMonths(1).AddDays(-1)).ExecuteReader
+        While lRd.Read
+            lAcno.Add(lRd("code"))
+            lRate.Add(lRd("rate"))
+        End While
+        lRd.Close()
+
+        ExecuteBCA("B", "", 0)
+        For i As Integer = 0 To lAcno.Count - 1
+            GenerateChallan(lAcno(i), lRate(i), "AMC", "AMC")
+        Next
+        ExecuteBCA("C", "", 0)
+        MsgBox(lAcno.Count & " AMC Bills Generated .....")
+    End Sub
+
+    Private Sub BankReconciliationMenu_Click(sender As Object, e As EventArgs) Handles BankReconciliationMenu.Click, ToolStripButtonBR.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' The default bank's book, where Pass / UnPass reconciles each entry.
+        frmLedger.Code = gDefBank
+        frmLedger.mSlcd = "GL"
+        frmLedger.Caption = ""
+        frmLedger.Type = "T"
+        ShowForm(frmLedger, Me)
+    End Sub
+
+    Private Sub MonthlyLedgerReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonthlyLedgerReportToolStripMenuItem.Click, ToolStripButtonML.Click, YearlyLdgrSummToolStrip.Click, ToolStripButtonYL.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Month by month over the financial year, the whole customer ledger, as the balance sheet
+        ' opens it for Sundry Debtors.
+        With frmMonthyLedger
+            .lblLedger.Text = "SUNDRY DEBTORS"
+            .lblUnder.Text = ""
+            .lblTillDate.Text = Format(gServerDate, "dd-MMM-yyyy")
+            .Code = -1
+            .Slcd = "GL"
+            .DtFrom = gFinYearStartDt
+            .DtTo = gServerDate
+            .Assets = True
+            .PickDetails()
+            .MdiParent = Me
+            .Show()
+        End With
+    End Sub
+
+    Private Sub SaleBookMenu_Click(sender As Object, e As EventArgs) Handles SaleBookMenu.Click, ToolStripButtonSB.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        frmLedger.Code = -20
+        frmLedger.mSlcd = "SA"
+        frmLedger.Caption = ""
+        frmLedger.Type = ""
+        ShowForm(frmLedger, Me)
+    End Sub
+
+    Private Sub SaleBillPrintingMenu_Click(sender As Object, e As EventArgs) Handles SaleBillPrintingMenu.Click, ToolStripButtonBP.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Every customer's bills; a bill opens in frmSale (OpenTransaction), which prints it.
+        frmLedger.Code = -1
+        frmLedger.mSlcd = "GL"
+        frmLedger.Caption = ""
+        frmLedger.Type = ""
+        ShowForm(frmLedger, Me)
+    End Sub
+
+    Private Sub PerformaInvoiceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PerformaInvoiceToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' A proforma invoice is made in frmSale, opened for the customer picked here.
+        ShowForm(frmCustomerSearch, Me)
+    End Sub
+
+    Private Sub yearlySaleSummToolStrip_Click(sender As Object, e As EventArgs) Handles yearlySaleSummToolStrip.Click, ToolStripButtonYS.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' The twelve months from the From date chosen there.
+        ShowForm(frmRepMonthlySalesSumm, Me)
+    End Sub
+
+    Private Sub MonthlyAmcReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonthlyAmcReportToolStripMenuItem.Click, ToolStripButtonAM.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' The monthly sale summary of the AMC bills alone.
+        ShowForm(frmRepMonthlySalesSumm, Me)
+        For i As Integer = 0 To frmRepMonthlySalesSumm.ChklistNew.Items.Count - 1
+            frmRepMonthlySalesSumm.ChklistNew.SetItemChecked(i, frmRepMonthlySalesSumm.ChklistNew.Items(i).ToString = "AMC")
+        Next
+    End Sub
+
+    Private Sub SalesPerformanceToolStripButton_Click(sender As Object, e As EventArgs) Handles SalesPerformanceToolStripButton.Click
+        ' Sales by month, salesman and dealer.
+        ShowForm(frmRepMonthlySalesSumm, Me)
+    End Sub
+
+    Private Sub CustomerSummaryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CustomerSummaryToolStripMenuItem.Click, ToolStripButtonCS.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmCustomerSearch, Me)
+    End Sub
+
+    Private Sub ToolStripButtonGS_Click(sender As Object, e As EventArgs) Handles ToolStripButtonGS.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' The year's balances group by group.
+        ShowForm(frmTrialGroupwise, Me)
+    End Sub
+
+    Private Sub SalarySummaryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalarySummaryToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' The salary ledger, whose Summary shows each staff month by month.
+        frmLedger.Code = -63
+        frmLedger.mSlcd = "GL"
+        frmLedger.Caption = ""
+        frmLedger.Type = ""
+        ShowForm(frmLedger, Me)
+    End Sub
+
+    Private Sub LeaveEncashmentToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LeaveEncashmentToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' The salary sheet, which carries each staff's leaves accrued, availed and without pay.
+        ShowForm(frmSalary, Me)
+    End Sub
+
+    Private Sub MultiVoucherEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MultiVoucherEntryToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Voucher entry stays open for the next voucher after each save.
+        frmVoucherEntry.Mode = "A"
+        ShowForm(frmVoucherEntry, Me)
+    End Sub
+
+    Private Sub CommisionDueListToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CommisionDueListToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ShowForm(frmrepCommPaymentDetail, Me)
+    End Sub
+
+    Private Sub PersonalDirectoryMenu_Click(sender As Object, e As EventArgs) Handles PersonalDirectoryMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' One list form serves both directories, and pSlcd is read when it loads.
+        If frmPdirSearch.pSlcd <> "PD" Then frmPdirSearch.Dispose()
+        frmPdirSearch.pSlcd = "PD"
+        ShowForm(frmPdirSearch, Me)
+    End Sub
+
+    Private Sub ToolStripButtonDirectory_Click(sender As Object, e As EventArgs) Handles ToolStripButtonDirectory.Click
+        If frmPdirSearch.pSlcd <> "GD" Then frmPdirSearch.Dispose()
+        frmPdirSearch.pSlcd = "GD"
+        ShowForm(frmPdirSearch, Me)
+    End Sub
+
+    Private Sub ExecutiveSummaryToolStripButton1_Click(sender As Object, e As EventArgs) Handles ExecutiveSummaryToolStripButton1.Click
+        ' The calls by category and region, with each call's executive.
+        ShowForm(frmCallReportHistory, Me)
+    End Sub
+
+    Private Sub PendingReportToolStripButton_Click(sender As Object, e As EventArgs) Handles PendingReportToolStripButton.Click
+        frmCallReportHistory.mPending = True
+        ShowForm(frmCallReportHistory, Me)
+    End Sub
+
+    Private Sub StaffToolStripButton8_Click(sender As Object, e As EventArgs) Handles StaffToolStripButton8.Click
+        ' The staff member signed in with his staff password (found as LoginForm.CheckStaffPwd
+        ' finds him) marks his attendance for today.
+        Dim lAcno As Long
+        If gStaffPWD <> "" Then lAcno = Val(ParamCommand("Select code from acm where slcd = 'GL' and gltype = 'S' and status <> '*' and GSTNo = @Pwd", "@Pwd", gStaffPWD).ExecuteScalar & "")
+        If lAcno = 0 Then
+            MsgBox("No Staff Signed in", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If Val(ParamCommand("Select count(*) from StaffAttendence where acno = @Acno and vdt = @Vdt", "@Acno", lAcno, "@Vdt", gServerDate).ExecuteScalar & "") = 0 Then
+            ExecuteBCAWithParams("insert into StaffAttendence(acno,vdt) values(@Acno,@Vdt)", BCAParam("@Acno", lAcno), BCAParam("@Vdt", gServerDate))
+        End If
+        MsgBox("Attendence of " & gStaffName & " marked for " & Format(gServerDate, "dd-MMM-yyyy"), MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub StaffAttendenceToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles StaffAttendenceToolStripMenuItem7.Click, ToolStripButtonSA.Click, AttendanceToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Today's attendance of the staff in service, as StaffToolStripButton8 marks it.
+        Dim lRd As SqlClient.SqlDataReader
+        Dim lPresent As String = "", lNotMarked As String = ""
+        lRd = ParamCommand("Select a.name,(select count(*) from StaffAttendence s where s.acno = a.code and s.vdt = @Vdt) as present from acm a" &
+                           " where a.slcd = 'GL' and a.gltype = 'S' and isnull(a.status,'') <> '*' order by a.name", "@Vdt", gServerDate).ExecuteReader
+        While lRd.Read
+            If lRd("present") > 0 Then lPresent = lPresent & vbCrLf & lRd("name").ToString Else lNotMarked = lNotMarked & vbCrLf & lRd("name").ToString
+        End While
+        lRd.Close()
+        MsgBox("Staff Attendence " & Format(gServerDate, "dd-MMM-yyyy") & vbCrLf & vbCrLf & "Present :" & lPresent & vbCrLf & vbCrLf & "Not Marked :" & lNotMarked, MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub InvalidGSTINMenu_Click(sender As Object, e As EventArgs) Handles InvalidGSTINMenu.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Customers whose GSTIN CheckValidGSTIN refuses.
+        Dim lRd As SqlClient.SqlDataReader
+        Dim lList As String = ""
+        lRd = gClsDA.GetRecords("Select name,GSTNo from acm where slcd = 'CL' and isnull(GSTNo,'') <> '' order by name")
+        While lRd.Read
+            If Not CheckValidGSTIN(lRd("GSTNo").ToString) Then lList = lList & vbCrLf & lRd("name").ToString & " - " & lRd("GSTNo").ToString
+        End While
+        lRd.Close()
+        MsgBox(IIf(lList = "", "No Invalid GSTIN", "Invalid GSTIN :" & vbCrLf & lList), MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub GeneralLedgerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GeneralLedgerToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' Moves every posting and the opening balance of one general ledger into another and marks
+        ' the first one "*".
+        Dim lSource, lDest As Long
+        Dim lSourceName, lDestName As String
+        Dim lBal As Double
+        lSource = Val(InputBox("General Ledger Code to Merge", "Merge Account Ledger"))
+        If lSource = 0 Then Exit Sub
+        lDest = Val(InputBox("Merge into General Ledger Code", "Merge Account Ledger"))
+        If lDest = 0 Or lDest = lSource Then Exit Sub
+        lSourceName = ParamCommand("Select name from acm where slcd = 'GL' and code = @Code", "@Code", lSource).ExecuteScalar & ""
+        lDestName = ParamCommand("Select name from acm where slcd = 'GL' and code = @Code", "@Code", lDest).ExecuteScalar & ""
+        If lSourceName = "" Or lDestName = "" Then
+            MsgBox("Invalid Code", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        If MsgBox("Want to Merge " & lSourceName & " into " & lDestName, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
+        lBal = Val(ParamCommand("Select sum(case when dc = 'C' then -abop else abop end) from acm where slcd = 'GL' and code in (@Source,@Dest)", "@Source", lSource, "@Dest", lDest).ExecuteScalar & "")
+
+        ExecuteBCA("B", "", 0)
+        ExecuteBCAWithParams("update trn set acno = @Dest where slcd = 'GL' and acno = @Source", BCAParam("@Dest", lDest), BCAParam("@Source", lSource))
+        ExecuteBCAWithParams("update trn set cracno = @Dest where crslcd = 'GL' and cracno = @Source", BCAParam("@Dest", lDest), BCAParam("@Source", lSource))
+        ExecuteBCAWithParams("update acm set abop = @Abop, dc = @Dc where slcd = 'GL' and code = @Dest", BCAParam("@Abop", Math.Abs(lBal)), BCAParam("@Dc", IIf(lBal < 0, "C", "D")), BCAParam("@Dest", lDest))
+        ExecuteBCAWithParams("update acm set abop = 0, status = '*' where slcd = 'GL' and code = @Source", BCAParam("@Source", lSource))
+        ExecuteBCA("C", "", 0)
+        MsgBox("Merged .....")
+    End Sub
+
+    Private Sub RunSqlStatementToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RunSqlStatementToolStripMenuItem.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        Dim lSql As String = Trim(InputBox("Sql Statement", "Run Sql Statement"))
+        Dim lRows As Long
+        If lSql = "" Then Exit Sub
+        If MsgBox("Want to Run" & vbCrLf & lSql, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
+        ExecuteBCA("A", lSql, lRows)
+        MsgBox(lRows & " Row(s) Affected")
+    End Sub
+
+    Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
+        If gUser <> "MASTER" Then Exit Sub
+
+        ' A full backup of the company database on the backup drive of Control, one file a day.
+        Dim lFile As String = gBackupDrive & ":\" & gDBaseName & "_" & Format(gServerDate, "dd-MMM-yyyy") & ".bak"
+        If MsgBox("Want to Backup Database to " & lFile, MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Me.Cursor = Cursors.WaitCursor
+        ParamCommand("backup database [" & gDBaseName & "] to disk = @File with init", "@File", lFile).ExecuteNonQuery()
+        Me.Cursor = Cursors.Default
+        MsgBox("Backup Completed ..... " & lFile)
+    End Sub
+
+    Private Sub WindowsMenu_Click(sender As Object, e As EventArgs) Handles WindowsMenu.Click
+        ' Brings every open window into view.
+        Me.LayoutMdi(MdiLayout.Cascade)
     End Sub
 
 End Class

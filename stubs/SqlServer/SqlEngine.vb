@@ -38,6 +38,12 @@ Public Class SqlEngine
         Return Path.Combine(Folder, db.ToLowerInvariant() & ".sqlite")
     End Function
 
+    ''' <summary>The file a client's path names on this machine: a Windows path ("C:\dir\x.bak") lies under the data
+    ''' folder (C/dir/x.bak), any other path is taken as it is.</summary>
+    Friend Function DiskPath(p As String) As String
+        Return Path.Combine(Folder, Regex.Replace(p, "^([A-Za-z]):", "$1").Replace("\", "/"))
+    End Function
+
     Friend Function LogPath(db As String) As String
         Return Path.Combine(Folder, db.ToLowerInvariant() & "_log.ldf")
     End Function

@@ -168,6 +168,7 @@ Friend Class SqlSession
                 Return
             End If
             If TypeOf st Is ExecuteStatement Then Exec(st, results) : Return
+            If TypeOf st Is BackupDatabaseStatement Then Backup(st) : results.Add(New StatementResult) : Return
             If TypeOf st Is DeclareVariableStatement Then
                 For Each d In CType(st, DeclareVariableStatement).Declarations
                     Dim t = SqlTranslator.TypeName(d.DataType, 1)
@@ -578,6 +579,23 @@ Friend Class SqlSession
         Finally
             Vars = saved
         End Try
+    End Sub
+
+    ''' <summary>BACKUP DATABASE name TO DISK = file: a copy of the database (VACUUM INTO, which runs outside a
+    ''' transaction) in the file the client names, replacing it.</summary>
+    Private Sub Backup(b As BackupDatabaseStatement)
+        If TranLevel > 0 Then Throw New SqlError(3021, "Cannot perform a backup or restore operation within a transaction.")
+        Dim db = b.DatabaseName.Value
+        If Not Engine.Exists(db) Then Throw New SqlError(911, "Database '" & db & "' does not exist. Make sure that the name is entered correctly.")
+        Dim f = Engine.DiskPath(CStr(Eval(b.Devices(0).PhysicalDevice, Nothing)))
+        Directory.CreateDirectory(Path.GetDirectoryName(f))
+        File.Delete(f)
+        Using c = Engine.Connect(db), cmd = c.CreateCommand()
+            SqlFunctions.Register(c, Me)
+            cmd.CommandText = "VACUUM INTO $f"
+            cmd.Parameters.AddWithValue("$f", f)
+            cmd.ExecuteNonQuery()
+        End Using
     End Sub
 
     ''' <summary>The value of an expression without FROM, as type t.</summary>
