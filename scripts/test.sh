@@ -14,11 +14,12 @@ cp -n "$(ls -d ~/.nuget/packages/xunit.runner.console/*/tools/net48 | sort -V | 
 sed -i "1s/.*/127.0.0.1,$SQL_PORT\r/" "$bin/ServerName.txt"
 mkdir -p "$bin/RandomValue"; cp -n "$(out Belmevel net48 002_Belmevel/src)/RandomValue/RandomNum.exe" "$bin/RandomValue/"
 [ -f "$bin/RandomValue/RandomNum.txt" ] || mono "$bin/RandomValue/RandomNum.exe"
-status=0
-(cd "$bin" && xvfb-run -a mono xunit.console.exe Belmevel.Tests.dll -parallel none -noappdomain -xml "$BELMEVEL_DATA/results.xml" "$@") || status=$?
+# The results file decides: mono has been seen to hang in libgdiplus at exit after the run has finished.
+(cd "$bin" && timeout -k 10 1800 xvfb-run -a mono xunit.console.exe Belmevel.Tests.dll -parallel none -noappdomain -xml "$BELMEVEL_DATA/results.xml" "$@") || true
 python3 - "$BELMEVEL_DATA/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")
-print(f"{a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors'))} failed, {a.get('skipped')} skipped")
+failed = int(a.get('failed')) + int(a.get('errors'))
+print(f"{a.get('passed')} passed, {failed} failed, {a.get('skipped')} skipped")
+sys.exit(1 if failed or int(a.get('passed')) == 0 else 0)
 PY
-exit $status

@@ -8,28 +8,8 @@ Public Class AdminTests
         LoginAsMaster()
     End Sub
 
-    ''' <summary>Raises an event of a control as the user's action does (runs whatever handles it).</summary>
-    Private Shared Sub Fire(ctl As Control, ev As String, e As EventArgs)
-        ctl.GetType().GetMethod("On" & ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {e})
-    End Sub
 
-    ''' <summary>Runs act on the form of type T once it shows (for forms opened with ShowDialog).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(act As Action(Of T))
-        Dim lTimer As New Timer With {.Interval = 100}
-        AddHandler lTimer.Tick, Sub()
-                                    Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                    If f Is Nothing Then Exit Sub
-                                    lTimer.Stop()
-                                    act(f)
-                                End Sub
-        lTimer.Start()
-    End Sub
 
-    Private Shared Sub CloseAll(Of T As Form)()
-        For Each f In Application.OpenForms.OfType(Of T)().ToList()
-            f.Close()
-        Next
-    End Sub
 
     ''' <summary>The first row whose column reads text, or -1.</summary>
     Private Shared Function RowOf(grid As DataGridView, text As String, Optional column As Integer = 0) As Integer

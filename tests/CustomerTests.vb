@@ -8,10 +8,6 @@ Public Class CustomerTests
         LoginAsMaster()
     End Sub
 
-    ''' <summary>Raises an event of a control as the user's action does (runs whatever handles it).</summary>
-    Private Shared Sub Fire(ctl As Control, ev As String, Optional e As EventArgs = Nothing)
-        ctl.GetType().GetMethod("On" & ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {If(e, EventArgs.Empty)})
-    End Sub
 
     Private Shared Sub Enter(ctl As Control)
         Fire(ctl, "KeyDown", New KeyEventArgs(Keys.Enter))

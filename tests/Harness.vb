@@ -77,6 +77,34 @@ Public Module UI
             End If
         Next
     End Sub
+
+    ''' <summary>Raises a control's event as the control itself does (its protected On<Event>).</summary>
+    Public Sub Fire(ctl As Control, ev As String, Optional e As EventArgs = Nothing)
+        ctl.GetType().GetMethod("On" & ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Calls a form's KeyDown handler for ctl with key k (SendKeys does nothing under bare Xvfb).</summary>
+    Public Sub Key(f As Form, handler As String, ctl As Control, k As Keys)
+        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {ctl, New KeyEventArgs(k)})
+    End Sub
+
+    ''' <summary>Runs act on the first visible form of type T once it shows (for forms the program opens modally).</summary>
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+        Dim lTimer As New Timer With {.Interval = 100}
+        AddHandler lTimer.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                    If f Is Nothing Then Exit Sub
+                                    lTimer.Stop()
+                                    act(f)
+                                End Sub
+        lTimer.Start()
+    End Sub
+
+    Public Sub CloseAll(Of T As Form)()
+        For Each f In Application.OpenForms.OfType(Of T)().ToList()
+            f.Close()
+        Next
+    End Sub
 End Module
 
 ''' <summary>Reads the company database behind the program's back, for the tests' checks.</summary>

@@ -8,26 +8,27 @@ Public Class MastersTests
         LoginAsMaster()
     End Sub
 
-    ''' <summary>Raises an event of a control as the user's action does (runs whatever handles it).</summary>
-    Private Shared Sub Fire(ctl As Control, ev As String, e As EventArgs)
-        ctl.GetType().GetMethod("On" & ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {e})
-    End Sub
 
     Private Shared Sub Key(ctl As Control, k As Keys)
         Fire(ctl, "KeyDown", New KeyEventArgs(k))
     End Sub
 
     ''' <summary>Runs act on the form of type T once it shows (for forms opened with ShowDialog).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(act As Action(Of T))
-        Dim lTimer As New Timer With {.Interval = 100}
-        AddHandler lTimer.Tick, Sub()
-                                    Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                    If f Is Nothing Then Exit Sub
-                                    lTimer.Stop()
-                                    act(f)
-                                End Sub
-        lTimer.Start()
+    ' Runs act on form T once open() has shown it modally, then closes it; act's failure comes back here.
+    Private Shared Sub OnDialog(Of T As Form)(open As Action, act As Action(Of T))
+        Dim lError As Exception = Nothing
+        WhenShown(Of T)(Sub(f)
+                            Try
+                                act(f)
+                            Catch ex As Exception
+                                lError = ex
+                            End Try
+                            f.Close()
+                        End Sub)
+        open()
+        If lError IsNot Nothing Then Throw New Exception(lError.ToString(), lError)
     End Sub
+
 
     Private Shared Sub CloseForms()
         Run(Sub()
@@ -322,10 +323,11 @@ Public Class MastersTests
                     d.dtpbday.Value = New Date(1980, Belmevel.gServerDate.Month, Belmevel.gServerDate.Day)
                     d.cmdsave.PerformClick()
                     Assert.Equal(lName, CStr(s.Grid(0, 0).Value))
-                    Forms.MainScreen.ViewRemindersToolStrip.PerformClick()
-                    Dim l = Forms.frmreminderlist.Grid
-                    Dim lRow = l.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value & "").Trim() = lName)
-                    Assert.Equal("Birthday(Self)  # 9845012345  ", CStr(lRow.Cells(2).Value))
+                    OnDialog(Of Belmevel.frmreminderlist)(Sub() Forms.MainScreen.ViewRemindersToolStrip.PerformClick(),
+                        Sub(f)
+                            Dim lRow = f.Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value & "").Trim() = lName)
+                            Assert.Equal("Birthday(Self)  # 9845012345  ", CStr(lRow.Cells(2).Value))
+                        End Sub)
                 End Sub)
             Assert.Equal("PD", TestDb.Scalar("select slcd from pdir where name=@p0", lName))
         Finally
@@ -346,19 +348,20 @@ Public Class MastersTests
                     g.dtp1.Value = lDue.AddHours(10)
                     g.txtinterval.Text = "2"
                     g.cmdsave.PerformClick()
-                    Forms.MainScreen.ViewRemindersToolStrip.PerformClick()
-                    Dim f = Forms.frmreminderlist
-                    Dim lRow = f.Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value & "").Trim() = lName).Index
-                    f.Grid.CurrentCell = f.Grid(1, lRow)
-                    Fire(f.Grid, "CellClick", New DataGridViewCellEventArgs(1, lRow))
-                    f.btnExtend.PerformClick()
-                    Assert.Equal(lDue.AddMonths(2), f.DtpEditDate.Value.Date)
-                    f.chkRemove.Checked = True
-                    f.btnOk.PerformClick()
-                    Assert.Equal("Can't delete reminder with extension", LastMessage())
-                    f.chkRemove.Checked = False
-                    Answer(DialogResult.Yes)
-                    f.btnOk.PerformClick()
+                    OnDialog(Of Belmevel.frmreminderlist)(Sub() Forms.MainScreen.ViewRemindersToolStrip.PerformClick(),
+                        Sub(f)
+                            Dim lRow = f.Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value & "").Trim() = lName).Index
+                            f.Grid.CurrentCell = f.Grid(1, lRow)
+                            Fire(f.Grid, "CellClick", New DataGridViewCellEventArgs(1, lRow))
+                            f.btnExtend.PerformClick()
+                            Assert.Equal(lDue.AddMonths(2), f.DtpEditDate.Value.Date)
+                            f.chkRemove.Checked = True
+                            f.btnOk.PerformClick()
+                            Assert.Equal("Can't delete reminder with extension", LastMessage())
+                            f.chkRemove.Checked = False
+                            Answer(DialogResult.Yes)
+                            f.btnOk.PerformClick()
+                        End Sub)
                 End Sub)
             Assert.Equal(lDue.AddMonths(2), CDate(TestDb.Scalar("select mdate from pdir where slcd='GR' and name=@p0", lName)))
         Finally

@@ -27,10 +27,6 @@ Public Class ReportTests
         Return lVno
     End Function
 
-    ''' <summary>Presses a key in a control: runs the form's KeyDown handler of that control, as the key does.</summary>
-    Private Shared Sub Key(f As Form, handler As String, ctl As Control, k As Keys)
-        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {ctl, New KeyEventArgs(k)})
-    End Sub
 
     ''' <summary>The first row whose column (0 unless told) reads name, leading spaces aside, or -1.</summary>
     Private Shared Function RowOf(grid As DataGridView, name As String, Optional column As Integer = 0) As Integer
@@ -45,11 +41,6 @@ Public Class ReportTests
         Return Forms.frmViewReport.crvView.Controls(0).Text
     End Function
 
-    Private Shared Sub CloseAll(Of T As Form)()
-        For Each f In Application.OpenForms.OfType(Of T)().ToList()
-            f.Close()
-        Next
-    End Sub
 
     ''' <summary>The first row whose column 2 (the code) is code, or -1.</summary>
     Private Shared Function RowOfCode(grid As DataGridView, code As Integer) As Integer

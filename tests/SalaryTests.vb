@@ -19,10 +19,6 @@ Public Class SalaryTests
         Return TestDb.Scalar("select " & column & " from SalaryTrn where acno = @p0 and mMonth = @p1", code, month)
     End Function
 
-    ''' <summary>Presses a key in a control: runs the form's KeyDown handler of that control, as the key does.</summary>
-    Private Shared Sub Key(f As Form, handler As String, ctl As Control, k As Keys)
-        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {ctl, New KeyEventArgs(k)})
-    End Sub
 
     ''' <summary>Salary Generation from the main menu, the month picked and generated (on the UI thread).</summary>
     Private Shared Sub OpenMonth(month As Date)

@@ -18,10 +18,6 @@ Public Class SaleTests
         Forms.frmCustomerSearch.btnSale.PerformClick()
     End Sub
 
-    ''' <summary>Presses a key in a control: runs the form's KeyDown handler of that control, as the key does.</summary>
-    Private Shared Sub Key(f As Form, handler As String, ctl As Control, k As Keys)
-        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {ctl, New KeyEventArgs(k)})
-    End Sub
 
     ''' <summary>Picks the empty challan row (a new bill), Sale, and types the rate (leaving the box).</summary>
     Private Shared Sub EnterSale(f As Belmevel.frmSale, rate As String)

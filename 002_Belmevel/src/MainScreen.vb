@@ -449,7 +449,8 @@ PROC_ERR:
     Private Sub ViewRemindersToolStrip_Click(sender As Object, e As EventArgs) Handles ViewRemindersToolStrip.Click
         If gUser <> "MASTER" Then Exit Sub
 
-        ShowForm(frmreminderlist, Me)
+        ' As MainScreen_Load opens it: the list closes itself in Load when nothing is due.
+        frmreminderlist.ShowDialog()
     End Sub
 
     Private Sub GeneralRemindersMenu_Click(sender As Object, e As EventArgs) Handles GeneralRemindersMenu.Click
