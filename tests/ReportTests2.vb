@@ -2,6 +2,15 @@
 ' payment detail, VAT Annexure 2B, and the call report history; on rows each test writes for itself,
 ' in periods no other test uses (the financial year 2030 and the years after).
 Public Class ReportTests2
+    Implements IDisposable
+
+    ' The tests' sales and vouchers are dated in later years, a period of their own; they go after each
+    ' test so that other tests' new bills and vouchers are not numbered or dated after them.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each lTable In {"sale1", "trn", "adjustment"}
+            TestDb.Execute("delete from " & lTable & " where vdt > @p0", New Date(2027, 3, 31))
+        Next
+    End Sub
 
     ''' <summary>A customer of its own (slcd CL) in state lState (18 Kerala, 10 Delhi), as the customer master writes one.</summary>
     Private Shared Function NewCustomer(name As String, Optional lState As Integer = 18) As Integer
