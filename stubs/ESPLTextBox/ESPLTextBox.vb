@@ -3,10 +3,9 @@
 ' - CheckKey filters the typed characters: the number kinds take digits, one decimal point where
 '   AllowDecimalSeparator is set or the kind is a decimal kind (DecNumber, IsDecimal, Decimal), and
 '   a leading minus only where AllowMinus is set; TelephoneKey takes digits and + - ( ) , / space;
-'   Alphabet(s) take letters and space; Custom takes only the characters of CustomCharacterString;
-'   Date takes digits and puts in the DateSeparator after the day and the month (dd/MM/yyyy).
-'   The designers set DateSeparator on boxes of every kind (names, amounts, e-mail addresses), so
-'   it acts on Date boxes only; Date comes after the kinds the designers use, keeping their values.
+'   Alphabet(s) take letters and space; Custom takes only the characters of CustomCharacterString.
+' - DateSeparator is kept as set: the designers set it on boxes of every kind (names, amounts,
+'   e-mail addresses) and none of them is a date box, so no separator is put in.
 ' - Enter moves to the next control, unless the form's own KeyDown handler marked the key handled
 '   or already moved the focus (many handlers send {Tab} or focus a control themselves).
 ' - AutoSkip moves to the next control once the text reaches MaxLength.
@@ -43,7 +42,6 @@ Namespace ESPLTextBox
             Alphabet
             Alphabets
             [Custom]
-            [Date] ' typed as a date: the DateSeparator goes in while typing
         End Enum
         Public Enum _AdditionalNextKey
             None = 0
@@ -119,14 +117,7 @@ Namespace ESPLTextBox
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             If e.Handled OrElse Char.IsControl(e.KeyChar) Then Exit Sub
-            If Not Accepts(e.KeyChar) Then
-                e.Handled = True
-            ElseIf CheckKey = _CheckKey.Date AndAlso IsDigit(e.KeyChar) AndAlso Separator() <> "" _
-                    AndAlso SelectionStart = TextLength AndAlso (TextLength = 2 OrElse TextLength = 5) Then
-                ' dd and MM are complete: the separator goes in before the next digit.
-                SelectedText = Separator() & e.KeyChar
-                e.Handled = True
-            End If
+            If Not Accepts(e.KeyChar) Then e.Handled = True
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
@@ -154,8 +145,6 @@ Namespace ESPLTextBox
                     Return Char.IsLetter(ch) OrElse ch = " "c
                 Case _CheckKey.Custom
                     Return CStr(CustomCharacterString).IndexOf(Cased(ch)) >= 0
-                Case _CheckKey.Date
-                    Return IsDigit(ch) OrElse (Separator() <> "" AndAlso CStr(ch) = Separator())
             End Select
             Return True
         End Function
@@ -174,18 +163,6 @@ Namespace ESPLTextBox
             If CharacterCasing = CharacterCasing.Upper Then Return Char.ToUpper(ch)
             If CharacterCasing = CharacterCasing.Lower Then Return Char.ToLower(ch)
             Return ch
-        End Function
-
-        Private Function Separator() As String
-            Select Case DateSeparator
-                Case _DateSeparator.SLASH, _DateSeparator.DD_MM_YYYY
-                    Return "/"
-                Case _DateSeparator.Dash
-                    Return "-"
-                Case _DateSeparator.Automatic, _DateSeparator.DefaultSeparator
-                    Return System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.DateSeparator
-            End Select
-            Return ""
         End Function
     End Class
 End Namespace
