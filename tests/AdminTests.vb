@@ -67,6 +67,10 @@ Public Class AdminTests
                     f.Grid.CurrentCell = f.Grid(0, lRow)
                     f.btnShow.PerformClick()
                     Assert.Equal("PW" & U, f.Grid(1, lRow).Value)
+                    ' The seeded users are stored as the login screen looks them up.
+                    f.Grid.CurrentCell = f.Grid(0, RowOf(f.Grid, "ADMIN"))
+                    f.btnShow.PerformClick()
+                    Assert.Equal("ADMIN1", f.Grid(1, RowOf(f.Grid, "ADMIN")).Value)
 
                     f.Grid.CurrentCell = f.Grid(0, lRow)
                     f.btnEdit.PerformClick()

@@ -87,6 +87,31 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub CustomerWhoseCityIsInAnotherStateIsSavedCentral()
+        NewType("V" & U)
+        For Each lState In {22, 10}
+            Dim lCity = NewCode("City")
+            TestDb.Execute("insert into City(code,name,altercode,trimname,state) values(@p0,@p1,@p1,@p1,@p2)", lCity, "CITY" & lState & U, lState)
+            TestDb.Execute("update Area set city=@p1 where code=@p0", NewArea("STATE" & lState & " " & U, "S" & lState & U), lCity)
+            Run(Sub()
+                    Dim s = Search("STATE" & lState & " " & U)
+                    Try
+                        s.btnAdd.PerformClick()
+                        Dim m = Forms.frmCustomerMaster
+                        m.ESPLTBAreaCode.Text = "S" & lState & U : Enter(m.ESPLTBAreaCode)
+                        m.ESPLTBTypeCode.Text = "V" & U : Enter(m.ESPLTBTypeCode)
+                        m.btnSave.PerformClick()
+                    Finally
+                        s.Close()
+                    End Try
+                End Sub)
+        Next
+        ' Maharashtra (27) is outside the company's state (07, its GSTIN's first two characters); Delhi is not.
+        Assert.True(CBool(TestDb.Scalar("select central from acm where name=@p0", "STATE22 " & U)))
+        Assert.False(CBool(TestDb.Scalar("select central from acm where name=@p0", "STATE10 " & U)))
+    End Sub
+
+    <Fact>
     Public Sub SaveRefusesEmptyNameMissingTypeAndTakenCode()
         NewCustomer("HOLDER " & U, 0, "altercode", "D" & U)
         NewType("R" & U)

@@ -84,7 +84,9 @@ Public Class EInvoiceTests
     <Fact>
     Public Sub AnInvoiceTheApiRefusesKeepsItsErrorsAndShowsUnderTheErrorFilter()
         SeedInvoices(7301, "EINV3", 7301)
+        ' A bad pincode, and sold out of state with CGST/SGST and no IGST: the API names each fault.
         TestDb.Execute("update Acm set pincode = '12' where slcd = 'CL' and code = 7301")
+        TestDb.Execute("update Sale1 set gstno = '09AAACB1234C1ZD' where gstvno = 'SB-26-7301'")
         Run(Sub()
                 Try
                     ListInvoices("EINV3")
@@ -96,6 +98,9 @@ Public Class EInvoiceTests
                     EInvoiceForm.Close()
                 End Try
             End Sub)
-        Assert.Contains("Pincode", CStr(TestDb.Scalar("select UploadMsg from EInvoice where GSTVno = 'SB-26-7301'")))
+        Dim lMsg = CStr(TestDb.Scalar("select UploadMsg from EInvoice where GSTVno = 'SB-26-7301'"))
+        Assert.Contains("Pincode", lMsg)
+        Assert.Contains("CGST/SGST cannot be charged on an inter-state supply", lMsg)
+        Assert.Contains("IGST 0.00 must be 180.00", lMsg)
     End Sub
 End Class

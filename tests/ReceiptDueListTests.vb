@@ -85,8 +85,8 @@ Public Class ReceiptDueListTests
         End Try
     End Sub
 
-    ''' <summary>Deleting a receipt gives its bill back what it paid and removes its rows; a receipt dated
-    ''' before the financial year is refused.</summary>
+    ''' <summary>Deleting a receipt gives its bill back all it paid (two adjustments on the bill) and removes
+    ''' its rows; a receipt dated before the financial year is refused.</summary>
     <Fact>
     Public Sub DeleteRestoresTheBillAndRefusesAReceiptBeforeTheYear()
         LoginAsMaster()
@@ -94,7 +94,8 @@ Public Class ReceiptDueListTests
         Bill(9231, New Date(2026, 6, 1), 92031, 5900, 5900, "")
         Receipt(9231, New Date(2026, 7, 10), 92031, 5900)
         TestDb.Execute("update Sale1 set amtrecd = 5900 where vtype='RT' and vno=9231")
-        TestDb.Execute("insert into Adjustment(vtype,vno,vdt,avtype,avno,avdt,amt,slcd,acno,status) values('RT',9231,@p0,'SB',9231,@p1,5900,'CL',92031,'Q')", New Date(2026, 7, 10), New Date(2026, 6, 1))
+        TestDb.Execute("insert into Adjustment(vtype,vno,vdt,avtype,avno,avdt,amt,slcd,acno,status) values('RT',9231,@p0,'SB',9231,@p1,2000,'CL',92031,'Q')", New Date(2026, 7, 10), New Date(2026, 6, 1))
+        TestDb.Execute("insert into Adjustment(vtype,vno,vdt,avtype,avno,avdt,amt,slcd,acno,status) values('RT',9231,@p0,'SB',9231,@p1,3900,'CL',92031,'Q')", New Date(2026, 7, 10), New Date(2026, 6, 1))
         Receipt(9232, New Date(2026, 3, 20), 92031, 700)
         Try
             Run(Sub()
@@ -167,6 +168,33 @@ Public Class ReceiptDueListTests
                     Assert.True(f.Visible)
                 End Sub)
             Assert.Equal(0, CInt(TestDb.Scalar("select count(*) from Trn where acno = 92041")))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    ''' <summary>Petty cash (Cancel) receipts, written to Trn only, take their numbers from their Trn rows: two
+    ''' on one date get two voucher keys.</summary>
+    <Fact>
+    Public Sub PettyCashReceiptsOnOneDateGetTheirOwnNumbers()
+        LoginAsMaster()
+        Customer(92061, "RDL ETA", 0)
+        Dim lNos As New List(Of Long)
+        Try
+            For Each lAmt In {"50", "70"}
+                Run(Sub()
+                        Dim f = NewReceipt("RDL ETA")
+                        f.GridUF.CurrentCell = f.GridUF(0, 0)
+                        Handler(f, "GridUF_CellClick", New DataGridViewCellEventArgs(0, 0))
+                        f.rbPettyCash.PerformClick()
+                        f.ESPLTBAmount.Text = lAmt
+                        f.ESPLTBNarr1.Text = "PETTY CASH"
+                        lNos.Add(Val(f.ESPLTBNo.Text))
+                        f.btnSave.PerformClick()
+                    End Sub)
+            Next
+            Assert.Equal(lNos(0) + 1, lNos(1))
+            Assert.Equal(2, CInt(TestDb.Scalar("select count(distinct vno) from Trn where vtype='R0' and acno=92061")))
         Finally
             CloseForms()
         End Try

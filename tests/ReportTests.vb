@@ -375,4 +375,23 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ''' <summary>As on a date before any posting the assets side has no balances (an empty total); the sheet
+    ''' still shows, with its difference.</summary>
+    <Fact>
+    Public Sub BalanceSheetWithAnEmptySideShowsItsDifference()
+        LoginAsMaster()
+        Run(Sub()
+                Dim f = Forms.frmBalanceSheet
+                Try
+                    Forms.MainScreen.BalanceSheetMenu.PerformClick()
+                    f.dtpTo.Value = Belmevel.gFinYearStartDt.AddYears(-5)
+                    f.dtpFrom.Value = f.dtpTo.Value
+                    f.btnOk.PerformClick()
+                    Assert.Equal("Difference : 0", f.lblDiffA.Text)
+                Finally
+                    f.Close()
+                End Try
+            End Sub)
+    End Sub
+
 End Class

@@ -234,21 +234,22 @@ Public Class SaleTests
     Public Sub NewBillIsAdjustedAgainstAnOpenReceiptThatItsCancellingReleases()
         LoginAsMaster()
         Dim lCode = NewCustomer("SALE TEST ADJUST", False, "07BBBBB6666B1Z6")
-        TestDb.Execute("insert into sale1 (vtype,vno,vdt,slcd,acno,billamt,amtrecd) values ('RT',1,'01-Dec-2026','CL',@p0,500,0)", lCode)
+        TestDb.Execute("insert into sale1 (vtype,vno,vdt,slcd,acno,billamt,amtrecd) values ('RT',1,'01-Dec-2026','CL',@p0,500.75,0)", lCode)
         Dim lVno = SaveNewBill(lCode, "1000")
         Run(Sub()
                 Dim f = Forms.frmSale
-                Assert.Equal("500.00", f.ESPLTBAdjEntry.Text)
+                Assert.Equal("500.75", f.ESPLTBAdjEntry.Text)
                 Key(f, "ESPLTBAdjEntry_KeyDown", f.ESPLTBAdjEntry, Keys.Enter)
             End Sub)
         Dim lAmounts = "select isnull((select sum(amt) from adjustment where vtype='SB' and vno=@p0 and avtype='RT' and acno=@p1),0)+0,(select amtrecd from sale1 where vtype='SB' and vno=@p0),(select amtrecd from sale1 where vtype='RT' and acno=@p1)"
-        Assert.Equal("500.00 500.00 500.00", String.Join(" ", Row(lAmounts, lVno, lCode)))
+        Assert.Equal("500.75 500.75 500.75", String.Join(" ", Row(lAmounts, lVno, lCode)))
         Run(Sub()
                 Belmevel.OpenTransaction("SB", CDate(TestDb.Scalar("select vdt from sale1 where vtype='SB' and vno=@p0", lVno)), lVno, Forms.MainScreen, "CL")
                 Answer(DialogResult.Yes)
                 Forms.frmSale.btnDelete.PerformClick()
             End Sub)
-        Assert.Equal("0.00 500.00 0.00", String.Join(" ", Row(lAmounts, lVno, lCode)))
+        ' Cancelling releases the whole adjusted amount from the receipt, paise included.
+        Assert.Equal("0.00 500.75 0.00", String.Join(" ", Row(lAmounts, lVno, lCode)))
         Assert.Equal("C", TestDb.Scalar("select status from sale1 where vtype='SB' and vno=@p0", lVno))
     End Sub
 

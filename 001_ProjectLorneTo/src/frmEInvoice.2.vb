@@ -221,9 +221,9 @@ Partial Public Class frmEInvoice
                                             If myFILLGridAckNo = "" Then
                                                 jsonArray = DirectCast(Json_Response.GetValue("Error"), JArray)
 
+                                                mlocStatusErr = ""
                                                 For n As Integer = 0 To jsonArray.Count - 1
-                                                    mlocStatusErr = CStr(jsonArray(n)("ErrorMessage"))
-                                                    mlocStatusErr = mlocStatusErr & ","
+                                                    mlocStatusErr = mlocStatusErr & CStr(jsonArray(n)("ErrorMessage")) & ","
                                                 Next
 
                                                 mlocStatusErr = mlocStatusErr.Replace("'", "")

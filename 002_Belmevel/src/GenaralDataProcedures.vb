@@ -677,16 +677,12 @@ L1:
                 End If
             End If
             lOpBal = GetOpBal(IIf(IsDBNull(lRst.Tables(0).Rows(i).Item("Slcd")) = True, "", lRst.Tables(0).Rows(i).Item("Slcd")), lRst.Tables(0).Rows(i).Item("Code"), LDate, False, LFromTrial)
-            lRst.Tables(0).Rows(i).Item("TempAbop") = lOpBal - lOldDateBal
-            lRst.Tables(0).Rows(i).Item("TempDc") = IIf(lOpBal > 0, "D", "C")
+            ParamCommand("update acm set TempAbop = @Abop, TempDc = @Dc where Slcd = @Slcd and Code = @Code", "@Abop", lOpBal - lOldDateBal, "@Dc", IIf(lOpBal > 0, "D", "C"),
+                         "@Slcd", lRst.Tables(0).Rows(i).Item("Slcd"), "@Code", lRst.Tables(0).Rows(i).Item("Code")).ExecuteNonQuery()
         Next
 
-        gSCB.DataAdapter = lDa
-        lDa.UpdateCommand = gSCB.GetUpdateCommand
-        lDa.Update(lRst)
         lRst.Dispose()
         lDa.Dispose()
-        gSCB.Dispose()
 
     End Sub
     Public Sub SendSMS(obj As Object, ByVal pSMS As String, ByVal pMobile As String, ByVal pName As String, Optional ByVal pSuppressMsg As Boolean = False)

@@ -76,7 +76,7 @@ err_handler:
 
         GenVno = 1
 
-        gStrSql = "select max(vno) from " & IIf(LVtype = "JV" Or LVtype = "PV" Or LVtype = "RV" Or LVtype = "TR" Or LVtype = "RQ" Or LVtype = "PA" Or LVtype = "CV", "Trn", "Sale1") & " with (Nolock) where vtype='" & LVtype & "'"
+        gStrSql = "select max(vno) from " & IIf(LVtype = "JV" Or LVtype = "PV" Or LVtype = "RV" Or LVtype = "TR" Or LVtype = "RQ" Or LVtype = "PA" Or LVtype = "CV" Or LVtype = "R0", "Trn", "Sale1") & " with (Nolock) where vtype='" & LVtype & "'"
         If LVtype = "SB" Or LVtype = "SR" Then
             LFinYear = FinancialYear(Ldate)
             gStrSql = gStrSql & " and vdt between '01/Apr/" & LFinYear & "' and '31/Mar/" & LFinYear + 1 & "'"
@@ -736,6 +736,8 @@ err_handler:
                 If gUser <> "MASTER" Then Exit Sub
                 frmSale.InvokingObject = LFrm
                 frmSale.PickBillDetails(LVtype, LVdt, LVno)
+                ' The bill carries its customer's area, as the customer search's Sale sets it.
+                frmSale.pArea = Val(ParamCommand("select area from acm where slcd=@Slcd and code=@Code", "@Slcd", frmSale.Slcd, "@Code", frmSale.Code).ExecuteScalar() & "")
                 frmSale.pEntryMode = False
                 ShowForm(frmSale, LFrm.MdiParent)
             Case "RT", "R0"

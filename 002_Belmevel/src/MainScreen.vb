@@ -401,6 +401,8 @@ PROC_ERR:
 
         frmVoucherEntry.Mode = "A"
         frmVoucherEntry.mSLCD = "PA"
+        ' Load ticks PA on a new form; an open one in the other books starts a new voucher in PA.
+        If Not frmVoucherEntry.chkPA.Checked Then frmVoucherEntry.ClearForm() : frmVoucherEntry.chkPA.Checked = True
         ShowForm(frmVoucherEntry, Me)
     End Sub
 
@@ -611,6 +613,7 @@ PROC_ERR:
         If gUser <> "MASTER" Then Exit Sub
 
         ' A proforma invoice is made in frmSale, opened for the customer picked here.
+        frmCustomerSearch.pProforma = True
         ShowForm(frmCustomerSearch, Me)
     End Sub
 

@@ -145,11 +145,11 @@ Public Class frmBalanceSheet
         Liabilityassign()
         Assetassign()
         NetPLAssign()
-        ' The label texts are converted to numbers implicitly here. A positive result means assets
+        ' The label texts are read with Val (an empty total counts 0). A positive result means assets
         ' exceed liabilities, and the gap is shown under liabilities. Zero or negative is shown
         ' under assets. Example: assets 1500.00 and liabilities 1200.00 give 300, shown as
         ' "Difference : 300" on the liabilities side.
-        lblDiffL.Text = lblAssets.Text - lblLiabilities.Text
+        lblDiffL.Text = Val(lblAssets.Text) - Val(lblLiabilities.Text)
         If lblDiffL.Text > 0 Then
             lblDiffL.Text = "Difference : " & Math.Abs(Val(lblDiffL.Text))
             lblDiffL.Visible = True

@@ -79,7 +79,7 @@ Partial Public Class frmCustomerMaster
             If mReader.Item("RemarksUser").ToString = "" Then
                 dtpRemarks.Text = gServerDate
             Else
-                dtpRemarks.Text = mReader.Item("RemarksDate").ToString
+                dtpRemarks.Value = CDate(mReader.Item("RemarksDate").ToString)
             End If
 
             ' The text "#Null" is treated as no name change.
@@ -87,7 +87,7 @@ Partial Public Class frmCustomerMaster
             If txtNameChange.Text = "" Then
                 dtpNameChange.Text = gServerDate
             Else
-                dtpNameChange.Text = mReader.Item("NCDate").ToString
+                dtpNameChange.Value = CDate(mReader.Item("NCDate").ToString)
             End If
 
             mSc = mReader.Item("SCA").ToString

@@ -16,6 +16,8 @@ Partial Public Class frmCustomerMaster
         If AlterCode <> "" Then
             If CheckAlterCode(ESPLTBCode, "Acm", IIf(Mode = "A", 0, Code), AlterCode, mName, "CL") Then Exit Sub
         End If
+        ' A customer whose city lies in another state than the company's GSTIN is billed IGST.
+        If mCity <> 0 Then chkCentral.Checked = (lblStateCode.Text <> Strings.Left(gGSTNo, 2))
 
         Dim lFields() As String = {"altercode", "name", "trimname", "abrvname", "aliasname", "groupname", "status", "inactivedate", "sysrec", "gltype",
             "area", "city", "state", "pincode", "package", "sman", "dealer", "abop", "dc", "central", "address", "address1", "address2",

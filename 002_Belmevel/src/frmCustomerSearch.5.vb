@@ -286,6 +286,7 @@ Partial Public Class frmCustomerSearch
         frmSale.Code = CurrCode()
         frmSale.Slcd = "CL"
         frmSale.pEntryMode = True
+        frmSale.rbPI.Enabled = pProforma
         ShowForm(frmSale, MdiParent)
     End Sub
 

@@ -298,6 +298,10 @@ Partial Public Class frmCustomerSearch
     ''' </summary>
     Public pFromSales As Boolean
     ''' <summary>
+    ''' Set by the Proforma Invoice menu: the sale form Sale opens offers the proforma option.
+    ''' </summary>
+    Public pProforma As Boolean
+    ''' <summary>
     ''' False until set.
     ''' </summary>
     Dim mInvoked As Boolean

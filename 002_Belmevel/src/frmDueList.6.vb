@@ -204,7 +204,7 @@ Partial Public Class frmDueList
         lVtype = Grid.Item(11, lRow).Value : lVdt = CDate(Grid.Item(10, lRow).Value) : lVno = Val(Grid.Item(12, lRow).Value) : lAcno = Val(Grid.Item(14, lRow).Value)
         lAVtype = Grid2.Item(7, Grid2.CurrentRow.Index).Value : lAVdt = CDate(Grid2.Item(6, Grid2.CurrentRow.Index).Value)
         lAVno = Val(Grid2.Item(8, Grid2.CurrentRow.Index).Value) : lAAcno = Val(Grid2.Item(9, Grid2.CurrentRow.Index).Value)
-        lAmt = Val(Replace(Grid.Item(7, lRow).Value & "", ",", ""))
+        lAmt = ParamCommand("Select isnull(BillAmt,0) - isnull(AmtRecd,0) from Sale1 where Vtype = @Vtype and Vdt = @Vdt and Vno = @Vno", "@Vtype", lVtype, "@Vdt", lVdt, "@Vno", lVno).ExecuteScalar
         If Val(Grid2.Item(5, Grid2.CurrentRow.Index).Value) < lAmt Then lAmt = Val(Grid2.Item(5, Grid2.CurrentRow.Index).Value)
         If lAmt <= 0 Then Exit Sub
         If MsgBox("Adjust " & Format(lAmt, "#0.00") & " against " & Grid2.Item(1, Grid2.CurrentRow.Index).Value & " " & Grid2.Item(2, Grid2.CurrentRow.Index).Value & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub

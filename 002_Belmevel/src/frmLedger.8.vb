@@ -15,19 +15,29 @@ Partial Public Class frmLedger
         Set(ByVal value As String)
             mCaption = value
             lblAcName.Text = value
+            ' Every caller sets Caption. An open ledger runs no Load again, and ShowForm under Mono
+            ' does not bring it forward: it is reopened once the caller has set the rest.
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf Reopen))
         End Set
     End Property
 
     ''' <summary>
     ''' The callers set Code, mSlcd, Caption and Type (and the period with pWithValues) before
-    ''' showing the ledger; without a period it opens on the financial year.
+    ''' showing the ledger; without a period it opens on the financial year, whatever period the
+    ''' previous caller set.
     ''' </summary>
     Private Sub frmLedger_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not pWithValues Then
             dtpFrom.Value = gFyearFrom
             dtpTo.Value = gFyearTo
         End If
+        pWithValues = False
         PickDetails()
+    End Sub
+
+    Private Sub Reopen()
+        frmLedger_Load(Nothing, Nothing)
+        Activate()
     End Sub
 
     ''' <summary>
@@ -116,7 +126,7 @@ Partial Public Class frmLedger
         lblInvName.Text = ""
         lRd = ParamCommand("Select Name,isnull(Altercode,'') as Altercode,isnull(InvName,'') as InvName from Acm where Slcd = @Slcd and Code = @Code", "@Slcd", lSlcd, "@Code", mCode).ExecuteReader
         While lRd.Read
-            If Trim(mCaption) = "" Then Caption = lRd("Name").ToString
+            If Trim(mCaption) = "" Then mCaption = lRd("Name").ToString
             mAlterCode = lRd("Altercode").ToString
             If lRd("InvName").ToString <> "" And lRd("InvName").ToString <> lRd("Name").ToString Then lblInvName.Text = lRd("InvName").ToString
         End While

@@ -207,6 +207,7 @@ Public Class frmMonthyLedger
                 Select Case Code
                     Case -2, -1
                         With frmTrialBalance
+                            GenAllAbop(DtFrom, True)
                             ' Rows tagged MONTHLEDGER for this machine are cleared first so a
                             ' repeated Enter does not add the account balances twice.
                             gStrSql = "delete from TempReportTable where SysMark = '" & gMachineName & sysip & _

@@ -275,9 +275,9 @@ Partial Public Class frmReceipt
         If MsgBox("Want to delete Receipt", vbQuestion + vbYesNo + vbDefaultButton2) = vbNo Then btnExit.Focus() : Exit Sub
         If mInvoked Then gLedgerRefresh = True
         ExecuteBCA("B", "", 0)
-        gStrSql = "update s set s.AmtRecd = isnull(s.AmtRecd,0) - a.Amt from Sale1 s inner join Adjustment a on s.Vtype = a.AVtype and s.Vdt = a.AVdt and s.Vno = a.AVno where a.Vtype = @Vtype and a.Vdt = @Vdt and a.Vno = @Vno"
+        gStrSql = "update s set s.AmtRecd = isnull(s.AmtRecd,0) - a.Amt from Sale1 s inner join (select AVtype,AVdt,AVno,sum(Amt) as Amt from Adjustment where Vtype = @Vtype and Vdt = @Vdt and Vno = @Vno group by AVtype,AVdt,AVno) a on s.Vtype = a.AVtype and s.Vdt = a.AVdt and s.Vno = a.AVno"
         ExecuteBCAWithParams(gStrSql, BCAParam("@Vtype", mVtype), BCAParam("@Vdt", mVdt), BCAParam("@Vno", mVno))
-        gStrSql = "update s set s.AmtRecd = isnull(s.AmtRecd,0) - a.Amt from Sale1 s inner join Adjustment a on s.Vtype = a.Vtype and s.Vdt = a.Vdt and s.Vno = a.Vno where a.AVtype = @Vtype and a.AVdt = @Vdt and a.AVno = @Vno"
+        gStrSql = "update s set s.AmtRecd = isnull(s.AmtRecd,0) - a.Amt from Sale1 s inner join (select Vtype,Vdt,Vno,sum(Amt) as Amt from Adjustment where AVtype = @Vtype and AVdt = @Vdt and AVno = @Vno group by Vtype,Vdt,Vno) a on s.Vtype = a.Vtype and s.Vdt = a.Vdt and s.Vno = a.Vno"
         ExecuteBCAWithParams(gStrSql, BCAParam("@Vtype", mVtype), BCAParam("@Vdt", mVdt), BCAParam("@Vno", mVno))
         gStrSql = "delete from Adjustment where (Vtype = @Vtype and Vdt = @Vdt and Vno = @Vno) or (AVtype = @Vtype and AVdt = @Vdt and AVno = @Vno)"
         ExecuteBCAWithParams(gStrSql, BCAParam("@Vtype", mVtype), BCAParam("@Vdt", mVdt), BCAParam("@Vno", mVno))

@@ -136,7 +136,7 @@ Partial Public Class frmSale
         Dim LSaleType As String = ""
         Dim LSaleDate As Date
         Dim LSaleNo As Integer = 0
-        Dim LAmt As Integer
+        Dim LAmt As Double
         Dim Lrd As SqlClient.SqlDataReader
         Do While True
             LSaleNo = 0

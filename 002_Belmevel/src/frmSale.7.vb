@@ -145,6 +145,11 @@ Partial Public Class frmSale
         End If
     End Sub
 
+    Private Sub frmSale_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' An e-invoice or service-invoice run ends with its form, saved or not: the next bill starts plain.
+        gAutoInvType = ""
+    End Sub
+
     Private Sub ChkEInv_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkEInv.CheckedChanged
         If ChkEInv.Checked = True Then
             ChkEInv.Enabled = False

@@ -13,7 +13,7 @@ Public Class frmUserMaintenance
         gStrSql = "Select UserName,Pwd,Code from usermaster order by code"
         dr = gClsDa.GetRecords(gStrSql, gSqlTransaction)
         Do While dr.Read()
-            Dim lStrPWD = EncryptDecrypt(dr("PWD").ToString, "ENCRYPTION-KEY-PLACEHOLDER", False)
+            Dim lStrPWD = EncryptDecrypt(dr("PWD").ToString, "", False)
             Grid(5, i).Value = dr("PWD").ToString
             Grid(2, i).Value = dr("Code").ToString
             Grid(0, i).Value = dr("UserName").ToString
@@ -28,7 +28,7 @@ Public Class frmUserMaintenance
 
     Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
         If Grid.Item(1, Grid.CurrentRow.Index).Value = "" And Grid.Item(2, Grid.CurrentRow.Index).Value <> "Y" And Grid.Item(0, Grid.CurrentRow.Index).Value <> "ESPL" Then
-            Grid.Item(1, Grid.CurrentRow.Index).Value = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "ENCRYPTION-KEY-PLACEHOLDER", False)
+            Grid.Item(1, Grid.CurrentRow.Index).Value = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "", False)
         Else
             Grid.Item(1, Grid.CurrentRow.Index).Value = ""
         End If
@@ -40,10 +40,10 @@ Public Class frmUserMaintenance
         btnOk.Enabled = True
         btnCancel.Enabled = True
         ESPLTBName.Text = Grid.Item(0, Grid.CurrentRow.Index).Value
-        ESPLTBPass.Text = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "ENCRYPTION-KEY-PLACEHOLDER", False)
-        ESPLTBPass.Tag = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "ENCRYPTION-KEY-PLACEHOLDER", False)
-        ESPLTBConfirm.Text = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "ENCRYPTION-KEY-PLACEHOLDER", False)
-        ESPLTBConfirm.Tag = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "ENCRYPTION-KEY-PLACEHOLDER", False)
+        ESPLTBPass.Text = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "", False)
+        ESPLTBPass.Tag = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "", False)
+        ESPLTBConfirm.Text = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "", False)
+        ESPLTBConfirm.Tag = EncryptDecrypt(Grid.Item(5, Grid.CurrentRow.Index).Value, "", False)
         ESPLTBPass.Enabled = True
         ESPLTBConfirm.Enabled = True
         If ESPLTBName.Enabled Then
@@ -86,7 +86,7 @@ Public Class frmUserMaintenance
             Exit Sub
         End If
         If Trim(ESPLTBConfirm.Text) <> Trim(ESPLTBConfirm.Tag) Then
-            dr = gClsDa.GetRecords("Select * from usermaster where pwd = '" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "ENCRYPTION-KEY-PLACEHOLDER", True), "'", "''") & "'")
+            dr = gClsDa.GetRecords("Select * from usermaster where pwd = '" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "", True), "'", "''") & "'")
             Do While dr.Read
                 dr.Close()
                 MsgBox("Password not available, Try another password")
@@ -106,10 +106,10 @@ Public Class frmUserMaintenance
                 mCode = dr("MaxCode")
             End If
             dr.Close()
-            gStrSql = "insert into usermaster(UserName,Pwd,Code) values('" & Replace(Trim(ESPLTBName.Text), "'", "''") & "','" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "ENCRYPTION-KEY-PLACEHOLDER", True), "'", "''") & "'," & CStr(mCode) & ")"
+            gStrSql = "insert into usermaster(UserName,Pwd,Code) values('" & Replace(Trim(ESPLTBName.Text), "'", "''") & "','" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "", True), "'", "''") & "'," & CStr(mCode) & ")"
             ExecuteBCA("A", gStrSql, 0)
         Else
-            gStrSql = "update usermaster set pwd='" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "ENCRYPTION-KEY-PLACEHOLDER", True), "'", "''") & "' where pwd='" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Tag), "ENCRYPTION-KEY-PLACEHOLDER", True), "'", "''") & "'"
+            gStrSql = "update usermaster set pwd='" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "", True), "'", "''") & "' where pwd='" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Tag), "", True), "'", "''") & "'"
             ExecuteBCA("A", gStrSql, 0)
         End If
         mFlag = ""
@@ -163,7 +163,7 @@ Public Class frmUserMaintenance
         End If
         If Trim(ESPLTBConfirm.Text) <> Trim(ESPLTBConfirm.Tag) Then
             Dim dr As SqlClient.SqlDataReader
-            dr = gClsDa.GetRecords("Select * from usermaster where pwd = '" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "ENCRYPTION-KEY-PLACEHOLDER", True), "'", "''") & "'")
+            dr = gClsDa.GetRecords("Select * from usermaster where pwd = '" & Replace(EncryptDecrypt(Trim(ESPLTBPass.Text), "", True), "'", "''") & "'")
             Do While dr.Read
                 dr.Close()
                 MsgBox("Password not available, Try another password")

@@ -29,6 +29,12 @@ Public Class frmVoucherEntry
         End Get
         Set(ByVal Value As String)
             mMode = Value
+            ' Set here, as an open form runs no Load again: the type and the books of a saved voucher
+            ' stay as they are, only its lines, date and narration change; a new voucher asked for
+            ' leaves a picked one.
+            gbType.Enabled = (mMode <> "M")
+            btnDelete.Visible = (mMode = "M")
+            If mMode <> "M" And mOldVno <> 0 Then ClearForm()
         End Set
     End Property
 
@@ -39,10 +45,6 @@ Public Class frmVoucherEntry
             dtDate.Value = gServerDate
             chkPA.Checked = (mSLCD = "PA")
         End If
-        ' The type and the books of a saved voucher stay as they are; only its lines, date and
-        ' narration change.
-        gbType.Enabled = (mMode <> "M")
-        btnDelete.Visible = (mMode = "M")
         lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
         SetTotals()
     End Sub
@@ -379,7 +381,7 @@ Public Class frmVoucherEntry
         mAcGLType = ""
     End Sub
 
-    Private Sub ClearForm()
+    Public Sub ClearForm()
         rbJV.Checked = True
         Grid.Rows.Clear()
         ClearEntry()
