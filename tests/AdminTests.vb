@@ -133,6 +133,7 @@ Public Class AdminTests
     Public Sub TodayAndSetPasswordButtonsShowWhatTheLoginDerived()
         Dim lShown As New List(Of String)
         Run(Sub()
+                Forms.MainScreen.CustomerMenu.PerformClick()
                 For Each b In {Forms.MainScreen.ToolStripButtonTP, Forms.MainScreen.ToolStripButtonSP}
                     WhenShown(Of Belmevel.frmPassword)(Sub(f)
                                                            lShown.Add(f.lblCaption.Text & "=" & f.lblPswd.Text)
@@ -140,6 +141,11 @@ Public Class AdminTests
                                                        End Sub)
                     b.PerformClick()
                 Next
+                ' A form open behind the dialog is usable again, and closes.
+                Dim s = Forms.frmCustomerSearch
+                Assert.True(s.btnAdd.CanSelect)
+                s.Close()
+                Assert.True(s.IsDisposed)
             End Sub)
         Assert.Equal({"Today Password=" & Belmevel.gTodayPassword, "Set Password=" & Belmevel.gSetPassword}, lShown.ToArray())
         ' (Year + Month) + Day * (a random number below 1) + Day * 2479.82 (3649.86 for the set password).

@@ -502,15 +502,17 @@ PROC_ERR:
     Private Sub ToolStripButtonTP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonTP.Click
         frmPassword.mPswd = "TP"
         frmPassword.ShowDialog()
-        ' frmPassword disposes itself while closing, and Mono then leaves this window disabled.
+        ' frmPassword disposes itself while closing, and Mono then leaves this window and its open forms disabled.
         Me.Enabled = True
+        For Each lChild In MdiChildren : lChild.Enabled = True : Next
     End Sub
 
     Private Sub ToolStripButtonSP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonSP.Click
         frmPassword.mPswd = "SP"
         frmPassword.ShowDialog()
-        ' frmPassword disposes itself while closing, and Mono then leaves this window disabled.
+        ' frmPassword disposes itself while closing, and Mono then leaves this window and its open forms disabled.
         Me.Enabled = True
+        For Each lChild In MdiChildren : lChild.Enabled = True : Next
     End Sub
 
     Private Sub SundryDebtorsMenu_Click(sender As Object, e As EventArgs) Handles SundryDebtorsMenu.Click
