@@ -504,7 +504,9 @@ PROC_ERR:
         frmPassword.ShowDialog()
         ' frmPassword disposes itself while closing, and Mono then leaves this window and its open forms disabled.
         Me.Enabled = True
-        For Each lChild In MdiChildren : lChild.Enabled = True : Next
+        For Each lChild As Form In MdiChildren
+            lChild.Enabled = True
+        Next
     End Sub
 
     Private Sub ToolStripButtonSP_Click(sender As Object, e As EventArgs) Handles ToolStripButtonSP.Click
@@ -512,7 +514,9 @@ PROC_ERR:
         frmPassword.ShowDialog()
         ' frmPassword disposes itself while closing, and Mono then leaves this window and its open forms disabled.
         Me.Enabled = True
-        For Each lChild In MdiChildren : lChild.Enabled = True : Next
+        For Each lChild As Form In MdiChildren
+            lChild.Enabled = True
+        Next
     End Sub
 
     Private Sub SundryDebtorsMenu_Click(sender As Object, e As EventArgs) Handles SundryDebtorsMenu.Click
