@@ -24,7 +24,7 @@ Public Class ReceiptDueListTests
                     Forms.frmRepDueList.btnShow.PerformClick()
                     ' Only the area's open items: the cancelled and the fully received bill and the other
                     ' area's bill are left out.
-                    Assert.Equal({"SB/9211 11,800 ", "RT/9211  8,000"}, DueRows())
+                    Assert.Equal({"SB/9211 11,800 ", "RT/9211  8000.00"}, DueRows())
                     Dim g = Forms.frmDueList.Grid
                     g.CurrentCell = g(1, 1)
                     Handler(Forms.frmDueList, "Grid_KeyDown", New KeyEventArgs(Keys.Enter))
@@ -133,11 +133,11 @@ Public Class ReceiptDueListTests
         Try
             Run(Sub()
                     Search("RDL ZETA MAIN").btnDueList.PerformClick()
-                    Assert.Equal({"RT/9251  5,000"}, DueRows())
+                    Assert.Equal({"RT/9251  5000.00"}, DueRows())
                     Forms.frmDueList.btnTrfToOthrAcc.PerformClick()
                     Assert.Equal("SB/9251 RDL ZETA BRANCH", Forms.frmDueList.Grid2(1, 0).Value & " " & Forms.frmDueList.Grid2(2, 0).Value)
                     Forms.frmDueList.BtnTrfAdjust.PerformClick()
-                    Assert.Equal({"RT/9251  2,000"}, DueRows())
+                    Assert.Equal({"RT/9251  2000.00"}, DueRows())
                 End Sub)
             Dim lTr = TestDb.Scalar("select vno from Adjustment where vtype='TR' and avtype='SB' and avno=9251")
             Assert.Equal(3000D, CDec(TestDb.Scalar("select amt from Adjustment where vtype='TR' and vno=@p0 and avtype='RT' and avno=9251", lTr)))
@@ -195,6 +195,17 @@ Public Class ReceiptDueListTests
             Next
             Assert.Equal(lNos(0) + 1, lNos(1))
             Assert.Equal(2, CInt(TestDb.Scalar("select count(distinct vno) from Trn where vtype='R0' and acno=92061")))
+            ' Opened from the ledger, the first shows what was saved (from its Trn rows: R0 has no Sale1 row); its
+            ' Delete removes it alone and closes the form.
+            Run(Sub()
+                    Belmevel.OpenTransaction("R0", CDate(TestDb.Scalar("select vdt from Trn where vtype='R0' and vno=@p0 and acno=92061", lNos(0))), lNos(0), Forms.MainScreen, "CL")
+                    Dim f = Forms.frmReceipt
+                    Assert.Equal("RDL ETA 50.00 PETTY CASH True", f.lblPartyName.Text & " " & f.ESPLTBAmount.Text & " " & f.ESPLTBNarr1.Text & " " & f.rbPettyCash.Checked)
+                    Answer(DialogResult.Yes)
+                    f.btnDelete.PerformClick()
+                    Assert.True(f.IsDisposed)
+                End Sub)
+            Assert.Equal(lNos(1), CLng(TestDb.Scalar("select vno from Trn where vtype='R0' and acno=92061")))
         Finally
             CloseForms()
         End Try

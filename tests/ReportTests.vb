@@ -275,6 +275,26 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ''' <summary>The Monthly Ledger Summary of Sundry Debtors opens at what the customers' ledgers open at.</summary>
+    <Fact>
+    Public Sub SundryDebtorsMonthlyLedgerOpensAtTheCustomersOpenings()
+        LoginAsMaster()
+        Dim lOpening = Function()
+                           Forms.MainScreen.MonthlyLedgerReportToolStripMenuItem.PerformClick()
+                           Dim m = Forms.frmMonthyLedger
+                           Dim lOp = Val(m.lblOpeningDebit.Text) - Val(m.lblOpeningCredit.Text)
+                           m.Close()
+                           Return lOp
+                       End Function
+        Dim lBefore, lAfter As Double
+        Run(Sub() lBefore = lOpening())
+        ' One customer under root 1, as a balance sheet leaves them, and one added since (root 0).
+        NewLedger("K1 ML CUSTOMER", 0, 1, "", "CL", 1000)
+        NewLedger("K1 ML NEW CUSTOMER", 0, 0, "", "CL", 500)
+        Run(Sub() lAfter = lOpening())
+        Assert.Equal(1500.0, lAfter - lBefore, 2)
+    End Sub
+
     <Fact>
     Public Sub TrialMismatchListsOnlyTheVoucherWhoseSidesDiffer()
         LoginAsMaster()

@@ -234,7 +234,9 @@ Public Class SaleTests
     Public Sub NewBillIsAdjustedAgainstAnOpenReceiptThatItsCancellingReleases()
         LoginAsMaster()
         Dim lCode = NewCustomer("SALE TEST ADJUST", False, "07BBBBB6666B1Z6")
-        TestDb.Execute("insert into sale1 (vtype,vno,vdt,slcd,acno,billamt,amtrecd) values ('RT',1,'01-Dec-2026','CL',@p0,500.75,0)", lCode)
+        ' 100 of the receipt is already adjusted against another bill of the customer.
+        TestDb.Execute("insert into sale1 (vtype,vno,vdt,slcd,acno,billamt,amtrecd) values ('RT',1,'01-Dec-2026','CL',@p0,600.75,100)", lCode)
+        TestDb.Execute("insert into adjustment (vtype,vno,vdt,avtype,avno,avdt,amt,slcd,acno) values ('SB',99999,'01-Apr-2026','RT',1,'01-Dec-2026',100,'CL',@p0)", lCode)
         Dim lVno = SaveNewBill(lCode, "1000")
         Run(Sub()
                 Dim f = Forms.frmSale
@@ -242,14 +244,15 @@ Public Class SaleTests
                 Key(f, "ESPLTBAdjEntry_KeyDown", f.ESPLTBAdjEntry, Keys.Enter)
             End Sub)
         Dim lAmounts = "select isnull((select sum(amt) from adjustment where vtype='SB' and vno=@p0 and avtype='RT' and acno=@p1),0)+0,(select amtrecd from sale1 where vtype='SB' and vno=@p0),(select amtrecd from sale1 where vtype='RT' and acno=@p1)"
-        Assert.Equal("500.75 500.75 500.75", String.Join(" ", Row(lAmounts, lVno, lCode)))
+        Assert.Equal("500.75 500.75 600.75", String.Join(" ", Row(lAmounts, lVno, lCode)))
         Run(Sub()
                 Belmevel.OpenTransaction("SB", CDate(TestDb.Scalar("select vdt from sale1 where vtype='SB' and vno=@p0", lVno)), lVno, Forms.MainScreen, "CL")
                 Answer(DialogResult.Yes)
                 Forms.frmSale.btnDelete.PerformClick()
             End Sub)
-        ' Cancelling releases the whole adjusted amount from the receipt, paise included.
-        Assert.Equal("0.00 500.75 0.00", String.Join(" ", Row(lAmounts, lVno, lCode)))
+        ' Cancelling releases the whole adjusted amount from the receipt, paise included; the other bill keeps its part.
+        Assert.Equal("0.00 500.75 100.00", String.Join(" ", Row(lAmounts, lVno, lCode)))
+        Assert.Equal(1, CInt(TestDb.Scalar("select count(*) from adjustment where avtype='RT' and acno=@p0", lCode)))
         Assert.Equal("C", TestDb.Scalar("select status from sale1 where vtype='SB' and vno=@p0", lVno))
     End Sub
 

@@ -488,7 +488,7 @@ L1:
         mRst = gClsDA.GetRecords(gStrSql, gSqlTransaction)
 
         While mRst.Read()
-            GetOpBal = IIf(IsDBNull((mRst.Item("OpAmt"))), 0, (mRst.Item("OpAmt")))
+            GetOpBal = GetOpBal + IIf(IsDBNull((mRst.Item("OpAmt"))), 0, (mRst.Item("OpAmt")))
             LRootCode = mRst.Item("RootCode")
         End While
         mRst.Close()

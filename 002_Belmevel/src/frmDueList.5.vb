@@ -64,7 +64,7 @@ Partial Public Class frmDueList
                 .Item(4, i).Value = Format(lRd("Vdt"), "dd-MMM-yyyy")
                 .Item(5, i).Value = lDays
                 If lCredit Then
-                    .Item(7, i).Value = Format(lDue, "#,###")
+                    .Item(7, i).Value = Format(lDue, "#0.00")
                     .Item("GrDebit", i).Value = "0"
                     lTotCr = lTotCr + lDue
                 Else

@@ -77,7 +77,7 @@ Public Class frmMonthyLedger
         'get the opening balance upto from date
         Dim TempDr As SqlClient.SqlDataReader
         Dim mOpBal As Double
-        mOpBal = GetOpBal(Slcd, Code, DtFrom, False, True, False, False, False)
+        mOpBal = GetOpBal(Slcd, Code, DtFrom, False, True, True, False, False)
         'now prepare the grid for fetching month transactions etc
         If mOpBal > 0 Then
             lblOpeningDebit.Text = Format((mOpBal), "#0.00")

@@ -44,6 +44,12 @@ Partial Public Class frmReceipt
         mVno = LVno
 
         gStrSql = "Select s.*,isnull(a.Name,'') as PName from Sale1 s left join Acm a on s.Slcd = a.Slcd and s.Acno = a.Code where s.Vtype = @Vtype and s.Vdt = @Vdt and s.Vno = @Vno"
+        ' btnSave writes a petty-cash receipt to Trn alone: the party's Cr row stands for its Sale1 row.
+        If LVtype = "R0" Then
+            gStrSql = "Select t.Acno,t.Slcd,isnull(a.Name,'') as PName,t.Amt as BillAmt,t.Amt as AmtRecd,'' as Status,t.Narr as Narr1,'' as Narr2,'' as Narr3,'' as Narr4,'' as Narr5," &
+                      "'' as Narr6,'' as Narr7,'' as Narr8,'' as Narr9,'' as Narr10,'' as ChqNo,t.Vdt as ChqDt,'' as Mode,0 as Dealer,0 as PtVno from Trn t" &
+                      " left join Acm a on t.Slcd = a.Slcd and t.Acno = a.Code where t.Vtype = @Vtype and t.Vdt = @Vdt and t.Vno = @Vno and t.Dc = 'Cr'"
+        End If
         lRd = ParamCommand(gStrSql, "@Vtype", LVtype, "@Vdt", LVdt, "@Vno", LVno).ExecuteReader
         Do While lRd.Read
             Code = lRd("Acno")

@@ -33,6 +33,8 @@ Partial Public Class frmReceipt
         End While
         lRd.Close()
 
+        ' The bills are picked, never typed over: a click that began an edit left "" in the picked row's cells.
+        GridUF.ReadOnly = True
         GridUF.Rows.Clear()
         gStrSql = "Select Vdt,Vtype,Vno,isnull(BillAmt,0)-isnull(AmtRecd,0) as Due,isnull(BillAmt,0) as BillAmt,isnull(Narr1,'') as Narr1,isnull(EInvCount,0) as EInvCount," &
                   "isnull(Status,'') as Status,isnull(NoOfUser,'') as NoOfUser from Sale1 where Slcd = @Slcd and Acno = @Acno and Vtype in ('SB','S0','DN')" &

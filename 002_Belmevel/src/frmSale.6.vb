@@ -154,7 +154,7 @@ Partial Public Class frmSale
             gStrSql = "update Sale1 set AmtRecd = amtrecd - " & LAmt & " where vtype = '" & LSaleType & "' and vdt = '" & LSaleDate & "' and vno = " & LSaleNo
             ExecuteBCA("", gStrSql, 0)
 
-            gStrSql = "delete from adjustment where avtype = '" & LSaleType & "' and avdt = '" & LSaleDate & "' and avno = " & LSaleNo
+            gStrSql = "delete from adjustment where vtype = '" & oldVtype & "' and vdt = '" & oldVdt & "' and vno = " & oldVno & " and avtype = '" & LSaleType & "' and avdt = '" & LSaleDate & "' and avno = " & LSaleNo
             ExecuteBCA("", gStrSql, 0)
         Loop
     End Sub
