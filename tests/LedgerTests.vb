@@ -201,6 +201,11 @@ Public Class LedgerTests
             Run(Sub()
                     Forms.MainScreen.CashDepositedWithdrawnFromBankMenu.PerformClick()
                     Dim f = Forms.frmCashDepositedWithdrawn
+                    ' Exit before an amount is typed closes the form.
+                    f.btnClose.PerformClick()
+                    Assert.True(f.IsDisposed)
+                    Forms.MainScreen.CashDepositedWithdrawnFromBankMenu.PerformClick()
+                    f = Forms.frmCashDepositedWithdrawn
                     f.ESPLTBBankCode.Text = "LTBNK4"
                     Press(f, "ESPLTBBankCode_KeyDown", f.ESPLTBBankCode, Keys.Enter)
                     f.ESPLTBAmount.Text = "4321"

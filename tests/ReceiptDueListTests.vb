@@ -211,6 +211,33 @@ Public Class ReceiptDueListTests
         End Try
     End Sub
 
+    ''' <summary>Exit before an amount closes a new receipt. A bill picked with the keys is the one the receipt
+    ''' is adjusted against: Down moves one row, and Enter picks it and stays on it.</summary>
+    <Fact>
+    Public Sub BillPickedWithTheKeysGetsTheReceipt()
+        LoginAsMaster()
+        Customer(92071, "RDL THETA", 0)
+        Bill(9271, New Date(2026, 6, 1), 92071, 780, 0, "")
+        Bill(9272, New Date(2026, 6, 2), 92071, 500, 0, "")
+        Try
+            Run(Sub()
+                    Dim f = NewReceipt("RDL THETA")
+                    f.btnExit.PerformClick()
+                    Assert.True(f.IsDisposed)
+                    f = NewReceipt("RDL THETA")
+                    Fire(f.GridUF, "KeyDown", New KeyEventArgs(Keys.Down))
+                    Fire(f.GridUF, "KeyDown", New KeyEventArgs(Keys.Enter))
+                    Assert.Equal("Against SB/9272 dt. 02-Jun-2026", f.lblDesc.Text)
+                    f.ESPLTBAmount.Text = "100"
+                    f.ESPLTBNarr1.Text = "KEYS"
+                    f.btnSave.PerformClick()
+                End Sub)
+            Assert.Equal(100D, CDec(TestDb.Scalar("select amt from Adjustment where avtype='SB' and avno=9272")))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>Opens the customer search (Masters, Customer) on the party named.</summary>
     Private Function Search(name As String) As Belmevel.frmCustomerSearch
         Forms.frmReceipt.Dispose()

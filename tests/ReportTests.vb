@@ -130,6 +130,26 @@ Public Class ReportTests
             End Sub)
     End Sub
 
+    ''' <summary>Ledgers with an opening and no postings yet, as every carried ledger starts a year, stand in
+    ''' the sheet at their openings.</summary>
+    <Fact>
+    Public Sub BalanceSheetShowsLedgersWithOnlyAnOpening()
+        LoginAsMaster()
+        NewLedger("K1 OPENING DEPOSIT", NewGroup("K1 OPENING ASSETS", 1), 1, opening:=5000)
+        NewLedger("K1 OPENING LOAN", NewGroup("K1 OPENING LOANS", 2), 2, opening:=-5000)
+        Run(Sub()
+                Dim f = Forms.frmBalanceSheet
+                Try
+                    Forms.MainScreen.BalanceSheetMenu.PerformClick()
+                    f.btnOk.PerformClick()
+                    Assert.Equal(5000D, CDec(f.GridAssets(1, RowOf(f.GridAssets, "K1 OPENING ASSETS")).Value))
+                    Assert.Equal(5000D, CDec(f.GridLiabilities(1, RowOf(f.GridLiabilities, "K1 OPENING LOANS")).Value))
+                Finally
+                    f.Close()
+                End Try
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub ProfitAndLossAndTradingAccountBalanceOutAndPrint()
         LoginAsMaster()
@@ -395,8 +415,8 @@ Public Class ReportTests
             End Sub)
     End Sub
 
-    ''' <summary>As on a date before any posting the assets side has no balances (an empty total); the sheet
-    ''' still shows, with its difference.</summary>
+    ''' <summary>As on a date before any posting only the openings stand (without any, the assets total is
+    ''' empty); the sheet still shows, with its difference on the short side.</summary>
     <Fact>
     Public Sub BalanceSheetWithAnEmptySideShowsItsDifference()
         LoginAsMaster()
@@ -407,7 +427,8 @@ Public Class ReportTests
                     f.dtpTo.Value = Belmevel.gFinYearStartDt.AddYears(-5)
                     f.dtpFrom.Value = f.dtpTo.Value
                     f.btnOk.PerformClick()
-                    Assert.Equal("Difference : 0", f.lblDiffA.Text)
+                    Dim lDiff = Val(f.lblAssets.Text) - Val(f.lblLiabilities.Text)
+                    Assert.Equal("Difference : " & Math.Abs(lDiff), If(lDiff > 0, f.lblDiffL, f.lblDiffA).Text)
                 Finally
                     f.Close()
                 End Try

@@ -17,6 +17,12 @@ Public Class frmCashDepositedWithdrawn
         Me.Close()
     End Sub
 
+    ' Closing validates only the control left last, as on Windows (it was validated when focus left
+    ' it): Mono's close validates every box, and an amount not yet typed kept the form open.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
     Private Sub dtDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtDate.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter

@@ -121,11 +121,20 @@ Partial Public Class frmReceipt
         End If
     End Sub
 
+    ''' <summary>
+    ''' Closing validates only the control left last, as on Windows (it was validated when focus left it):
+    ''' Mono's close validates every box, and an amount not yet typed kept the form open.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' No amount keeps the focus in the box, as the cash deposit's amount does (a message box here came
+    ''' back each time Mono gave the form the focus again, so it could not be left).
+    ''' </summary>
     Private Sub ESPLTBAmount_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ESPLTBAmount.Validating
-        If Val(ESPLTBAmount.Text) <= 0 Then
-            MsgBox("Invalid Amount", MsgBoxStyle.Critical)
-            e.Cancel = True
-        End If
+        If Val(ESPLTBAmount.Text) <= 0 Then e.Cancel = True
     End Sub
 
     ''' <summary>

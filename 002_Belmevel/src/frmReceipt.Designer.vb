@@ -23,7 +23,7 @@ Partial Class frmReceipt
         Dim DataGridViewCellStyle15 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle16 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.gbUF = New System.Windows.Forms.GroupBox()
-        Me.GridUF = New System.Windows.Forms.DataGridView()
+        Me.GridUF = New HandledKeyGridView()
         Me.Vdt = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.No = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Amount = New System.Windows.Forms.DataGridViewTextBoxColumn()

@@ -2,7 +2,7 @@ Partial Class frmSale
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents gbUF As System.Windows.Forms.GroupBox
-    Friend WithEvents GridUF As System.Windows.Forms.DataGridView
+    Friend WithEvents GridUF As HandledKeyGridView
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lblPartyName As System.Windows.Forms.Label
     Friend WithEvents lblDetails As System.Windows.Forms.Label

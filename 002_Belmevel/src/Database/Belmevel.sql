@@ -942,8 +942,9 @@ GO
 
 -- TrnBal '<date>': TempTrnBal gets each ledger's postings up to @date (Dr plus, Cr minus), leaving
 -- out cash = 'Y' memo rows as GetOpBal does. Customer (CL) and supplier (SL) postings are summed
--- into the control ledgers GL -1 and GL -2, as the trial balance keys them. Opening balances are
--- not included; acmbal adds them. The callers drop TempTrnBal first.
+-- into the control ledgers GL -1 and GL -2, as the trial balance keys them. A ledger with an
+-- opening but no postings gets a zero row, so that acmbal lists it. Opening balances are not
+-- included; acmbal adds them. The callers drop TempTrnBal first.
 CREATE PROCEDURE TrnBal @date datetime
 AS
 BEGIN
@@ -956,7 +957,12 @@ BEGIN
                  CASE WHEN t.slcd = 'CL' OR t.slcd = 'SL' THEN 'GL' ELSE t.slcd END AS slcd,
                  CASE WHEN t.dc = 'Dr' THEN t.amt ELSE -t.amt END AS amt
           FROM Trn t
-          WHERE t.vdt <= @date AND t.cash <> 'Y') x
+          WHERE t.vdt <= @date AND t.cash <> 'Y'
+          UNION ALL
+          SELECT CASE a.slcd WHEN 'CL' THEN -1 WHEN 'SL' THEN -2 ELSE a.code END,
+                 CASE WHEN a.slcd = 'CL' OR a.slcd = 'SL' THEN 'GL' ELSE a.slcd END, 0
+          FROM Acm a
+          WHERE ISNULL(a.abop, 0) <> 0) x
     GROUP BY x.slcd, x.acno
 END
 GO

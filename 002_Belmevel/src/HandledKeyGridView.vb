@@ -1,0 +1,12 @@
+''' <summary>
+''' A DataGridView that leaves alone a key its KeyDown handler has handled (SuppressKeyPress), as
+''' Windows does. Mono's grid moves the current cell after KeyDown whatever the handler said, so a
+''' grid whose handler moves the row itself moved two rows, and Enter left the picked row.
+''' </summary>
+Public Class HandledKeyGridView
+    Inherits DataGridView
+
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+        Return e.Handled OrElse MyBase.ProcessDataGridViewKey(e)
+    End Function
+End Class
