@@ -119,7 +119,13 @@ Public Class AdminTests
                     Messages.Clear()
                     f.btnOk.PerformClick()
                     Assert.Equal({"Cannot insert this record as " & vbCrLf & lDate & " has already been marked for another holiday"}, Messages.ToArray())
-                    Assert.Equal("FOUNDATION DAY " & U, f.Grid(1, RowOf(f.Grid, Format(lDate, "dd-MMM-yyyy"), 2)).Value)
+                    Dim lRow = RowOf(f.Grid, Format(lDate, "dd-MMM-yyyy"), 2)
+                    Assert.Equal("FOUNDATION DAY " & U, f.Grid(1, lRow).Value)
+
+                    ' Down moves one row, as the handler moves it: the grid leaves the key alone.
+                    f.Grid.CurrentCell = f.Grid(1, lRow)
+                    Fire(f.Grid, "KeyDown", New KeyEventArgs(Keys.Down))
+                    Assert.Equal(lRow + 1, f.Grid.CurrentRow.Index)
                 End Sub)
             Assert.Equal("FOUNDATION DAY " & U, TestDb.Scalar("select descp from holidays where hdt=@p0", lDate))
             Assert.Equal(1, CInt(TestDb.Scalar("select count(*) from holidays where hdt=@p0", lDate)))

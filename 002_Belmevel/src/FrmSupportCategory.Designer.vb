@@ -26,7 +26,7 @@ Partial Class FrmSupportCategory
         Dim DataGridViewCellStyle10 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle11 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle12 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.Grcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Grname = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.txtName = New System.Windows.Forms.TextBox()
@@ -42,7 +42,7 @@ Partial Class FrmSupportCategory
         Me.txtMacName = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.GridMacID = New System.Windows.Forms.DataGridView()
+        Me.GridMacID = New HandledKeyGridView()
         Me.MacCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.MacName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.MacID = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -354,7 +354,7 @@ Partial Class FrmSupportCategory
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Grid As DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents txtName As TextBox
     Friend WithEvents Label1 As Label
     Friend WithEvents btnsave As Button
@@ -364,7 +364,7 @@ Partial Class FrmSupportCategory
     Friend WithEvents Grname As DataGridViewTextBoxColumn
     Friend WithEvents gbSuppCat As GroupBox
     Friend WithEvents gbMacID As GroupBox
-    Friend WithEvents GridMacID As DataGridView
+    Friend WithEvents GridMacID As HandledKeyGridView
     Friend WithEvents Label3 As Label
     Friend WithEvents MacCode As DataGridViewTextBoxColumn
     Friend WithEvents MacName As DataGridViewTextBoxColumn

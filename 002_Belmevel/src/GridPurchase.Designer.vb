@@ -28,11 +28,11 @@ Partial Class GridPurchase
         Me.btnPrint = New System.Windows.Forms.Button()
         Me.btnClose = New System.Windows.Forms.Button()
         Me.gbExpenses = New System.Windows.Forms.GroupBox()
-        Me.GridExpenses = New System.Windows.Forms.DataGridView()
+        Me.GridExpenses = New HandledKeyGridView()
         Me.lblExpensesCaption = New System.Windows.Forms.Label()
         Me.lblExpenses = New System.Windows.Forms.Label()
         Me.gbIncome = New System.Windows.Forms.GroupBox()
-        Me.GridIncome = New System.Windows.Forms.DataGridView()
+        Me.GridIncome = New HandledKeyGridView()
         Me.lblIncomeCaption = New System.Windows.Forms.Label()
         Me.lblIncome = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -294,8 +294,8 @@ Partial Class GridPurchase
     Friend WithEvents lblIncomeCaption As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents lblAsOn As System.Windows.Forms.Label
-    Friend WithEvents GridExpenses As System.Windows.Forms.DataGridView
-    Friend WithEvents GridIncome As System.Windows.Forms.DataGridView
+    Friend WithEvents GridExpenses As HandledKeyGridView
+    Friend WithEvents GridIncome As HandledKeyGridView
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label

@@ -246,6 +246,12 @@ PROC_ERR:
         Button1.PerformClick()
     End Sub
 
+    ' Closing validates only the active control, as on Windows: Mono's close of the MDI parent
+    ' validates every open form's boxes, and an amount not yet typed kept the program open.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
     Private Sub AboutMenu_Click(sender As Object, e As EventArgs)
         frmAboutBox.ShowDialog()
     End Sub

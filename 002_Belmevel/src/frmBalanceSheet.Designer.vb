@@ -30,11 +30,11 @@ Partial Class frmBalanceSheet
         Me.gbLiabilities = New System.Windows.Forms.GroupBox()
         Me.lblLiabilitiesCaption = New System.Windows.Forms.Label()
         Me.lblLiabilities = New System.Windows.Forms.Label()
-        Me.GridLiabilities = New System.Windows.Forms.DataGridView()
+        Me.GridLiabilities = New HandledKeyGridView()
         Me.gbAssets = New System.Windows.Forms.GroupBox()
         Me.btnPrint = New System.Windows.Forms.Button()
         Me.lblAssetsCaption = New System.Windows.Forms.Label()
-        Me.GridAssets = New System.Windows.Forms.DataGridView()
+        Me.GridAssets = New HandledKeyGridView()
         Me.lblAssets = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.lblAsOn = New System.Windows.Forms.Label()
@@ -390,9 +390,9 @@ Partial Class frmBalanceSheet
     Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents gbLiabilities As System.Windows.Forms.GroupBox
     Friend WithEvents lblLiabilities As System.Windows.Forms.Label
-    Friend WithEvents GridLiabilities As System.Windows.Forms.DataGridView
+    Friend WithEvents GridLiabilities As HandledKeyGridView
     Friend WithEvents gbAssets As System.Windows.Forms.GroupBox
-    Friend WithEvents GridAssets As System.Windows.Forms.DataGridView
+    Friend WithEvents GridAssets As HandledKeyGridView
     Friend WithEvents lblAssets As System.Windows.Forms.Label
     Friend WithEvents lblLiabilitiesCaption As System.Windows.Forms.Label
     Friend WithEvents lblAssetsCaption As System.Windows.Forms.Label

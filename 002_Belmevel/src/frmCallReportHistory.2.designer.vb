@@ -2,7 +2,7 @@ Partial Class frmCallReportHistory
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents btnExit As System.Windows.Forms.Button
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox

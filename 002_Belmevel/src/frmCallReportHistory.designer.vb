@@ -12,7 +12,7 @@ Partial Class frmCallReportHistory
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCallReportHistory))
         Me.btnExit = New System.Windows.Forms.Button()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.GrSrlno = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrAcno = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrCallDate = New System.Windows.Forms.DataGridViewTextBoxColumn()

@@ -33,7 +33,7 @@ Partial Class frmCashDepositWithdrawnPrinting
         Me.Label4 = New System.Windows.Forms.Label()
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnShow = New System.Windows.Forms.Button()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.GrVdt = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrVno = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrDW = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -263,7 +263,7 @@ Partial Class frmCashDepositWithdrawnPrinting
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnShow As System.Windows.Forms.Button
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents GrVdt As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrVno As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrDW As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -21,7 +21,7 @@ Partial Class frmCustomerSearch
     Friend WithEvents mName As DataGridViewTextBoxColumn
     Friend WithEvents Mobile As DataGridViewTextBoxColumn
     Friend WithEvents Email As DataGridViewTextBoxColumn
-    Friend WithEvents GridServices As DataGridView
+    Friend WithEvents GridServices As HandledKeyGridView
     Friend WithEvents gbServices As GroupBox
     Friend WithEvents gbOtherDetails As GroupBox
     Friend WithEvents lblNameChange As Label

@@ -14,14 +14,14 @@ Partial Class frmCustomerSearch
     Friend WithEvents chkActiveOnly As CheckBox
     Friend WithEvents lblGroupName As Label
     Friend WithEvents gbGroupName As GroupBox
-    Friend WithEvents GridGroupName As DataGridView
+    Friend WithEvents GridGroupName As HandledKeyGridView
     Friend WithEvents btnGrNameExit As Button
     Friend WithEvents btnGrNameUpdate As Button
     Friend WithEvents btnGrNameSearch As Button
     Friend WithEvents gbAliasName As GroupBox
     Friend WithEvents btnAliasSearch As Button
     Friend WithEvents btnAliasExit As Button
-    Friend WithEvents GridAliasName As DataGridView
+    Friend WithEvents GridAliasName As HandledKeyGridView
     Friend WithEvents GrSUCol1 As DataGridViewTextBoxColumn
     Friend WithEvents GrSUName As DataGridViewTextBoxColumn
     Friend WithEvents GrSUArea As DataGridViewTextBoxColumn

@@ -35,7 +35,7 @@ Partial Class frmDueList
     Friend WithEvents lblTelephone As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents lblDealer As System.Windows.Forms.Label
     Friend WithEvents btnMail As Button
     Friend WithEvents lblSrlUpto As Label

@@ -59,7 +59,7 @@ Partial Class frmDueList
         Me.Label8 = New System.Windows.Forms.Label()
         Me.lblContactPerson = New System.Windows.Forms.Label()
         Me.lblTelephone = New System.Windows.Forms.Label()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.btnMail = New System.Windows.Forms.Button()
         Me.lblRemark = New System.Windows.Forms.Label()
         Me.btnTrfToOthrAcc = New System.Windows.Forms.Button()

@@ -31,7 +31,7 @@ Partial Class frmGroupDisplay
     Me.Label3 = New System.Windows.Forms.Label()
     Me.lblTillDate = New System.Windows.Forms.Label()
     Me.Label4 = New System.Windows.Forms.Label()
-    Me.Grid = New System.Windows.Forms.DataGridView()
+    Me.Grid = New HandledKeyGridView()
     Me.lblItems = New System.Windows.Forms.Label()
     Me.Label6 = New System.Windows.Forms.Label()
     Me.lblDebit = New System.Windows.Forms.Label()
@@ -310,7 +310,7 @@ Partial Class frmGroupDisplay
   Friend WithEvents Label3 As System.Windows.Forms.Label
   Friend WithEvents lblTillDate As System.Windows.Forms.Label
   Friend WithEvents Label4 As System.Windows.Forms.Label
-  Friend WithEvents Grid As System.Windows.Forms.DataGridView
+  Friend WithEvents Grid As HandledKeyGridView
   Friend WithEvents lblItems As System.Windows.Forms.Label
   Friend WithEvents Label6 As System.Windows.Forms.Label
   Friend WithEvents lblDebit As System.Windows.Forms.Label

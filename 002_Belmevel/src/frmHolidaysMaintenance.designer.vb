@@ -25,7 +25,7 @@ Partial Class frmHolidaysMaintenance
     Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
     Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
     Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-    Me.Grid = New System.Windows.Forms.DataGridView()
+    Me.Grid = New HandledKeyGridView()
     Me.ESPLTBDesc = New ESPLTextBox.ESPLTextBox()
     Me.Label1 = New System.Windows.Forms.Label()
     Me.Label2 = New System.Windows.Forms.Label()
@@ -278,7 +278,7 @@ Partial Class frmHolidaysMaintenance
     Me.PerformLayout()
 
   End Sub
-  Friend WithEvents Grid As DataGridView
+  Friend WithEvents Grid As HandledKeyGridView
   Friend WithEvents ESPLTBDesc As ESPLTextBox.ESPLTextBox
   Friend WithEvents Label1 As Label
   Friend WithEvents Label2 As Label

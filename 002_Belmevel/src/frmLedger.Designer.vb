@@ -39,7 +39,7 @@ Partial Class frmLedger
         Me.btnChkreturnsave = New System.Windows.Forms.Button()
         Me.Label22 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.GrVouNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrDate = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrAccName = New System.Windows.Forms.DataGridViewTextBoxColumn()

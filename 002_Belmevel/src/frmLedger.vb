@@ -47,7 +47,7 @@ Partial Public Class frmLedger
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents DTp1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnExit1 As System.Windows.Forms.Button
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents btnChkReturn As System.Windows.Forms.Button
     Friend WithEvents btnPrint As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button

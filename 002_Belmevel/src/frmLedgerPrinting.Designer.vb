@@ -27,7 +27,7 @@ Partial Class frmLedgerPrinting
         Dim DataGridViewCellStyle13 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.lblTR = New System.Windows.Forms.Label
         Me.lblTotR = New System.Windows.Forms.Label
-        Me.Grid = New System.Windows.Forms.DataGridView
+        Me.Grid = New HandledKeyGridView()
         Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -522,7 +522,7 @@ Partial Class frmLedgerPrinting
     End Sub
     Friend WithEvents lblTR As System.Windows.Forms.Label
     Friend WithEvents lblTotR As System.Windows.Forms.Label
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents btnOk As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker

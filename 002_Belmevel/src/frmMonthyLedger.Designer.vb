@@ -32,7 +32,7 @@ Partial Class frmMonthyLedger
         Me.Label3 = New System.Windows.Forms.Label()
         Me.lblTillDate = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.lblDebit = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.lblCredit = New System.Windows.Forms.Label()
@@ -677,7 +677,7 @@ Partial Class frmMonthyLedger
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents lblTillDate As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents lblDebit As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents lblCredit As System.Windows.Forms.Label

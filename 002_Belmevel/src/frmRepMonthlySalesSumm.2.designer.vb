@@ -8,20 +8,20 @@ Partial Class frmRepMonthlySalesSumm
     Friend WithEvents cmdExit As System.Windows.Forms.Button
     Friend WithEvents ChkListSb As System.Windows.Forms.CheckedListBox
     Friend WithEvents chkListsumm As System.Windows.Forms.CheckedListBox
-    Friend WithEvents GridDealer As System.Windows.Forms.DataGridView
+    Friend WithEvents GridDealer As HandledKeyGridView
     Friend WithEvents GridDetails1 As System.Windows.Forms.DataGridView
     Friend WithEvents GridDetails2 As System.Windows.Forms.DataGridView
-    Friend WithEvents GridMonth As System.Windows.Forms.DataGridView
+    Friend WithEvents GridMonth As HandledKeyGridView
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents GridSMan As System.Windows.Forms.DataGridView
+    Friend WithEvents GridSMan As HandledKeyGridView
     Friend WithEvents GridDetails3 As System.Windows.Forms.DataGridView
     Friend WithEvents dtpto As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpfrom As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblSum As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents gbDet As System.Windows.Forms.GroupBox
     Friend WithEvents lblRecords As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
@@ -36,8 +36,8 @@ Partial Class frmRepMonthlySalesSumm
     Friend WithEvents GridVtype As System.Windows.Forms.DataGridView
     Friend WithEvents lblTotDet As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents GridPT As System.Windows.Forms.DataGridView
-    Friend WithEvents GridRT As System.Windows.Forms.DataGridView
+    Friend WithEvents GridPT As HandledKeyGridView
+    Friend WithEvents GridRT As HandledKeyGridView
     Friend WithEvents GridVtypePT As System.Windows.Forms.DataGridView
     Friend WithEvents GridVtypeRT As System.Windows.Forms.DataGridView
     Friend WithEvents gbdetRT As System.Windows.Forms.GroupBox

@@ -11,7 +11,7 @@ Partial Class frmRepMonthlySalesSumm
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents gbDetPT As System.Windows.Forms.GroupBox
     Friend WithEvents lblTotDet2 As System.Windows.Forms.Label
-    Friend WithEvents GridGltype As System.Windows.Forms.DataGridView
+    Friend WithEvents GridGltype As HandledKeyGridView
     Friend WithEvents GridDetPT As System.Windows.Forms.DataGridView
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents lblTotPaymtDr As System.Windows.Forms.Label
@@ -23,7 +23,7 @@ Partial Class frmRepMonthlySalesSumm
     Friend WithEvents lblTotRcvd As System.Windows.Forms.Label
     Friend WithEvents GridTotal As System.Windows.Forms.DataGridView
     Friend WithEvents lblTotRec As System.Windows.Forms.Label
-    Friend WithEvents GridDate As System.Windows.Forms.DataGridView
+    Friend WithEvents GridDate As HandledKeyGridView
     Friend WithEvents GrDate As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrRec As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrAmt As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -17,7 +17,7 @@ Partial Public Class frmRepMonthlySalesSumm
     Friend WithEvents gbBankWise As GroupBox
     Friend WithEvents btnExitgbBankwise As Button
     Friend WithEvents GridBankMonthwise As DataGridView
-    Friend WithEvents GridBankGroupby As DataGridView
+    Friend WithEvents GridBankGroupby As HandledKeyGridView
     Friend WithEvents GrBankMonthint As DataGridViewTextBoxColumn
     Friend WithEvents GrBankMonthName As DataGridViewTextBoxColumn
     Friend WithEvents GrBankAmt As DataGridViewTextBoxColumn

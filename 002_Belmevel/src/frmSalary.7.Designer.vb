@@ -65,7 +65,7 @@ Partial Class frmSalary
         Me.LblPaid = New System.Windows.Forms.Label()
         Me.Label19 = New System.Windows.Forms.Label()
         Me.lblBalance = New System.Windows.Forms.Label()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.Code = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Slcd = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Status = New System.Windows.Forms.DataGridViewTextBoxColumn()

@@ -15,7 +15,7 @@ Partial Class frmSalary
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents ESPLTBNo As ESPLTextBox.ESPLTextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents lblNoOfDays As System.Windows.Forms.Label
     Friend WithEvents gbEdit As System.Windows.Forms.GroupBox
     Friend WithEvents Label14 As System.Windows.Forms.Label

@@ -28,11 +28,11 @@ Partial Class frmTradingAc
         Me.btnPrint = New System.Windows.Forms.Button()
         Me.btnClose = New System.Windows.Forms.Button()
         Me.gbPurchase = New System.Windows.Forms.GroupBox()
-        Me.Gridpurchase = New System.Windows.Forms.DataGridView()
+        Me.Gridpurchase = New HandledKeyGridView()
         Me.lblPurchaseCaption = New System.Windows.Forms.Label()
         Me.lblPurchase = New System.Windows.Forms.Label()
         Me.gbSale = New System.Windows.Forms.GroupBox()
-        Me.GridSale = New System.Windows.Forms.DataGridView()
+        Me.GridSale = New HandledKeyGridView()
         Me.lblSaleCaption = New System.Windows.Forms.Label()
         Me.lblSale = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -295,8 +295,8 @@ Partial Class frmTradingAc
     Friend WithEvents lblSaleCaption As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents lblAsOn As System.Windows.Forms.Label
-    Friend WithEvents Gridpurchase As System.Windows.Forms.DataGridView
-    Friend WithEvents GridSale As System.Windows.Forms.DataGridView
+    Friend WithEvents Gridpurchase As HandledKeyGridView
+    Friend WithEvents GridSale As HandledKeyGridView
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label

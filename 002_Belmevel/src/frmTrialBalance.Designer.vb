@@ -42,7 +42,7 @@ Partial Class frmTrialBalance
         Me.cmbTrialHead = New System.Windows.Forms.ComboBox()
         Me.btnOk = New System.Windows.Forms.Button()
         Me.btnExit = New System.Windows.Forms.Button()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.GrCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrOpDr = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -491,7 +491,7 @@ Partial Class frmTrialBalance
     Friend WithEvents cmbTrialHead As System.Windows.Forms.ComboBox
     Friend WithEvents btnOk As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents GrCode As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrOpDr As System.Windows.Forms.DataGridViewTextBoxColumn

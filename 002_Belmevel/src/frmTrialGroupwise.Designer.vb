@@ -30,7 +30,7 @@ Partial Class frmTrialGroupwise
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.Label18 = New System.Windows.Forms.Label()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.lblT = New System.Windows.Forms.Label()
         Me.lblTotR = New System.Windows.Forms.Label()

@@ -30,7 +30,7 @@ Partial Public Class frmTrialGroupwise
     Friend WithEvents dtpFrom As DateTimePicker
     Friend WithEvents Label4 As Label
     Friend WithEvents btnOk As Button
-    Friend WithEvents Grid As DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents gbPrint As GroupBox
     Friend WithEvents btnPrint As Button
     Friend WithEvents GroupBox4 As GroupBox

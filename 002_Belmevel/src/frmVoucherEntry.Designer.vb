@@ -47,7 +47,7 @@ Partial Class frmVoucherEntry
         Me.Label7 = New System.Windows.Forms.Label()
         Me.ESPLTBAmount = New ESPLTextBox.ESPLTextBox()
         Me.btnAdd = New System.Windows.Forms.Button()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.GrDC = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GrName = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -599,7 +599,7 @@ Partial Class frmVoucherEntry
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents ESPLTBAmount As ESPLTextBox.ESPLTextBox
     Friend WithEvents btnAdd As System.Windows.Forms.Button
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents GrDC As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrCode As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GrName As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -47,7 +47,7 @@ Partial Class frmrepCommPaymentDetail
         Me.lblfrom = New System.Windows.Forms.Label()
         Me.lblto = New System.Windows.Forms.Label()
         Me.dtpto = New System.Windows.Forms.DateTimePicker()
-        Me.Grid = New System.Windows.Forms.DataGridView()
+        Me.Grid = New HandledKeyGridView()
         Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -497,7 +497,7 @@ Partial Class frmrepCommPaymentDetail
     Friend WithEvents cmbsalesman As System.Windows.Forms.ComboBox
     Friend WithEvents lbldealer As System.Windows.Forms.Label
     Friend WithEvents lblsalesman As System.Windows.Forms.Label
-    Friend WithEvents Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid As HandledKeyGridView
     Friend WithEvents GridDetails As System.Windows.Forms.DataGridView
     Friend WithEvents btnPrint As System.Windows.Forms.Button
     Friend WithEvents lblTds As System.Windows.Forms.Label
