@@ -238,6 +238,33 @@ Public Class ReceiptDueListTests
         End Try
     End Sub
 
+    ''' <summary>Enter in the party's ledger opens the highlighted bill and leaves the highlight on it; the
+    ''' bill's Exit returns to that row.</summary>
+    <Fact>
+    Public Sub BillOpenedFromTheLedgerReturnsToItsRow()
+        LoginAsMaster()
+        Area(9208, "RDL AREA EIGHT")
+        Customer(92081, "RDL IOTA", 9208)
+        TestDb.Execute("update Acm set regdate=@p0,amcdate=@p0 where code=92081", New Date(2026, 4, 1))
+        Bill(9281, New Date(2026, 6, 1), 92081, 1000, 0, "")
+        Bill(9282, New Date(2026, 6, 2), 92081, 2000, 0, "")
+        Try
+            Run(Sub()
+                    Dim l = Forms.frmLedger
+                    l.Code = 92081 : l.mSlcd = "CL" : l.Caption = "RDL IOTA" : l.Type = ""
+                    Belmevel.ShowForm(l, Forms.MainScreen)
+                    l.Grid.CurrentCell = l.Grid(0, 0)
+                    Fire(l.Grid, "KeyDown", New KeyEventArgs(Keys.Enter))
+                    Assert.Equal("9281 0", Forms.frmSale.ESPLTBNo.Text & " " & l.Grid.CurrentRow.Index)
+                    Forms.frmSale.btnExit.PerformClick()
+                End Sub)
+            Run(Sub() Assert.Equal(0, Forms.frmLedger.Grid.CurrentRow.Index))
+        Finally
+            Run(Sub() Forms.frmLedger.Close())
+            CloseForms()
+        End Try
+    End Sub
+
     ''' <summary>Opens the customer search (Masters, Customer) on the party named.</summary>
     Private Function Search(name As String) As Belmevel.frmCustomerSearch
         Forms.frmReceipt.Dispose()

@@ -79,6 +79,10 @@ Public Class ReportTests2
                     ' Billed 1180 + 500 + 2360, received 1180.
                     Assert.Equal("3,500 4,040 1,180 2,860", String.Join(" ", f.lblSum.Text, f.lblBillAmt.Text, f.lblAmtRvd.Text, f.lblAmtPen.Text))
 
+                    ' A click on May begins no edit (only code edits the grid), so the next key reaches KeyDown.
+                    Dim lCell = f.GridMonth.GetCellDisplayRectangle(1, lMay, False)
+                    Fire(f.GridMonth, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, lCell.X + 2, lCell.Y + 2, 0))
+                    Assert.False(f.GridMonth.IsCurrentCellInEditMode)
                     ' Enter on May lists its bills day by day; a day's row keeps that day's bill.
                     f.GridMonth.CurrentCell = f.GridMonth.Item(1, lMay)
                     Raise(f, "GridMonth_KeyDown", f.GridMonth, New KeyEventArgs(Keys.Enter))

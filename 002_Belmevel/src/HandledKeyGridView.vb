@@ -9,4 +9,11 @@ Public Class HandledKeyGridView
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
         Return e.Handled OrElse MyBase.ProcessDataGridViewKey(e)
     End Function
+
+    ' Nor does a click begin an edit in a grid that only code may edit (EditProgrammatically), as on
+    ' Windows: Mono's began one, and the next key then moved the row without KeyDown.
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        e.Cancel = EditMode = DataGridViewEditMode.EditProgrammatically
+        MyBase.OnCellBeginEdit(e)
+    End Sub
 End Class

@@ -35,8 +35,14 @@ Partial Public Class frmLedger
         PickDetails()
     End Sub
 
+    ''' <summary>The account PickDetails listed last (slcd and code).</summary>
+    Private mListed As String
+
+    ''' <summary>The account already listed (a bill's Exit returns to it) keeps the row it was on.</summary>
     Private Sub Reopen()
+        Dim lRow As Integer = If(mListed = mSlcd & mCode And Grid.CurrentRow IsNot Nothing, Grid.CurrentRow.Index, -1)
         frmLedger_Load(Nothing, Nothing)
+        If lRow >= 0 And lRow < Grid.RowCount Then Grid.CurrentCell = Grid(0, lRow) : PickGridDetail()
         Activate()
     End Sub
 
@@ -214,6 +220,7 @@ Partial Public Class frmLedger
 
         Grid.CurrentCell = Grid(0, IIf(i > 0, i - 1, 0))
         PickGridDetail()
+        mListed = mSlcd & mCode
     End Sub
 
     ''' <summary>
