@@ -245,7 +245,8 @@ Public Class ReceiptDueListTests
         LoginAsMaster()
         Area(9208, "RDL AREA EIGHT")
         Customer(92081, "RDL IOTA", 9208)
-        TestDb.Execute("update Acm set regdate=@p0,amcdate=@p0 where code=92081", New Date(2026, 4, 1))
+        TestDb.Execute("update Acm set regdate=@p0,amcdate=@p0 where code=92081", New Date(2025, 4, 1))
+        Bill(9280, New Date(2026, 3, 10), 92081, 500, 0, "")
         Bill(9281, New Date(2026, 6, 1), 92081, 1000, 0, "")
         Bill(9282, New Date(2026, 6, 2), 92081, 2000, 0, "")
         Try
@@ -253,12 +254,14 @@ Public Class ReceiptDueListTests
                     Dim l = Forms.frmLedger
                     l.Code = 92081 : l.mSlcd = "CL" : l.Caption = "RDL IOTA" : l.Type = ""
                     Belmevel.ShowForm(l, Forms.MainScreen)
-                    l.Grid.CurrentCell = l.Grid(0, 0)
+                    Fire(l.lblSubtract, "Click", EventArgs.Empty)
+                    l.Grid.CurrentCell = l.Grid(0, 1)
                     Fire(l.Grid, "KeyDown", New KeyEventArgs(Keys.Enter))
-                    Assert.Equal("9281 0", Forms.frmSale.ESPLTBNo.Text & " " & l.Grid.CurrentRow.Index)
+                    Assert.Equal("9281 1", Forms.frmSale.ESPLTBNo.Text & " " & l.Grid.CurrentRow.Index)
                     Forms.frmSale.btnExit.PerformClick()
                 End Sub)
-            Run(Sub() Assert.Equal(0, Forms.frmLedger.Grid.CurrentRow.Index))
+            ' The period widened by (-) stays, and so does the bill's row.
+            Run(Sub() Assert.Equal("01-Apr-2025 SB/9281", Format(Forms.frmLedger.dtpFrom.Value, "dd-MMM-yyyy") & " " & Forms.frmLedger.Grid.CurrentRow.Cells(0).Value))
         Finally
             Run(Sub() Forms.frmLedger.Close())
             CloseForms()

@@ -38,9 +38,13 @@ Partial Public Class frmLedger
     ''' <summary>The account PickDetails listed last (slcd and code).</summary>
     Private mListed As String
 
-    ''' <summary>The account already listed (a bill's Exit returns to it) keeps the row it was on.</summary>
+    ''' <summary>
+    ''' The account already listed (a bill's Exit returns to it) keeps the period it shows, unless
+    ''' the caller set one, and the row it was on.
+    ''' </summary>
     Private Sub Reopen()
         Dim lRow As Integer = If(mListed = mSlcd & mCode And Grid.CurrentRow IsNot Nothing, Grid.CurrentRow.Index, -1)
+        If lRow >= 0 Then pWithValues = True
         frmLedger_Load(Nothing, Nothing)
         If lRow >= 0 And lRow < Grid.RowCount Then Grid.CurrentCell = Grid(0, lRow) : PickGridDetail()
         Activate()
