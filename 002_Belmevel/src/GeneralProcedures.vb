@@ -111,6 +111,7 @@ err_handler:
         lMyEdr = gClsDA.GetRecords(gStrSql)
         While lMyEdr.Read()
             If lMyEdr("GSTNO") <> "" Then
+                lMyEdr.Close()
                 gStrSql = "select * from EInvoice where Vtype='" & aVtype & "' and vno=" & aVno & " and vdt='" & aVdt & "' and UploadMsg='ACT'"
                 lMyEdr = gClsDA.GetRecords(gStrSql)
                 If lMyEdr.HasRows Then eInvoiceGenStatus = True
@@ -119,6 +120,7 @@ err_handler:
                 If aSkipUnReg Then eInvoiceGenStatus = True
             End If
         End While
+        lMyEdr.Close()
         Return eInvoiceGenStatus
     End Function
 
@@ -378,8 +380,13 @@ Step_2:
                 gStrSql = "Select * from ICICIQRCode where MerchantTranID = '" & lGSTVno & "'"
                 LMyDR = gClsDA.GetRecords(gStrSql)
                 If LMyDR.HasRows = False Then
-                    If MsgBox("QR Code not Generated, Want to Print...", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = vbNo Then Exit Sub
+                    If MsgBox("QR Code not Generated, Want to Print...", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = vbNo Then
+                        LMyDR.Close()
+                        ShowHideMessage(False, "D", "")
+                        Exit Sub
+                    End If
                 End If
+                LMyDR.Close()
             End If
         End If
 
@@ -605,6 +612,7 @@ Step_2:
                     End Using
                 End While
             End If
+            LMyDR.Close()
         End If
         '------------------------------------------------------------------------------------------------------
         xlapp.sheets("Sheet1").Select()  'To Make first sheet Default once file opened
@@ -1116,14 +1124,17 @@ Err_Handler:
 
         gStrSql = "select count(Name) as totCount,name from acm with (nolock) where (code = " & lCode & " or cunit = " & lCode & ") and status <> '*' group by name having count(*) > 1"
         Lmydr = gClsDA.GetRecords(gStrSql, gSqlTransaction)
-        While Lmydr.Read
+        Dim lDtNames As New DataTable
+        lDtNames.Load(Lmydr)
+        Lmydr.Close()
+        For Each lRow As DataRow In lDtNames.Rows
             gStrSql = "with cte as (select ROW_NUMBER() over (order by case when status <> '*' then 0 else 1 end,case when cunit = -1 then 0 else 1 end,code) as r1,name,code,addons,Groupcode from acm with (nolock) where name = @Name and (code = " & lCode & " or cunit = " & lCode & ") ) " _
-            & " update cte set addons = " & Lmydr("totCount") & ",groupcode = -1 where r1 =1"
-            ExecuteBCAWithParams(gStrSql, BCAParam("@Name", Lmydr("name").ToString))
+            & " update cte set addons = " & lRow("totCount") & ",groupcode = -1 where r1 =1"
+            ExecuteBCAWithParams(gStrSql, BCAParam("@Name", lRow("name").ToString))
             gStrSql = "with cte as (select ROW_NUMBER() over (order by case when status <> '*' then 0 else 1 end,case when cunit = -1 then 0 else 1 end,code) as r1,name,code,addons,Groupcode from acm with (nolock) where name = @Name and (code = " & lCode & " or cunit = " & lCode & ") ) " _
             & "  update c  set c.groupcode =c1.code from cte c inner join cte c1 on c.name = c1.name where c1.r1 = 1 and c.r1 > 1"
-            ExecuteBCAWithParams(gStrSql, BCAParam("@Name", Lmydr("name").ToString))
-        End While
+            ExecuteBCAWithParams(gStrSql, BCAParam("@Name", lRow("name").ToString))
+        Next
     End Sub
 
     Public Function GetQtrStartDt(ByVal lDate As Date)
