@@ -12,20 +12,22 @@ Public Class RSADecryption
         Dim encryptedData As Byte() = Convert.FromBase64String(encPayload)
 
         ' PFX dosyasını (p12) yükle
-        Dim cert As New X509Certificate2(pfxFilePath, pfxPassword)
-        ' PrivateKey is read only after this check, so a public-only certificate fails here with a
-        ' clear message.
-        If Not cert.HasPrivateKey Then
-            Throw New InvalidOperationException("The certificate does not contain a private key.")
-        End If
+        Using cert As New X509Certificate2(pfxFilePath, pfxPassword)
+            ' PrivateKey is read only after this check, so a public-only certificate fails here with a
+            ' clear message.
+            If Not cert.HasPrivateKey Then
+                Throw New InvalidOperationException("The certificate does not contain a private key.")
+            End If
 
-        ' Özel anahtarı al
-        Dim rsaProvider As RSACryptoServiceProvider = CType(cert.PrivateKey, RSACryptoServiceProvider)
+            ' Özel anahtarı al
+            Using rsaProvider As RSA = cert.GetRSAPrivateKey()
 
-        ' Verileri çöz
-        Dim decryptedData As Byte() = rsaProvider.Decrypt(encryptedData, False) ' OAEP kullanılmıyor
+                ' Verileri çöz
+                Dim decryptedData As Byte() = rsaProvider.Decrypt(encryptedData, RSAEncryptionPadding.Pkcs1) ' OAEP kullanılmıyor
 
-        ' Çözülmüş veriyi string'e dönüştür
-        Return Encoding.UTF8.GetString(decryptedData)
+                ' Çözülmüş veriyi string'e dönüştür
+                Return Encoding.UTF8.GetString(decryptedData)
+            End Using
+        End Using
     End Function
 End Class
