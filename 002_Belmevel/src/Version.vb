@@ -85,7 +85,7 @@ Module Version
             Case 489
                 ' SQL Server refuses to drop a column while its default constraint exists, so the
                 ' constraint is dropped first.
-                gStrSql = "alter table Acm drop constraint DF__Acm__PharmarackY__3E3ECB4C"
+                gStrSql = "declare @n sysname; select @n = d.name from sys.default_constraints d join sys.columns c on c.object_id = d.parent_object_id and c.column_id = d.parent_column_id where d.parent_object_id = object_id('Acm') and c.name = 'PharmarackYear'; if @n is not null exec('alter table Acm drop constraint [' + @n + ']')"
                 ExecuteBCA("A", gStrSql, 0)
                 gStrSql = "alter table Acm drop column PharmarackYear"
                 ExecuteBCA("A", gStrSql, 0)
