@@ -102,7 +102,7 @@ Public Class frmAreaSearch
     Private Sub frmAreaSearch_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         CheckTag()
         ' CheckTag leaves row 0 current; this restores the row remembered by Edit.
-        Grid.CurrentCell = Grid.Item(1, mCurrRow)
+        If mCurrRow < Grid.RowCount Then Grid.CurrentCell = Grid.Item(1, mCurrRow)
         txtSearch.Focus()
     End Sub
 
@@ -170,6 +170,7 @@ Public Class frmAreaSearch
             If mySqlRdr.Item("NodeAMC").ToString <> "0" Then Grid.Item("NodeAMC", I).Value = mySqlRdr.Item("NodeAMC").ToString
             I = I + 1
         End While
+        mySqlRdr.Close()
         PickMstDetails()
     End Sub
 
@@ -191,7 +192,7 @@ Public Class frmAreaSearch
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString) <= 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) <= 0 Then Exit Sub
         ' Remembered so Activated can reselect this row after the master form closes.
         mCurrRow = Grid.CurrentRow.Index
         frmAreaMaster.Code = Val(Grid.CurrentRow.Cells(3).Value.ToString)
@@ -201,7 +202,7 @@ Public Class frmAreaSearch
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim mySqlRdr As SqlClient.SqlDataReader
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString) <= 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) <= 0 Then Exit Sub
         ' The default button is No.
         If MsgBox("Want to delete " & Grid.CurrentRow.Cells(0).Value.ToString, MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ' Any acm row using this area blocks the delete; the password is only asked after this
