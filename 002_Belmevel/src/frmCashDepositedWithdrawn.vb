@@ -8,7 +8,7 @@ Public Class frmCashDepositedWithdrawn
     Private Sub frmCashDepositedWithdrawn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mAcno = gDefBank
         dtDate.Value = gServerDate
-        lblDay.Text = WeekdayName(Weekday(gServerDate, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
+        lblDay.Text = WeekdayName(Weekday(gServerDate, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
         ClearForm()
         Pick(mAcno, , True, False)
     End Sub
@@ -38,7 +38,7 @@ Public Class frmCashDepositedWithdrawn
     End Sub
 
     Private Sub dtDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtDate.Validated
-        lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
+        lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
     End Sub
 
     ''' <summary>
@@ -197,7 +197,7 @@ Public Class frmCashDepositedWithdrawn
 
     Private Sub dtDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtDate.Validating
         If GenaralDataProcedures.DtValidation(dtDate.Value.ToShortDateString, False, False) Then
-            dtDate.Focus()
+            e.Cancel = True
             Exit Sub
         End If
     End Sub
