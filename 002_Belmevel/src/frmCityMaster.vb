@@ -73,6 +73,7 @@ Public Class frmCityMaster
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If ESPLTBAltercode.Text = "" Then ESPLTBAltercode.Focus() : Exit Sub
+        If CheckAlterCode(ESPLTBAltercode, "City", IIf(Mode = "A", 0, Code), Trim(ESPLTBAltercode.Text), Trim(ESPLTBName.Text)) Then Exit Sub
         If Trim(ESPLTBName.Text) = "" Then MessageBox.Show("Name is mandatory", "Mandatory fields", MessageBoxButtons.OK, MessageBoxIcon.Warning) : ESPLTBName.Focus() : Exit Sub
         ' Index 0 counts as no state chosen.
         If cmbState.SelectedIndex = 0 Then MessageBox.Show("Invalid State", "Mandatory fields", MessageBoxButtons.OK, MessageBoxIcon.Warning) : cmbState.Focus() : Exit Sub
