@@ -107,7 +107,7 @@ EnterPressed:
     Private Sub frmCitySearch_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CheckTag()
         ' mCurrRow is saved by btnEdit, so the edited row is selected again on return.
-        Grid.CurrentCell() = Grid.Item(1, mCurrRow)
+        If mCurrRow < Grid.RowCount Then Grid.CurrentCell() = Grid.Item(1, mCurrRow)
         txtSearch.Focus()
     End Sub
 
@@ -165,6 +165,7 @@ EnterPressed:
             Grid.Item(5, mRow).Value = mDRef.Item("mtag").ToString
             mRow = mRow + 1
         End While
+        mDRef.Close()
         PickMstDetails()
     End Sub
 
@@ -187,7 +188,7 @@ EnterPressed:
     End Sub
     Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         ' Blank rows give code 0, so they and code 1 are never edited.
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString) < 2 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) < 2 Then Exit Sub
         mCurrRow = Grid.CurrentRow.Index
         frmCityMaster.Code = Val(Grid.CurrentRow.Cells(3).Value.ToString)
         frmCityMaster.Mode = "M"
@@ -197,7 +198,7 @@ EnterPressed:
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim mDRef As SqlDataReader
         ' Blank rows give code 0, so they and code 1 are never deleted.
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString) < 2 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) < 2 Then Exit Sub
         If MsgBox("Want to delete " & Grid.CurrentRow.Cells(0).Value.ToString, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
         ' Any acm row using this city blocks the delete before a password is asked for.
         gStrSql = "select * from acm where city= " & Val(Grid.CurrentRow.Cells(3).Value.ToString)
