@@ -169,6 +169,7 @@ Partial Public Class frmCustomerMaster
             While mReader.Read
                 txtInvName.Text = mReader.Item("name").ToString
             End While
+            mReader.Close()
         End If
 
         ' A code of 0 means the field is not set, so its lookup is skipped. PickType always runs,
