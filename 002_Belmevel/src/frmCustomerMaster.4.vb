@@ -45,8 +45,8 @@ Partial Public Class frmCustomerMaster
     Private Function PickCity(Optional ByVal LCode As Long = 0, Optional ByVal LName As String = "", Optional ByVal Load As Boolean = False) As Boolean
         Dim dtrTemp As SqlClient.SqlDataReader
         Dim mState As Integer = 0
-        ' With no code, the city is matched by name, not by alter code.
-        gStrSql = "Select * from city where " & IIf(LCode = 0, " name = '" & Replace(Trim(ESPLTBCityCode.Text), "'", "''") & "'", " code = " & LCode)
+        ' With no code, the city is matched by the typed alter code, with quotes doubled.
+        gStrSql = "Select * from city where " & IIf(LCode = 0, " altercode = '" & Replace(Trim(ESPLTBCityCode.Text), "'", "''") & "'", " code = " & LCode)
         dtrTemp = gClsDA.GetRecords(gStrSql)
         While dtrTemp.Read
             ESPLTBCityCode.Text = dtrTemp.Item("Altercode").ToString
@@ -308,8 +308,8 @@ Partial Public Class frmCustomerMaster
                     SendKeys.Send("{Tab}")
                 Else
                     Call PickSMan(, Trim(ESPLTBSmanCode.Text))
+                    If Not (mDefDealerCode = 0) Then Call PickDealer(mDefDealerCode)
                 End If
-                If Not (mDefDealerCode = 0) Then Call PickDealer(mDefDealerCode)
         End Select
     End Sub
 
