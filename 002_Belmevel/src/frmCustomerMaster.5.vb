@@ -48,13 +48,13 @@ Partial Public Class frmCustomerMaster
             txtname.Focus()
             Exit Sub
         End If
+        If txtmobile.Text.Length <> 10 And txtmobile.Text <> "" Then txtmobile.Focus() : Exit Sub
         If mmodecontact = "A" Then
-            ' The row index o only moves forward: for each of the five columns in turn it skips
-            ' rows whose cell in that column is filled. The chosen row is the first one reached
-            ' this way that has a blank cell. The scan stops only on a blank cell, so the grid
-            ' must hold a blank row below the filled ones.
+            ' The row index o only moves forward: it skips rows whose name or mobile is filled.
+            ' The chosen row is the first one reached this way with both blank. The scan stops
+            ' only on such a row, so the grid must hold a blank row below the filled ones.
             Do While i < 5
-                Do While GridContact(i, o).Value <> ""
+                Do While GridContact(0, o).Value <> "" Or GridContact(1, o).Value <> ""
                     o = o + 1
                 Loop
                 i = i + 1
@@ -197,7 +197,7 @@ Partial Public Class frmCustomerMaster
         End If
     End Sub
 
-    Private Sub ESPLTBStatus_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ESPLTBStatus.KeyDown
+    Private Sub ESPLTBStatus_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ESPLTBStatus.KeyUp
         If Trim(ESPLTBStatus.Text) = "*" Then
             ' A status of "*" marks the customer inactive, which needs an inactive date.
             dtpInactiveDate.Visible = (True)
@@ -218,6 +218,7 @@ Partial Public Class frmCustomerMaster
                 ' values stay unchanged.
                 mMainUnitArea = LReader.Item("state")
             Loop
+            LReader.Close()
         Else
             txtInvName.Text = ""
             ' Unticking clears the main unit area back to 0.
@@ -292,7 +293,7 @@ Partial Public Class frmCustomerMaster
     Private Sub dtpRemarks_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dtpRemarks.KeyDown
         If e.KeyCode = Keys.Enter Then
             lblDay.Visible = True
-            lblDay.Text = WeekdayName(Weekday(dtpRemarks.Value), False, FirstDayOfWeek.System)
+            lblDay.Text = WeekdayName(Weekday(dtpRemarks.Value), False, FirstDayOfWeek.Sunday)
             ' On a holiday, focus stays on the date so it can be changed.
             If CheckHoliday(dtpRemarks.Value, True) = True Then Exit Sub
             SendKeys.Send("{tab}")
