@@ -129,6 +129,8 @@ ErrHandler:
                 Resume Next
 
         End Select
+        If Not rssearch Is Nothing AndAlso Not rssearch.IsClosed Then rssearch.Close()
+        Call ShowHideMessage(False, "D", "")
         MsgBox(Err.Description)
         BtnExportToExcel.Enabled = True
     End Sub
