@@ -52,6 +52,7 @@ Partial Public Class frmCustomerSearch
         While mySqlReader.Read
             lblInputValue.Text = Format(mySqlReader("eInvCount"), "#,##,###")
         End While
+        mySqlReader.Close()
         gStrSql = "select count(distinct(acno)) from ServicesCount where Type='EI' and isnull(Tag,'') <> 'Y'"
         ' Counts distinct acno, so it can exceed the grid rows when unmatched acnos share one NULL
         ' group.
@@ -156,7 +157,8 @@ Partial Public Class frmCustomerSearch
         ' Enter and double-click act by the current mode. Pending and party-wise grids both hold
         ' the customer code in column 0, and it is copied to txtSearch.
         If mButtonCaption = "PendEInvCount" Or mButtonCaption = "EInvPartyWiseCount" Then
-            txtSearch.Text = GridServiceCount.Item(0, GridServiceCount.CurrentRow.Index).Value
+            txtSearch.Text = Convert.ToString(GridServiceCount.Item(0, GridServiceCount.CurrentRow.Index).Value)
+            If txtSearch.Text = "" Then Exit Sub
             If mButtonCaption = "PendEInvCount" Then
                 gAutoInvType = "EINVOICE"
 
