@@ -80,7 +80,7 @@ Public Class frmDealerSearch
     ''' </summary>
     Private Sub frmDealerSearch_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         CheckTag()
-        Grid.CurrentCell = Grid(0, mCurrRow)
+        If mCurrRow < Grid.RowCount Then Grid.CurrentCell = Grid(0, mCurrRow)
         txtSearch.Focus()
     End Sub
 
@@ -176,7 +176,7 @@ Public Class frmDealerSearch
     End Sub
 
     Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) = 0 Then Exit Sub
         mCurrRow = Grid.CurrentRow.Index
         frmDealerMaster.Code = Val(Grid.CurrentRow.Cells(3).Value.ToString)
         frmDealerMaster.Mode = "M"
@@ -184,7 +184,7 @@ Public Class frmDealerSearch
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) = 0 Then Exit Sub
         If MsgBox("Want to delete " & Grid.CurrentRow.Cells(0).Value.ToString, MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ' A dealer still referenced by any acm row is not deleted.
         gStrSQL = "select * from acm where dealer= " & Val(Grid.CurrentRow.Cells(3).Value.ToString)
