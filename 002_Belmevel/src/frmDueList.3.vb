@@ -69,7 +69,7 @@ Partial Public Class frmDueList
                     End If
                 End If
 
-                lblNarr.Text = Grid.Item("GrNarr", Grid.CurrentRow.Index + 1).Value
+                If Grid.CurrentRow.Index < Grid.RowCount - 1 Then lblNarr.Text = Grid.Item("GrNarr", Grid.CurrentRow.Index + 1).Value
             Case Keys.F7
                 btnPrint.PerformClick()
             Case Keys.F8
@@ -168,8 +168,9 @@ Partial Public Class frmDueList
         Dim rsTemp As SqlDataReader
         ' The remark is read back from acm so the grid shows the stored value.
         rsTemp = gClsDA.GetRecords("select RemarksUser from acm where slcd = 'CL' and code=" & Val(Grid.CurrentRow.Cells("GrCode").Value))
-        rsTemp.Read()
-        Grid.Item("GrRemarksUser", Grid.CurrentRow.Index).Value = rsTemp.Item("RemarksUser")
+        If rsTemp.Read() Then
+            Grid.Item("GrRemarksUser", Grid.CurrentRow.Index).Value = rsTemp.Item("RemarksUser")
+        End If
         rsTemp.Close()
         pickmstdetails()
     End Sub
@@ -192,8 +193,9 @@ Partial Public Class frmDueList
         Grid.CurrentCell = Grid.Item(1, CurrRow)
         Dim rsTemp As SqlDataReader
         rsTemp = gClsDA.GetRecords("select RemarksMsg from acm where slcd = 'CL' and code=" & Val(Grid.CurrentRow.Cells("GrCode").Value))
-        rsTemp.Read()
-        Grid.Item("GrRemarks", Grid.CurrentRow.Index).Value = rsTemp.Item("RemarksMsg")
+        If rsTemp.Read() Then
+            Grid.Item("GrRemarks", Grid.CurrentRow.Index).Value = rsTemp.Item("RemarksMsg")
+        End If
         rsTemp.Close()
         pickmstdetails()
 
@@ -238,6 +240,7 @@ Partial Public Class frmDueList
         ' The box holds a row count and is turned into the last index. Example: 50 reads rows 0 to
         ' 49. A count of 0 or 1 still reads row 0.
         If MaxClRow > 0 Then MaxClRow = MaxClRow - 1
+        If MaxClRow > Grid.RowCount - 1 Then MaxClRow = Grid.RowCount - 1
         ' Temp rows are keyed by machine plus sysip and form name, so other machines' report data
         ' is untouched.
         gStrSql = "delete from TempReportTable where SysMark = '" & gMachineName & sysip & "' and RepMark = '" & Me.Name & "'"
