@@ -285,12 +285,12 @@ Partial Public Class frmDueList
                 CustRemarksHO = "# " & CustRemarksHO
             End If
             ' Rows with voucher number 0 are skipped, as are rows outside the inclusive day and
-            ' debit ranges. A blank upper bound reads as 0.
+            ' debit ranges. A blank upper bound sets no limit.
             If sVno = 0 Then GoTo AcMas
             If Days < FrmDays Then GoTo AcMas
-            If Days > ToDays Then GoTo AcMas
+            If Trim(ESPLTBDaysL.Text) <> "" AndAlso Days > ToDays Then GoTo AcMas
             If sDebit < FrmAmt Then GoTo AcMas
-            If sDebit > ToAmt Then GoTo AcMas
+            If Trim(ESPLTBDebitL.Text) <> "" AndAlso sDebit > ToAmt Then GoTo AcMas
             gStrSql = "insert into TempReportTable(SysMark,RepMark,strField1,strField2,strField3,strField4,strField5,strfield6,intField1,intField2,intField3,intField4,dtField1,decField1,decField2,decField3," _
                     & " decField4,strfield7,strfield8,strfield9,strfield10,strfield12,strfield13,intfield25,strfield14,strfield15)" _
                     & " values('" & gMachineName & sysip & "','" & Me.Name & "','" & Replace(VType, "'", "''") & "','" & Replace(Narr, "'", "''") & "','" & Replace(CustFullName, "'", "''") & "','" & Replace(CustId, "'", "''") _

@@ -18,7 +18,7 @@ Partial Public Class frmDueList
         CType(gRPT.ReportDefinition.ReportObjects("Caption"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = Me.Text.ToUpper
         ' The quotes make the summary a formula string literal; only its first 20 characters are
         ' kept.
-        gRPT.DataDefinition.FormulaFields("Filters").Text = "'" & Mid(Trim(lblFilters.Text), 1, 20) & "'"
+        gRPT.DataDefinition.FormulaFields("Filters").Text = "'" & Replace(Mid(Trim(lblFilters.Text), 1, 20), "'", "''") & "'"
         btnPrint.Enabled = True
         btnMail.Enabled = True
         Grid.Focus()
@@ -29,12 +29,12 @@ Partial Public Class frmDueList
         GenaralDataProcedures.ShowHideMessage(False, "D", "")
     End Sub
     ''' <summary>
-    ''' Cancel holds focus while the G value exceeds L; Val reads blank text as 0.
+    ''' Cancel holds focus while the G value exceeds a non-blank L; Val reads blank text as 0.
     ''' </summary>
     Private Sub DaysValidating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles ESPLTBDaysG.Validating, ESPLTBDaysL.Validating
-        e.Cancel = Val(ESPLTBDaysG.Text) > Val(ESPLTBDaysL.Text)
+        e.Cancel = Trim(ESPLTBDaysL.Text) <> "" AndAlso Val(ESPLTBDaysG.Text) > Val(ESPLTBDaysL.Text)
     End Sub
     Private Sub DebitValidating(ByVal sender As Object, ByVal e As CancelEventArgs) Handles ESPLTBDebitG.Validating, ESPLTBDebitL.Validating
-        e.Cancel = Val(ESPLTBDebitG.Text) > Val(ESPLTBDebitL.Text)
+        e.Cancel = Trim(ESPLTBDebitL.Text) <> "" AndAlso Val(ESPLTBDebitG.Text) > Val(ESPLTBDebitL.Text)
     End Sub
 End Class
