@@ -72,15 +72,17 @@ Public Class frmGroupDisplay
 
     Dim DtTable As DataTable
     DtTable = gClsDA.GetRecordsGrid(gStrSql).Tables(0)
+    lblItems.Text = DtTable.Rows.Count
     ' Pads with blank rows up to 35 in all, so the grid fills the screen; e.g. 10 rows gets 25
     ' blank rows.
     If DtTable.Rows.Count < 34 Then
       For I = DtTable.Rows.Count To 34
-        DtTable.Rows.Add("")
+        DtTable.Rows.Add("", "", "")
       Next
     End If
     Me.Grid.DataSource = DtTable
     InitGrid()
+    SetTotals()
   End Sub
   Public Sub PickDetails()
     Dim RecCount As Long
@@ -142,7 +144,7 @@ Public Class frmGroupDisplay
         Dim frmNewGrpDis As New frmGroupDisplay
         ' Only rows from RetGroupDetails carry 'G' in column 5. Rows from PickDetails hold 1 or 2
         ' there, so they always open the monthly ledger.
-        If Grid(5, Grid.CurrentRow.Index).Value = "G" Then
+        If Convert.ToString(Grid(5, Grid.CurrentRow.Index).Value) = "G" Then
           With frmNewGrpDis
             .lblGroup.Text = Trim(Grid(0, Grid.CurrentRow.Index).Value).ToUpper
             .lblUnder.Text = lblGroup.Text
@@ -166,7 +168,7 @@ Public Class frmGroupDisplay
             .lblUnder.Text = lblGroup.Text
             .lblTillDate.Text = lblTillDate.Text
             .Code = Grid(3, Grid.CurrentRow.Index).Value
-            .Slcd = Grid(6, Grid.CurrentRow.Index).Value
+            .Slcd = Grid(CInt(IIf(Grid.ColumnCount > 6, 6, 4)), Grid.CurrentRow.Index).Value
             .DtFrom = DtFrom
             .DtTo = DtTo
             .lblGroupDebit.Text = Format(Math.Abs(Val(Grid(1, Grid.CurrentRow.Index).Value)), "#0.00")
