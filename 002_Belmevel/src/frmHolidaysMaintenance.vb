@@ -35,13 +35,14 @@ Public Class frmHolidaysMaintenance
         Dim vReader As SqlClient.SqlDataReader
         Dim i As Int16 = 0
 
-        ' Rows are fixed at 34, and the loop writes row i without adding rows, so only up to 34
-        ' holidays fit. Unused rows stay blank, and code that reads column 2 exits on them.
+        ' Rows start at 34, and the loop adds a row whenever row i does not exist yet, so any
+        ' number of holidays fit. Unused rows stay blank, and code that reads column 2 exits on them.
         Grid.RowCount = 34
 
         gStrSql = "Select convert(varchar(10),hdt,103),descp,hdt,Fixed from holidays order by hdt"
         vReader = gClsDA.GetRecords(gStrSql)
         Do While vReader.Read
+            If i >= Grid.RowCount Then Grid.RowCount = i + 1
             ' Column 0 is for display (dd/mm/yyyy, plus " (Fixed)"). Column 2 holds hdt as
             ' dd-MMM-yyyy and is the key used by the edit and delete statements.
             Grid(0, i).Value = vReader(0).ToString & IIf(vReader(3).ToString = "Y", " (Fixed)", "")
@@ -59,6 +60,7 @@ Public Class frmHolidaysMaintenance
 
             i = i + 1
         Loop
+        vReader.Close()
         ' After an edit, the edited row is reselected; otherwise the first row is.
         Grid.CurrentCell = Grid(1, IIf(mFlag = "E", mCurrRow, 0))
         PickMstDetails()
@@ -84,9 +86,7 @@ Public Class frmHolidaysMaintenance
         mFlag = "E"
         ESPLTBDesc.Enabled = True
         dtpDate.Enabled = True
-        btnOk.Enabled = True
-        btnCancel.Enabled = True
-        chkFixed.Enabled = True
+        Call EnableDiableButtons(True)
 
         dtpDate.Value = Grid(2, Grid.CurrentRow.Index).Value
         ESPLTBDesc.Text = Grid(1, Grid.CurrentRow.Index).Value
@@ -116,11 +116,11 @@ Public Class frmHolidaysMaintenance
         End If
 
         ' In add mode, any existing row on the chosen date blocks the insert. In edit mode, a
-        ' match is not treated as a conflict.
+        ' match is not treated as a conflict only when it is the row being edited.
         gStrSql = "Select * from holidays where hdt = '" & Format(dtpDate.Value, "dd-MMM-yyyy") & "'"
         Dim vReader As SqlClient.SqlDataReader = gClsDA.GetRecords(gStrSql)
         Do While vReader.Read
-            If mFlag = "E" Then
+            If mFlag = "E" AndAlso Format(dtpDate.Value, "dd-MMM-yyyy") = CStr(Grid(2, mCurrRow).Value) Then
                 vReader.Close()
                 Exit Do
             Else
@@ -139,9 +139,9 @@ Public Class frmHolidaysMaintenance
             GoTo Final
         End If
 
-        ' The where clause uses column 2 of the current row, which is the date before editing,
+        ' The where clause uses column 2 of the edited row, which is the date before editing,
         ' since dtpDate may hold a new one.
-        gStrSql = "update holidays set hdt='" & Format(dtpDate.Value, "dd-MMM-yyyy") & "',descp='" & Replace(Trim(ESPLTBDesc.Text), "'", "''") & "',Fixed='" & IIf(chkFixed.Checked, "Y", "N") & "'where hdt='" & Grid(2, Grid.CurrentRow.Index).Value & "'"
+        gStrSql = "update holidays set hdt='" & Format(dtpDate.Value, "dd-MMM-yyyy") & "',descp='" & Replace(Trim(ESPLTBDesc.Text), "'", "''") & "',Fixed='" & IIf(chkFixed.Checked, "Y", "N") & "'where hdt='" & Grid(2, mCurrRow).Value & "'"
         ExecuteBCA("A", gStrSql, 0)
 
 Final:
