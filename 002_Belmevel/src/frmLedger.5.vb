@@ -73,6 +73,7 @@ Partial Public Class frmLedger
                     .Cells(itnwcutrwn, 5).Value = rndRead.Item("Qty").ToString
                     itnwcutrwn = itnwcutrwn + 1
                 End While
+                rndRead.Close()
                 ' Code Over Here For Item Wise SubHead Posting Where Debit/Credit Done By User
                 RwN = itnwcutrwn
                 C = C + 1
