@@ -4,6 +4,7 @@ Partial Public Class frmLedger
     Inherits System.Windows.Forms.Form
 
     Private Sub cmdItemExcel_Click(sender As Object, e As EventArgs)
+        If Grid.CurrentRow Is Nothing Then : Exit Sub : End If
         If Grid.CurrentRow.Cells("GrVouNo").Value = "" Then : Exit Sub : End If
         LdgrToExcelWithItems()
     End Sub
