@@ -208,6 +208,7 @@ Partial Public Class frmLedger
 
         If mRS.HasRows = True Then
             MessageBox.Show("Already Reversed...", "Belmevel", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            mRS.Close()
             Exit Sub
         Else
             mRS.Close()
@@ -257,7 +258,7 @@ Partial Public Class frmLedger
         ExecuteBCA("", gStrSql, 0)
 
         'Update sale1
-        gStrSql = "update s1 set s1.AmtRecd = s1.AmtRecd - a.Amt from sale1 s1 inner join Adjustment a on (s1.vno = a.avno and s1.vdt = a.avdt and s1.Vtype = a.avtype) where a.Vtype = 'TR'and a.vno = " & lVno
+        gStrSql = "update s1 set s1.AmtRecd = s1.AmtRecd - a.Amt from sale1 s1 inner join Adjustment a on (s1.vno = a.avno and s1.vdt = a.avdt and s1.Vtype = a.avtype) where a.Vtype = 'TR'and a.vno = " & lVno & " and a.vdt='" & lVdt & "'"
         ExecuteBCA("C", gStrSql, 0)
 
         gStrSql = "drop table zzTmpAdjTR" : ExecuteBCA("A", gStrSql, 0)
@@ -287,14 +288,15 @@ Partial Public Class frmLedger
         End If
         lVtype = Grid(7, Grid.CurrentRow.Index).Value
         lVno = Grid(9, Grid.CurrentRow.Index).Value
+        Dim lOldDate As String = Format(Grid(8, Grid.CurrentRow.Index).Value, "dd-MMM-yyyy")
 
-        ' These three updates match on type and number only, with no date. All rows with that type
-        ' and number in Sale1, Adjustment and Trn are moved to the new date.
-        gStrSql = "update sale1 set vdt='" & lNewDate & "' where vtype='" & Replace(lVtype, "'", "''") & "' and vno=" & lVno
+        ' These three updates match on type, number and the current date. All rows with that type,
+        ' number and date in Sale1, Adjustment and Trn are moved to the new date.
+        gStrSql = "update sale1 set vdt='" & lNewDate & "' where vtype='" & Replace(lVtype, "'", "''") & "' and vno=" & lVno & " and vdt='" & lOldDate & "'"
         ExecuteBCA("B", gStrSql, 0)
-        gStrSql = "update adjustment set vdt='" & lNewDate & "' where vtype='" & Replace(lVtype, "'", "''") & "' and vno=" & lVno
+        gStrSql = "update adjustment set vdt='" & lNewDate & "' where vtype='" & Replace(lVtype, "'", "''") & "' and vno=" & lVno & " and vdt='" & lOldDate & "'"
         ExecuteBCA("", gStrSql, 0)
-        gStrSql = "update trn set vdt='" & lNewDate & "' where vtype='" & Replace(lVtype, "'", "''") & "' and vno=" & lVno
+        gStrSql = "update trn set vdt='" & lNewDate & "' where vtype='" & Replace(lVtype, "'", "''") & "' and vno=" & lVno & " and vdt='" & lOldDate & "'"
         ExecuteBCA("C", gStrSql, 0)
 
         ' The row index is kept so the cursor can return to the same position after PickDetails
@@ -336,6 +338,7 @@ Partial Public Class frmLedger
         While mRs.Read
             mRsGSTNO = mRs("GSTNO")
         End While
+        mRs.Close()
 
         ' Me.Code selects the customer account (Slcd 'CL') whose current GSTNO replaces the one on
         ' the invoice.
@@ -344,6 +347,7 @@ Partial Public Class frmLedger
         While mRs.Read
             mNewGST = mRs("GSTNO")
         End While
+        mRs.Close()
 
         ' In VB an unset String compares equal to "". So if neither query returned a row, or both
         ' numbers are blank, this counts as no change.
