@@ -81,9 +81,13 @@ Public Class frmLedgerMasterSalePur
         While mSqlRet.Read
             txtName.Text = mSqlRet("Name").ToString
             ' "C" selects index 1 and any other value selects "L". Setting the index raises
-            ' SelectedIndexChanged, so a "C" account shows the form-required field again even
+            ' SelectedIndexChanged, so the form-required field is hidden again for the codes
             ' where Load hid it.
             cmbType.SelectedIndex = IIf(mSqlRet("type").ToString = "C", 1, 0)
+            If Code = -25 OrElse Code = -21 OrElse Code = -20 OrElse Code > 0 Then
+                Label9.Visible = False
+                txtFormReq.Visible = False
+            End If
             txtDesc.Text = mSqlRet("Address").ToString
             txtStatus.Text = mSqlRet("Status").ToString
             txtFormReq.Text = mSqlRet("creditcard").ToString
