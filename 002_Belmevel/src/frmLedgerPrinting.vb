@@ -406,6 +406,7 @@ Public Class frmLedgerPrinting
                     curdrcr = IIf(Balance > 0, " Dr", " Cr")
                     curbalance = Format(Math.Abs(Balance), "#0.00") & curdrcr
                 Else
+                    curdrcr = ""
                     curbalance = "-"
                 End If
             Else
@@ -425,6 +426,7 @@ Public Class frmLedgerPrinting
                     curdrcr = IIf(Balance > 0, " Dr", " Cr")
                     curbalance = Format(Math.Abs(Balance), "#0.00") & curdrcr
                 Else
+                    curdrcr = ""
                     curbalance = "-"
                 End If
                 gStrSql = "update TempReportTable set strfield12 ='" & curbalance & "',decfield8=" & Math.Abs(Balance) & ",strfield11 ='" & curdrcr & "' where TempReportTable.SysMark = '" & gMachineName & sysip & "' and TempReportTable.RepMark = '" & Me.Name & "' and rec = " & crec("rec") & " and intfield1=" & K
