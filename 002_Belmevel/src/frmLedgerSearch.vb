@@ -67,7 +67,7 @@ Public Class frmLedgerSearch
 
     Private Sub frmLedgerSearch_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Restores the row saved in mCurrRow before a child form was opened.
-        Grid.CurrentCell = Grid(1, mCurrRow)
+        Grid.CurrentCell = Grid(1, Math.Min(mCurrRow, Grid.RowCount - 1))
         If mSlcd = "PA" Then lblPersonal.Visible = True Else lblPersonal.Visible = False
         ' A global flag asks for a reload on return. It is cleared after one reload so later
         ' activations don't repeat it.
@@ -191,7 +191,7 @@ Public Class frmLedgerSearch
             End With
         End While
         lRec.Close()
-        Grid.CurrentCell = Grid(0, mCurrRow)
+        Grid.CurrentCell = Grid(0, Math.Min(mCurrRow, Grid.RowCount - 1))
         PickMstDetails()
         ' Balances are recomputed from transactions for income, expense, sale and non-book
         ' personal accounts.
@@ -253,7 +253,7 @@ Public Class frmLedgerSearch
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         txtSearch.Focus()
         ' A code of 0 means a blank row.
-        If Val(Grid.CurrentRow.Cells(2).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(2).Value)) = 0 Then Exit Sub
         mCurrRow = Grid.CurrentRow.Index
         If Slcd = "GL" Then
             Select Case GLType
@@ -287,14 +287,16 @@ Public Class frmLedgerSearch
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         txtSearch.Focus()
         ' Only positive codes can be deleted.
-        If Val(Grid.CurrentRow.Cells(2).Value.ToString) <= 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(2).Value)) <= 0 Then Exit Sub
         If CheckDelValidity("GL", Val(Grid.CurrentRow.Cells(2).Value)) = False Then Exit Sub
         ' DefaultButton2 makes No the default answer.
         If (MsgBox("Want to delete " + Grid.CurrentRow.Cells(0).Value.ToString, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)) = MsgBoxResult.No Then Exit Sub
         If CheckDeletePassword() = False Then Exit Sub
         gStrSql = "delete from acm where code = " & Val(Grid.CurrentRow.Cells(2).Value.ToString)
         ExecuteBCA("A", gStrSql, 0)
-        ' Clearing the search reloads the list through TextChanged when it held text.
+        ' Clearing the search reloads the list through TextChanged when it held text; an empty
+        ' box reloads it directly.
+        If txtSearch.Text = "" Then PickDetails()
         txtSearch.Text = ""
     End Sub
     Private Sub PickMstDetails()
@@ -459,7 +461,7 @@ Public Class frmLedgerSearch
 
     Private Sub btnLedger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLedger.Click
         txtSearch.Focus()
-        If Val(Grid.CurrentRow.Cells(2).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(2).Value)) = 0 Then Exit Sub
         mCurrRow = Grid.CurrentRow.Index
         frmLedger.Code = Val(Grid.CurrentRow.Cells(2).Value.ToString)
         frmLedger.mSlcd = Slcd
