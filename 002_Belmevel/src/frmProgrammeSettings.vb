@@ -17,17 +17,16 @@ Public Class frmProgrammeSettings
         Dim ldblESILimit As Double
 
         lStrInvprnt = Trim(txtPrintedInv.Text)
-        ' Text is converted to Double implicitly, so an empty or non-numeric box throws here
-        ' instead of saving 0.
-        lDblminwage = Trim(txtwage.Text)
-        lDblPFper = Trim(txtPFper.Text)
-        lDblESIper = Trim(txtESIper.Text)
-        lDblBasicPf = Trim(txtbasicPF.Text)
-        lDblCmpPFper = Trim(txtCompPF.Text)
-        lDblCmpESIper = Trim(txtCompESI.Text)
+        ' Val reads the leading number, so an empty or non-numeric box saves as 0.
+        lDblminwage = Val(Trim(txtwage.Text))
+        lDblPFper = Val(Trim(txtPFper.Text))
+        lDblESIper = Val(Trim(txtESIper.Text))
+        lDblBasicPf = Val(Trim(txtbasicPF.Text))
+        lDblCmpPFper = Val(Trim(txtCompPF.Text))
+        lDblCmpESIper = Val(Trim(txtCompESI.Text))
         lStrEsBackup = txtBackupPath.Text
-        ' CInt throws on an empty box; the KeyPress handler below limits typed input to 0, 1 or 2.
-        lintPrntDest = CInt(txtPrntDest.Text)
+        ' An empty box saves as 0; the KeyPress handler below limits typed input to 0, 1 or 2.
+        lintPrntDest = CInt(Val(txtPrntDest.Text))
         lStrSmsApi1 = txtSmsAPI1.Text
         lStrSmsApi2 = txtSmsAPI2.Text
         lStrSmsApi3 = txtSmsAPI3.Text
