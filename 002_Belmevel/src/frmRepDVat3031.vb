@@ -20,7 +20,7 @@ Public Class frmRepDVat3031
         CmbMonth.Items.Add("Oct - Dec") 'Oct to Dec
         CmbMonth.Items.Add("Jan - Mar") 'Jan to Mar
         ' Selects the quarter before the server date's quarter. Index 0 is Apr-Jun, so January to
-        ' March selects Oct-Dec.
+        ' March selects Oct-Dec of the previous year.
         If DateAndTime.Month(gServerDate) = 1 Or DateAndTime.Month(gServerDate) = 2 Or DateAndTime.Month(gServerDate) = 3 Then
             Me.CmbMonth.SelectedIndex = 2
         ElseIf DateAndTime.Month(gServerDate) = 4 Or DateAndTime.Month(gServerDate) = 5 Or DateAndTime.Month(gServerDate) = 6 Then
@@ -31,6 +31,7 @@ Public Class frmRepDVat3031
             Me.CmbMonth.SelectedIndex = 1
         End If
         LoadYear()
+        If DateAndTime.Month(gServerDate) <= 3 Then Me.CmbYear.SelectedIndex = Me.CmbYear.SelectedIndex - 1
     End Sub
     Public Sub LoadYear()
         Me.CmbYear.Items.Insert(0, "")
@@ -45,6 +46,7 @@ Public Class frmRepDVat3031
     ''' </summary>
     Public Sub ChangeFromToDate()
         Dim MonthI As Integer
+        If Not IsDate("01-" & MonthName(1, False) & "-" & CmbYear.Text) Then Exit Sub
         For MonthI = 0 To CmbMonth.Items.Count - 1
             If CmbMonth.SelectedIndex = 0 Then
                 dtpFrom.Value = CDate("01-" & MonthName(4, False) & "-" & CmbYear.Text)
@@ -237,6 +239,12 @@ L0:     Select Case Err.Number
                 Resume Next
         End Select
         MsgBox(Err.Description)
+        If mReader IsNot Nothing AndAlso Not mReader.IsClosed Then mReader.Close()
+        If exApp IsNot Nothing Then
+            exApp.Quit()
+            exApp = Nothing
+        End If
+        ShowHideMessage(False)
     End Sub
 
 End Class
