@@ -286,7 +286,11 @@ Partial Public Class frmRepMonthlySalesSumm
         ' Row 0 always exists here because the result is padded to at least five rows. Making it
         ' current lets FillGridBankMonthwise read the account number from CurrentRow.
         GridBankGroupby.CurrentCell = GridBankGroupby.Item(1, 0)
-        FillGridBankMonthwise()
+        If GridBankGroupby.Item(1, 0).Value.ToString = "" Then
+            GridBankMonthwise.Rows.Clear()
+        Else
+            FillGridBankMonthwise()
+        End If
     End Sub
     Private Sub FillGridBankMonthwise()
         GridBankMonthwise.ColumnHeadersDefaultCellStyle.Font = New Font("Times New Roman", 12, FontStyle.Bold)
