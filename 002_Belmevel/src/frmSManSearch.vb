@@ -94,7 +94,9 @@ Public Class frmSManSearch
     ''' </summary>
     Private Sub frmSManSearch_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Call CheckTag()
-        Grid.CurrentCell = Grid.Item(1, mCurrRow)
+        If mCurrRow < Grid.RowCount Then
+            Grid.CurrentCell = Grid.Item(1, mCurrRow)
+        End If
         txtSearch.Focus()
     End Sub
     Private Sub frmSManSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -202,7 +204,7 @@ Public Class frmSManSearch
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         ' Blank rows give code 0 and are ignored.
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString()) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) = 0 Then Exit Sub
 
         mCurrRow = Grid.CurrentRow.Index
         frmSManMaster.Code = Val(Grid.CurrentRow.Cells(3).Value.ToString())
@@ -213,7 +215,7 @@ Public Class frmSManSearch
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        If Val(Grid.CurrentRow.Cells(3).Value.ToString()) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(3).Value)) = 0 Then Exit Sub
         If MsgBox("Want to delete " & Grid.CurrentRow.Cells(0).Value.ToString(), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
         'Check whether this SalesMan is already assigned for Customer
         gStrSql = "select * from acm where sman= " & Val(Grid.CurrentRow.Cells(3).Value.ToString())
