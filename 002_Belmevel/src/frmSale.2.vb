@@ -177,7 +177,6 @@ Partial Public Class frmSale
             btnSave.Enabled = False
             btnDelete.Enabled = False
             If mInvoked Then
-                mInvoked = False
                 dtDate.Enabled = False
                 Exit Sub
             Else
@@ -401,8 +400,8 @@ Partial Public Class frmSale
                 If mVtype = "S0" And gUser = "MASTER" Then
                     If MsgBox("Want to delete ?", vbYesNo + MsgBoxStyle.Critical + vbDefaultButton2) = vbYes Then
                         mSno = Me.GridUF.Item(4, GridUF.CurrentRow.Index).Value
-                        gStrSql = "Delete from sale1 where vtype='" & mVtype & "' and vno=" & mSno : GeneralProcedures.ExecuteBCA("B", gStrSql, 0)
-                        gStrSql = "Delete from trn where vtype='" & mVtype & "' and vno=" & mSno : GeneralProcedures.ExecuteBCA("C", gStrSql, 0)
+                        gStrSql = "Delete from sale1 where vtype='" & mVtype & "' and vno=" & mSno & " and vdt='" & Me.GridUF.Item(0, GridUF.CurrentRow.Index).Value & "'" : GeneralProcedures.ExecuteBCA("B", gStrSql, 0)
+                        gStrSql = "Delete from trn where vtype='" & mVtype & "' and vno=" & mSno & " and vdt='" & Me.GridUF.Item(0, GridUF.CurrentRow.Index).Value & "'" : GeneralProcedures.ExecuteBCA("C", gStrSql, 0)
                         FillUF()
                     End If
                 End If
