@@ -72,6 +72,7 @@ Partial Public Class frmSale
         ' isnull turns a missing EInvCount into 0, so mEInvCount, a Long, always gets a number.
         gStrSql = "Select isnull(EInvCount,0) as eInvCount,* from Sale1 where Vtype = '" & Replace(LVtype, "'", "''") & "' and Vdt = '" & LVdt & "' and Vno = " & LVno
         Dim mReader As SqlClient.SqlDataReader = gClsDA.GetRecords(gStrSql)
+        Try
         ' If several rows match, the last one's values remain. If none match, the fields keep
         ' whatever they held before.
         Do While mReader.Read
@@ -84,7 +85,7 @@ Partial Public Class frmSale
             mOldAmt = Val(ESPLTBAmt.Text)
             mAmtRecd = mReader.Item("AmtRecd")
             mStatus = mReader.Item("Status").ToString
-            mEInvCount = mReader.Item("EInvCount")
+            mEInvCount = mReader.Item("eInvCount")
             If mInvoked Then txtNoOfUser.Text = mReader.Item("NoOfUser")
 
             If Val(mAmtRecd) <> 0 Then
@@ -174,7 +175,9 @@ Partial Public Class frmSale
 
             txtRemarks.Text = mReader.Item("PerRemarks").ToString
         Loop
+        Finally
         mReader.Close()
+        End Try
 
         ' The commission amounts are rounded to whole rupees. For example, 12345.50 at 5% gives
         ' 617.275, shown as "617".
