@@ -87,9 +87,8 @@ BillAmtAgain:
         ElseIf rbCash.Checked = True Then
             lVtype = "S0"
             lCash = -21
-            ' The Challan prefix and the cleared tenth narration are written back to the form
-            ' before the confirmation prompt.
-            ESPLTBNarr1.Text = "Challan-" & ESPLTBNarr1.Text
+            ' The cleared tenth narration is written back to the form before the confirmation
+            ' prompt. The Challan prefix is added only to the narration that is stored.
             ESPLTBNarr10.Text = ""
         ElseIf rbAMC.Checked = True Then
             lVtype = "SB"
@@ -123,7 +122,7 @@ BillAmtAgain:
             Exit Sub
         End If
 
-        ' Save stays disabled for the rest of this run, so a second click cannot start another
+        ' Save stays disabled while this save runs, so a second click cannot start another
         ' save.
         btnSave.Enabled = False
 
@@ -137,7 +136,7 @@ BillAmtAgain:
         lTaxAmt = Val(ESPLTBTaxAmt.Text)
         mBillAmt = Val(ESPLTBBillAmt.Text)
 
-        lAccNarr1 = Trim(ESPLTBNarr1.Text)
+        lAccNarr1 = Trim(IIf(rbCash.Checked = True, "Challan-", "") & ESPLTBNarr1.Text)
         lAccNarr2 = Trim(ESPLTBNarr2.Text)
         lAccNarr3 = Trim(ESPLTBNarr3.Text)
         lAccNarr4 = Trim(ESPLTBNarr4.Text)
@@ -178,6 +177,7 @@ BillAmtAgain:
 
             If mBillAmt = 0 And mAmtRecd <> 0 Then              'Transaction Firewall 1
                 MsgBox("Cannot cancel" & vbCrLf & "Amount received against this Invoice", MsgBoxStyle.Information)
+                btnSave.Enabled = True
                 ESPLTBQty.Focus()
                 Exit Sub
             End If
@@ -298,6 +298,7 @@ BillAmtAgain:
                     MsgBox("Bill amount cannot be less than Amount received", MsgBoxStyle.Information)
 
                     ESPLTBRate.Text = Format(mAmtRecd, "#0.00")
+                    btnSave.Enabled = True : ESPLTBRate.Enabled = True
                     ESPLTBRate.Focus()
                     Exit Sub
                 End If
