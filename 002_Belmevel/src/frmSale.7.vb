@@ -225,10 +225,12 @@ Partial Public Class frmSale
                             gStrSql = "select * from Sale1 where (Vtype='SB' or Vtype='S0') and Status='ServiceInv' and Vdt >= '" & lfyrFrom1 & "' and Acno=" & Code
                             Dim dR As SqlDataReader = gClsDa.GetRecords(gStrSql)
                             If dR.HasRows = True Then
+                                dR.Close()
                                 MsgBox("Service Invoice already Generated ....", MsgBoxStyle.Critical)
                                 Me.Close()
                                 Exit Sub
                             End If
+                            dR.Close()
                             gStrSql = "Select isnull(sum(AMCAmt),0) as AMCAmt from AcmServices where AMCAmt > 99 and Acno=" & Code
                             dR = gClsDa.GetRecords(gStrSql)
                             If dR.HasRows = True Then
