@@ -118,6 +118,7 @@ Partial Public Class frmSale
                                             gStrSql = "delete from ICICIQRCode where merchantTranId = '" & Replace(merchantTranId.Trim, "'", "''") & "'"
                                             GeneralProcedures.ExecuteBCA("A", gStrSql, 0)
                                         End If
+                                        reader.Close()
 
                                         ' PayLoad stores the plain JSON request, not the encrypted
                                         ' body. LogDate takes the UTC date while mTime takes the
@@ -131,15 +132,19 @@ Partial Public Class frmSale
 
                             End If
 
-                            ' This runs after any response that raised no HttpRequestException,
-                            ' including non-success status codes and duplicate-ID replies. Such a
+                            ' This runs after any success status response, including
+                            ' duplicate-ID replies. Such a
                             ' sale then drops out of the unsynced query above.
-                            gStrSql = "update Sale1 set SyncMark = '#' where GSTVno = '" & Replace(dr("GSTVno").ToString().Trim(), "'", "''") & "'"
-                            GeneralProcedures.ExecuteBCA("A", gStrSql, 0)
+                            If iciciResponse.IsSuccessStatusCode Then
+                                gStrSql = "update Sale1 set SyncMark = '#' where GSTVno = '" & Replace(dr("GSTVno").ToString().Trim(), "'", "''") & "'"
+                                GeneralProcedures.ExecuteBCA("A", gStrSql, 0)
+                            End If
 
                         Catch ex As HttpRequestException
                             ' A transport failure skips the SyncMark update, so the sale stays
                             ' unsynced and a later call picks it up again.
+                            Continue For
+                        Catch ex As AggregateException When TypeOf ex.InnerException Is HttpRequestException
                             Continue For
                         End Try
                     End Using
