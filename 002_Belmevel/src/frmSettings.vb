@@ -83,6 +83,9 @@ Public Class frmSettings
         ElseIf lvItems.Items(7).Selected Then
             lblCaptions.Text = "Voucher Narrations"
             lblDescription.Text = "Settings related to Voucher Narrations used in Printing"""
+        ElseIf lvItems.Items(8).Selected Then
+            lblCaptions.Text = "Machine ID Master"
+            lblDescription.Text = "Settings related to Machine ID Master"
         Else
             lblCaptions.Text = ""
             lblDescription.Text = ""
