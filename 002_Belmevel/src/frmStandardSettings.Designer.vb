@@ -601,7 +601,7 @@ Partial Class frmStandardSettings
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.CancelButton = Me.Cancel_Button
+        Me.CancelButton = Me.Button1
         Me.ClientSize = New System.Drawing.Size(1018, 404)
         Me.ControlBox = False
         Me.Controls.Add(Me.TableLayoutPanel2)
