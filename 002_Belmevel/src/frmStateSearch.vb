@@ -77,7 +77,7 @@ Public Class frmStateSearch
 
     Private Sub frmStateSearch_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Restores the row saved by Edit when coming back from the master form.
-        grid.CurrentCell = grid.Item(1, mCurrRow)
+        If mCurrRow < grid.RowCount Then grid.CurrentCell = grid.Item(1, mCurrRow)
         txtSearch.Focus()
     End Sub
 
@@ -120,6 +120,7 @@ Public Class frmStateSearch
             grid.Item(5, I).Value = mDr("code").ToString
             I = I + 1
         End While
+        mDr.Close()
         PickMstDetails()
     End Sub
     Private Sub PickMstDetails()
@@ -174,7 +175,7 @@ Public Class frmStateSearch
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
 
-        If Val(grid.CurrentRow.Cells(5).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(grid.CurrentRow.Cells(5).Value)) = 0 Then Exit Sub
         ' Saved so Activated can reselect this row.
         mCurrRow = grid.CurrentRow.Index
         frmStateMaster.Code = Val(grid.CurrentRow.Cells(5).Value.ToString)
@@ -185,7 +186,7 @@ Public Class frmStateSearch
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
         Dim mDr As SqlClient.SqlDataReader
-        If Val(grid.CurrentRow.Cells(5).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(grid.CurrentRow.Cells(5).Value)) = 0 Then Exit Sub
 
         If MsgBox("Want to delete " & grid.CurrentRow.Cells(0).Value.ToString, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
 
