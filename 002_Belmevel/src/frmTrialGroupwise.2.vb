@@ -24,7 +24,7 @@ Partial Public Class frmTrialGroupwise
             ' Nets the CL ledger's openings into GL account -1 as an absolute amount plus a side.
             ' Example: D 500 and C 800 give -300, stored as 300 with 'C'. A net of zero is stored
             ' as 'C'.
-            gStrSql = "select sum(case when acm.dc='D' then abop else -abop end) AS NetAbop, case when sum(case when acm.dc='D' then abop else -abop end) > 0 then 'D' else 'C' end as DrCr from acm where acm.slcd='CL'"
+            gStrSql = "select isnull(sum(case when acm.dc='D' then abop else -abop end),0) AS NetAbop, case when sum(case when acm.dc='D' then abop else -abop end) > 0 then 'D' else 'C' end as DrCr from acm where acm.slcd='CL'"
             lDr = gClsDA.GetRecords(gStrSql, gSqlTransaction)
             While lDr.Read
                 gStrSql = "update acm set abop = " & Math.Abs((lDr("NetAbop"))) & ",Dc='" & lDr("DrCr") & "' where code = -1 and slcd='GL' "
@@ -57,7 +57,7 @@ Partial Public Class frmTrialGroupwise
 
             ' GL asset and liability accounts with a nonzero opening but no movement get a zero
             ' row, so they still reach the trial balance.
-            gStrSql = "insert into temptrnbal(acno,mamt,slcd,type) select a.code,0,a.slcd,'' from acm a left join temptrnbal t on a.code=t.acno where a.slcd <> 'PA' and a.rootcode in (1,2) and a.abop <> 0 and a.slcd='GL' and t.acno is null"
+            gStrSql = "insert into temptrnbal(acno,mamt,slcd,type) select a.code,0,a.slcd,'' from acm a left join temptrnbal t on a.code=t.acno and a.slcd=t.slcd where a.slcd <> 'PA' and a.rootcode in (1,2) and a.abop <> 0 and a.slcd='GL' and t.acno is null"
             ExecuteBCA(" ", gStrSql, 0)
 
             ' A zero amount is marked Dr.
