@@ -201,6 +201,7 @@ lBackup:
         i = 0
 
         While Grid.Item(1, i).Value <> ""
+            mTotalRec = 0
             If Grid.Item(11, i).Value = "G" Then
                 Grid.CurrentCell = Grid.Item(1, i)
                 PickDetailNew()
