@@ -147,18 +147,18 @@ Partial Public Class frmTrialGroupwise
             If lblD.Visible = True Then
                 .Cells(lTotRow, 1).Value = "Difference : "
                 ' The Difference goes under Debit or Credit by whichever on-screen total label
-                ' shares lblDff's Left position. All three pairs are compared against lblDff.
+                ' shares its difference label's Left position. Each pair is compared against its own difference label.
                 If lblTotalDr.Left = lblDff.Left Then
                     .Cells(lTotRow, 2).Value = lblDff.Text
                 Else
                     .Cells(lTotRow, 3).Value = lblDff.Text
                 End If
-                If Label20.Left = lblDff.Left Then
+                If Label20.Left = Label24.Left Then
                     .Cells(lTotRow, 4).Value = Label24.Text
                 Else
                     .Cells(lTotRow, 5).Value = Label24.Text
                 End If
-                If Label22.Left = lblDff.Left Then
+                If Label22.Left = Label23.Left Then
                     .Cells(lTotRow, 6).Value = Label23.Text
                 Else
                     .Cells(lTotRow, 7).Value = Label23.Text
