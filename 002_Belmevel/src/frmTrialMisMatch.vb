@@ -10,7 +10,7 @@ Public Class frmTrialMisMatch
         Dim RS As SqlDataReader
         Grid.RowCount = 30
         Ro = 0
-        gstrsql = "delete from tempreporttable"
+        gstrsql = "delete from tempreporttable where sysmark='" & gmachineName & sysip & "' and repmark='" & Me.Name & "'"
         Call executebca("B", gstrsql, 0)
 
 
