@@ -89,6 +89,7 @@ Public Class frmTypeMaster
         End If
         tmpAlterCode = Trim(ESPLTBAltercode.Text)
         tmpName = Trim(ESPLTBName.Text)
+        If CheckAlterCode(ESPLTBAltercode, "Type", IIf(Mode = "A", 0, Code), tmpAlterCode, tmpName) Then Exit Sub
         tmpStatus = Trim(ESPLTBStatus.Text)
         ' Val reads only the leading number, so "12.5" gives 12.5 and blank text gives 0.
         tmpRegAmount = Val(ESPLTBRegAmount.Text)
