@@ -95,7 +95,7 @@ Public Class frmTypeSearch
         CheckTag()
         ' Runs after CheckTag, which leaves the current cell at the top. This restores the row
         ' saved by btnEdit_Click.
-        Grid.CurrentCell = Grid(1, mCurrRow)
+        If mCurrRow < Grid.RowCount Then Grid.CurrentCell = Grid(1, mCurrRow)
         txtSearch.Focus()
 
     End Sub
@@ -163,6 +163,7 @@ Public Class frmTypeSearch
 
             i = i + 1
         End While
+        sdr.Close()
 
         PickMstDetails()
     End Sub
@@ -189,7 +190,7 @@ Public Class frmTypeSearch
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
-        If Val(Grid.CurrentRow.Cells(5).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(5).Value)) = 0 Then Exit Sub
         mCurrRow = Grid.CurrentRow.Index
 
         frmTypeMaster.Code = Val(Grid.CurrentRow.Cells(5).Value.ToString)
@@ -201,7 +202,7 @@ Public Class frmTypeSearch
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim sdr As SqlDataReader
 
-        If Val(Grid.CurrentRow.Cells(5).Value.ToString) = 0 Then Exit Sub
+        If Val(Convert.ToString(Grid.CurrentRow.Cells(5).Value)) = 0 Then Exit Sub
 
         If MsgBox("Want to delete " & Grid.CurrentRow.Cells(0).Value.ToString, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.No Then Exit Sub
         gStrSql = "select * from acm where package= " & Val(Grid.CurrentRow.Cells(5).Value.ToString)
@@ -232,9 +233,9 @@ Public Class frmTypeSearch
 
         Dim sdr As SqlDataReader
 
-        lblCode.Text = Grid.CurrentRow.Cells(5).Value.ToString
+        lblCode.Text = Convert.ToString(Grid.CurrentRow.Cells(5).Value)
 
-        gStrSql = "Select * from Type where code = " & Val(Grid.CurrentRow.Cells(5).Value.ToString)
+        gStrSql = "Select * from Type where code = " & Val(Convert.ToString(Grid.CurrentRow.Cells(5).Value))
 
         sdr = gClsDA.GetRecords(gStrSql)
         ' Status stays blank when no Type row has this code.
