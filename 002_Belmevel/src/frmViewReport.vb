@@ -14,9 +14,13 @@ Public Class frmViewReport
     End Property
 
     Private Sub frmViewReport_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
-        ' Runs on every activation, so any zoom the user chose is reset to 120% whenever the
-        ' window regains focus.
-        Me.crvView.Zoom(120)
+        ' Runs on every activation; the initial 120% zoom is applied only the first time, so any
+        ' zoom the user chose is kept when the window regains focus.
+        Static zoomApplied As Boolean
+        If Not zoomApplied Then
+            Me.crvView.Zoom(120)
+            zoomApplied = True
+        End If
         Call RemoveDSN()
     End Sub
     Private Sub frmViewReport_Deactivate(sender As Object, e As System.EventArgs) Handles Me.Deactivate
