@@ -50,6 +50,7 @@ Public Class frmgeneralreminder
             txtname.Focus()
             Exit Sub
         End If
+        If Trim(txtaltercode.Text) <> "" AndAlso CheckAlterCode(txtaltercode, "Pdir", IIf(Mode = "A", 0, Code), Trim(txtaltercode.Text), Trim(txtname.Text)) Then Exit Sub
         ' Mode "A" inserts a new row; any other value updates the row numbered mCode.
         If Mode = "A" Then
             gStrSql = "Select max(code) from pdir where code > 0"
@@ -82,9 +83,10 @@ Public Class frmgeneralreminder
             Do While drst.Read
                 Name = drst("name").ToString
                 Code = drst("Code")
+                If Code <> Me.Code Then Exit Do
             Loop
-            ' Only the last matching row is compared; a match on this record's own number is not
-            ' reported.
+            ' The first row with another number is reported; a match on this record's own number is
+            ' not reported.
             If Code <> Me.Code Then
                 MsgBox("AlterCode Already Exists For " & Name)
                 drst.Close()
