@@ -139,7 +139,7 @@ Public Class frmGremindersearch
     End Sub
 
     Private Sub btnNoteBook_Click(sender As Object, e As EventArgs) Handles btnNoteBook.Click
-        If Grid.Item(5, Grid.CurrentRow.Index).Value.ToString = "" Then Exit Sub
+        If Convert.ToString(Grid.Item(5, Grid.CurrentRow.Index).Value) = "" Then Exit Sub
         frmUserNoteBook.mCode = Grid.Item(5, Grid.CurrentRow.Index).Value
         frmUserNoteBook.mSender = "Pdir"
         ShowForm(frmUserNoteBook, Me.MdiParent)
