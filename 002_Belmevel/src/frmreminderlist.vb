@@ -56,10 +56,12 @@ Public Class frmreminderlist
                 Grid.Item(1, iRow).Style.ForeColor = Color.Red
                 Grid.Item(1, iRow).Style.SelectionForeColor = Color.Red
             Loop
+            If iRow = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
             iRow = iRow + 1
             Grid.Item(1, iRow).Value = "________________________________________________________________________________"
             Grid.Item(2, iRow).Value = "_________________________________________________________________________________________________"
             setcolor("G")
+            If iRow = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
             iRow = iRow + 1
             lreader.Close()
         End While
@@ -77,6 +79,7 @@ Public Class frmreminderlist
         dreader.Close()
 
         setcolor("R")
+        If iRow = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
         iRow = iRow + 1
         ' The local date is replaced by the server date, which is formatted to dd-MMM-yyyy and
         ' parsed back. This drops any time part, so adding one day four times lands exactly on
@@ -93,6 +96,7 @@ Public Class frmreminderlist
             mTodayDate1 = Format(mTodayDate, "dd-MMM-yyyy")
             Grid.Item(1, iRow).Value = mTodayDate1 & "  " & mCurrDay
             setcolor("G")
+            If iRow = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
             iRow = iRow + 1
             '-------------------------
             gStrSql = " select Pdir.name as name, pdir.slcd as slcd,mdate as date,pdir.code as code from Pdir where mdate= '" & mTodayDate & "' and slcd='GR' order by date"
@@ -173,6 +177,7 @@ Public Class frmreminderlist
             Grid.Item(2, iRow).Value = "_________________________________________________________________________________________________"
 
             setcolor("G")
+            If iRow = Grid.RowCount - 1 Then Grid.RowCount = Grid.RowCount + 1
             iRow = iRow + 1
             IntervalType = DateInterval.Day
             mTodayDate = DateAdd(IntervalType, 1, mTodayDate)
@@ -272,7 +277,7 @@ Public Class frmreminderlist
         If chkRemove.Checked Then
             If MsgBox("want to delete", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Else
-                gStrSql = "delete from pdir where code=" & Val(Grid.CurrentRow.Cells(3).Value) & " and slcd='GR'"
+                gStrSql = "delete from pdir where code=" & Val(Grid.CurrentRow.Cells(3).Value) & " and slcd='GR'" & " and mdate='" & Grid.CurrentRow.Cells(4).Value & "'"
                 ExecuteBCA("A", gStrSql, 0)
             End If
         Else
@@ -305,9 +310,9 @@ Public Class frmreminderlist
         DtpEditDate.Value = Grid.CurrentRow.Cells(4).Value
         gStrSql = "select minterval from pdir where code=" & Val(Grid.CurrentRow.Cells(3).Value) & " and slcd='GR'"
         Dim lreader As SqlDataReader = gClsDA.GetRecords(gStrSql)
-        While lreader.Read = True
+        If lreader.Read = True AndAlso Not IsDBNull(lreader("minterval")) Then
             DtpEditDate.Value = DateAdd(DateInterval.Month, lreader("minterval"), DtpEditDate.Value)
-        End While
+        End If
         lreader.Close()
         grpboxedit.Visible = True
         DtpEditDate.Focus()
