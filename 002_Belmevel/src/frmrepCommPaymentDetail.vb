@@ -169,9 +169,9 @@ Public Class frmrepCommPaymentDetail
                         .Item(4, i).Value = "- "
                     End If
                 End If
-                .Item(5, i).Value = Format(IIf(LSlcd = "SM", LReader.Item("SManCommPer"), LReader.Item("DealerCommPer")), "0")
+                .Item(5, i).Value = Format(IIf(LSlcd = "SM", LReader.Item("SManCommPer"), LReader.Item("DealerCommPer")), "0.##")
                 If LReader.Item("AmtRecd") >= LReader.Item("Amt") Then
-                    TempVar = Val(.Item(4, i).Value) * Val(.Item(5, i).Value) / 100
+                    TempVar = Val(.Item(4, i).Value) * CDbl(IIf(LSlcd = "SM", LReader.Item("SManCommPer"), LReader.Item("DealerCommPer"))) / 100
                     .Item(6, i).Value = Format(TempVar, "#")
                 Else
                     .Item(6, i).Value = "- "
@@ -266,7 +266,7 @@ Public Class frmrepCommPaymentDetail
             TDS = GridDetails.Item(6, i).Value
             gStrSql = "insert into tempreporttable" & _
                   " (sysmark,repmark,dtfield1,strfield1,strfield2,decfield1,decfield2,decfield3,decfield4)" & _
-                  "values ('" & gMachineName & sysip & "','" & Me.Name & "', '" & Vdt & "','" & Replace(VNo, "'", "''") & "','" & Replace(Narr, "'", "''") & "'," & Amt & "," & Recd & "," & PercentComm & "," & TDS & ")"
+                  "values ('" & gMachineName & sysip & "','" & Me.Name & "', '" & Vdt & "','" & Replace(VNo, "'", "''") & "','" & Replace(Narr, "'", "''") & "'," & Val(Amt) & "," & Val(Recd) & "," & Val(PercentComm) & "," & Val(TDS) & ")"
             ExecuteBCA("", gStrSql, 0)
             i = i + 1
         End While
@@ -333,6 +333,7 @@ Public Class frmrepCommPaymentDetail
         frmEmail.InvokingObject = Me
 
         frmEmail.ShowDialog()
+        SendMail = False
     End Sub
 
 End Class
