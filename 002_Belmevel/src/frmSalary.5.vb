@@ -285,7 +285,7 @@ Partial Public Class frmSalary
         helpMnthEnd = DDys & "/" & MonthName(dtMonth.Value.AddMonths(1).Month) & "/" & IIf(dtMonth.Value.Month = 12, dtMonth.Value.AddYears(1).Year, dtMonth.Value.Year)
         Dim DDys1 As Integer = DateTime.DaysInMonth(dtMonth.Value.Year, dtMonth.Value.Month)
         helpMnthEnd1 = DDys1 & "/" & MonthName(dtMonth.Value.Month) & "/" & dtMonth.Value.Year
-        lblDay.Text = WeekdayName(Weekday(dtDate.Value), , FirstDayOfWeek.System)
+        lblDay.Text = WeekdayName(Weekday(dtDate.Value), , FirstDayOfWeek.Sunday)
         ' A True result from DtValidation rejects the date without the range checks below.
         If DtValidation(dtDate.Value.ToShortDateString, False, False) = True Then
             CheckInvalidDt = True

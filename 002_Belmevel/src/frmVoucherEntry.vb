@@ -45,7 +45,7 @@ Public Class frmVoucherEntry
             dtDate.Value = gServerDate
             chkPA.Checked = (mSLCD = "PA")
         End If
-        lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
+        lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
         SetTotals()
     End Sub
 
@@ -126,7 +126,7 @@ Public Class frmVoucherEntry
     End Sub
 
     Private Sub dtDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtDate.ValueChanged
-        lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
+        lblDay.Text = WeekdayName(Weekday(dtDate.Value, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
     End Sub
 
     Private Sub ESPLTBDC_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ESPLTBDC.KeyDown
