@@ -91,7 +91,7 @@ Public Class CustomerTests
         NewType("V" & U)
         For Each lState In {22, 10}
             Dim lCity = NewCode("City")
-            TestDb.Execute("insert into City(code,name,altercode,trimname,state) values(@p0,@p1,@p1,@p1,@p2)", lCity, "CITY" & lState & U, lState)
+            TestDb.Execute("insert into City(code,name,altercode,trimname,state) values(@p0,@p1,@p3,@p1,@p2)", lCity, "CITY" & lState & U, lState, "K" & lState & U)
             TestDb.Execute("update Area set city=@p1 where code=@p0", NewArea("STATE" & lState & " " & U, "S" & lState & U), lCity)
             Run(Sub()
                     Dim s = Search("STATE" & lState & " " & U)
@@ -99,12 +99,15 @@ Public Class CustomerTests
                         s.btnAdd.PerformClick()
                         Dim m = Forms.frmCustomerMaster
                         m.ESPLTBAreaCode.Text = "S" & lState & U : Enter(m.ESPLTBAreaCode)
+                        ' Enter on the city box, which shows the city's alter code, keeps the city.
+                        Enter(m.ESPLTBCityCode)
                         m.ESPLTBTypeCode.Text = "V" & U : Enter(m.ESPLTBTypeCode)
                         m.btnSave.PerformClick()
                     Finally
                         s.Close()
                     End Try
                 End Sub)
+            Assert.Equal(lCity, CInt(TestDb.Scalar("select city from acm where name=@p0", "STATE" & lState & " " & U)))
         Next
         ' Maharashtra (27) is outside the company's state (07, its GSTIN's first two characters); Delhi is not.
         Assert.True(CBool(TestDb.Scalar("select central from acm where name=@p0", "STATE22 " & U)))

@@ -348,6 +348,9 @@ Public Class LedgerTests
         TestDb.Execute("insert into trn(vtype,vno,vdt,slcd,acno,amt,dc,narr,status,crslcd,cracno,cash,srlno) values('RT',@p0,@p1,'CL',@p2,500,'Cr','CHQ. 654321 RECEIVED','S','GL',3170,'N',1)", lVno, VouDate, lCust)
         TestDb.Execute("insert into trn(vtype,vno,vdt,slcd,acno,amt,dc,narr,status,crslcd,cracno,cash,srlno) values('RT',@p0,@p1,'GL',3170,500,'Dr','CHQ. 654321 RECEIVED','S','CL',@p2,'N',2)", lVno, VouDate, lCust)
         TestDb.Execute("insert into trn(vtype,vno,vdt,slcd,acno,amt,dc,narr,status,crslcd,cracno,cash,srlno) values('TR',@p0,@p1,'CL',@p2,10,'Dr','LT OLD TRANSFER','S','GL',3170,'N',1)", lVno, Belmevel.gFyearFrom.AddDays(-20), lCust)
+        ' A receipt of the year before under the same number, which the date change leaves alone.
+        TestDb.Execute("insert into sale1(vtype,vno,vdt,slcd,acno,billamt,amtrecd,mode,status,chqno) values('RT',@p0,@p1,'CL',@p2,70,70,'Q','','111111')", lVno, VouDate.AddYears(-1), lCust)
+        TestDb.Execute("insert into trn(vtype,vno,vdt,slcd,acno,amt,dc,narr,status,crslcd,cracno,cash,srlno) values('RT',@p0,@p1,'CL',@p2,70,'Cr','LT LAST YEAR','S','GL',3170,'N',1)", lVno, VouDate.AddYears(-1), lCust)
         Try
             Run(Sub()
                     Dim f = Forms.frmLedger
@@ -376,6 +379,7 @@ Public Class LedgerTests
             Assert.Equal("CL " & lCust & " Dr 500.00 GL 3170; GL 3170 Cr 500.00 CL " & lCust, TrnRows("RQ", lVno))
             Assert.Equal("R", TestDb.Scalar("select status from sale1 where vtype='RT' and vno=@p0", lVno))
             Assert.Equal(3, CInt(TestDb.Scalar("select count(*) from trn where vtype='RT' and vno=@p0 and vdt=@p1", lVno, VouDate.AddDays(1))) + CInt(TestDb.Scalar("select count(*) from sale1 where vtype='RT' and vno=@p0 and vdt=@p1", lVno, VouDate.AddDays(1))))
+            Assert.Equal(1, CInt(TestDb.Scalar("select count(*) from trn where vtype='RT' and vno=@p0 and vdt=@p1", lVno, VouDate.AddYears(-1))))
         Finally
             Run(Sub() Forms.frmLedger.Close())
         End Try

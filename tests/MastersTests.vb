@@ -208,6 +208,33 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub CityWithATakenCodeIsNotSavedAndABlankRowOpensNothing()
+        Dim lTaken = NewRow("city", "H2 CITY TAKEN " & U, "state", 10)
+        Try
+            Run(Sub()
+                    Forms.MainScreen.CityMenuItem.PerformClick()
+                    Dim s = Forms.frmCitySearch
+                    s.txtSearch.Text = "H2 CITY COPY " & U
+                    Key(s.txtSearch, Keys.F9)
+                    Dim m = Forms.frmCityMaster
+                    m.ESPLTBAltercode.Text = "X" & lTaken
+                    m.cmbState.SelectedIndex = 22
+                    m.btnSave.PerformClick()
+                    Assert.Equal("Code Already Assigned to (H2 CITY TAKEN " & U & ")", LastMessage())
+                    m.Close()
+                    ' A search that finds nothing leaves only blank rows: Edit and Delete do nothing.
+                    s.txtSearch.Text = "H2 NO SUCH CITY " & U
+                    s.btnEdit.PerformClick()
+                    s.btnDelete.PerformClick()
+                    Assert.False(Application.OpenForms.OfType(Of Belmevel.frmCityMaster)().Any())
+                End Sub)
+            Assert.Equal(1, CInt(TestDb.Scalar("select count(*) from city where altercode=@p0", "X" & lTaken)))
+        Finally
+            CloseForms()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AreaInUseIsNotDeletedAndAFreeOneIsDeletedWithThePassword()
         Dim lUsed = NewRow("area", "H2 AREA USED " & U)
         NewRow("acm", "H2 AREA CUST " & U, "slcd", "CL", "area", lUsed)

@@ -132,6 +132,9 @@ Public Class SaleTests
                 Dim f = Forms.frmSale
                 Key(f, "GridUF_KeyDown", f.GridUF, Keys.Enter)
                 SetRate(f, "2500")
+                ' Declining the save first must not put the challan prefix into the narration twice.
+                Answer(DialogResult.No)
+                f.btnSave.PerformClick()
                 Answer(DialogResult.Yes)
                 f.btnSave.PerformClick()
                 OpenNewSale(lCode)
