@@ -9,11 +9,11 @@ Partial Public Class frmLedger
         Dim ExW, ExB, ExWs As Object
         Dim RwN As Int64
         Dim C As Integer = 0
-        Dim itnwcutrwn As Int64
+        Dim ItemRwN As Int64
         Dim VDte As DateTime
         Dim VnoPr As Integer
         Dim VtypePr As String
-        Dim rndRead As System.Data.SqlClient.SqlDataReader
+        Dim ItemReader As System.Data.SqlClient.SqlDataReader
         On Error GoTo EndFunc
         RwN = 7
         GenaralDataProcedures.ShowHideMessage(True, "R", "Generating Report Please wait ...... ")
@@ -56,7 +56,7 @@ Partial Public Class frmLedger
                 End If
                 ' With no narration, the item header sits on the row right after the voucher, and
                 ' items start one row below that.
-                itnwcutrwn = RwN + 1  'This is the row number from where item quantities will be inserted
+                ItemRwN = RwN + 1  'This is the row number from where item quantities will be inserted
                 .range("D" & RwN & ":" & "E" & RwN).Interior.ColorIndex = 34
                 .range("D" & RwN & ":" & "E" & RwN).Font.Colorindex = 10
                 .range("D" & RwN & ":" & "E" & RwN).Font.Bold = True
@@ -67,15 +67,15 @@ Partial Public Class frmLedger
                 " where s2.vtype = '" & Replace(VtypePr, "'", "''") & "' and s2.acno = " & mCode & " and s2.vno=" & VnoPr _
                 & " and s2.vdt ='" & VDte & "'"
                 ' Items are matched to this voucher by type, account, number and date.
-                rndRead = gClsDA.GetRecords(gStrSql)
-                While rndRead.Read
-                    .Cells(itnwcutrwn, 4).Value = rndRead.Item("name").ToString
-                    .Cells(itnwcutrwn, 5).Value = rndRead.Item("Qty").ToString
-                    itnwcutrwn = itnwcutrwn + 1
+                ItemReader = gClsDA.GetRecords(gStrSql)
+                While ItemReader.Read
+                    .Cells(ItemRwN, 4).Value = ItemReader.Item("name").ToString
+                    .Cells(ItemRwN, 5).Value = ItemReader.Item("Qty").ToString
+                    ItemRwN = ItemRwN + 1
                 End While
-                rndRead.Close()
+                ItemReader.Close()
                 ' Code Over Here For Item Wise SubHead Posting Where Debit/Credit Done By User
-                RwN = itnwcutrwn
+                RwN = ItemRwN
                 C = C + 1
             Loop
 
@@ -100,9 +100,9 @@ Partial Public Class frmLedger
             .Range("A3:A3").Font.ColorIndex = 9
             .Range("A5:A5").Font.ColorIndex = 16
 
-            ' After the loop itnwcutrwn equals RwN, the totals row, so the fonts reach the totals.
-            .range("A2:A" & itnwcutrwn).Font.Name = "Times New Roman"
-            .range("A5:H" & itnwcutrwn).Font.Name = "Rockwell"
+            ' After the loop ItemRwN equals RwN, the totals row, so the fonts reach the totals.
+            .range("A2:A" & ItemRwN).Font.Name = "Times New Roman"
+            .range("A5:H" & ItemRwN).Font.Name = "Rockwell"
 
             .Range("A4:H4").Font.Size = 12
             .range("A3:H3").Font.bold = True
@@ -141,11 +141,11 @@ Partial Public Class frmLedger
             .Cells(RwN, 4).Value = "Total : "
             .Cells(RwN, 6).Value = lblDebitCL.Text
             .Cells(RwN, 7).Value = lblCreditCL.Text
-            ' RwN and itnwcutrwn are the same row here, so only the totals row is coloured.
-            .range("A" & RwN & ":" & "H" & itnwcutrwn).Interior.Color = 8454143
-            .range("A" & RwN & ":" & "H" & itnwcutrwn).Font.Colorindex = 11
-            .range("A" & RwN & ":" & "H" & itnwcutrwn).Font.Size = 12
-            .range("A" & RwN & ":" & "H" & itnwcutrwn).Font.Bold = True
+            ' RwN and ItemRwN are the same row here, so only the totals row is coloured.
+            .range("A" & RwN & ":" & "H" & ItemRwN).Interior.Color = 8454143
+            .range("A" & RwN & ":" & "H" & ItemRwN).Font.Colorindex = 11
+            .range("A" & RwN & ":" & "H" & ItemRwN).Font.Size = 12
+            .range("A" & RwN & ":" & "H" & ItemRwN).Font.Bold = True
             .range("A:H").Select()
             With .Selection
                 .Orientation = 0
