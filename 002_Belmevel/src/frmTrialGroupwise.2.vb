@@ -7,7 +7,7 @@ Partial Public Class frmTrialGroupwise
         On Error GoTo Err1
         LblUnder.Text = ""
         Dim lDr As SqlDataReader
-        Dim lTP As Double
+        Dim lOpBal As Double
         Dim lDate As Date
         If FromOK Then
             ' Runs only when FromOK is set. Otherwise the tables from the last rebuild are kept
@@ -48,8 +48,8 @@ Partial Public Class frmTrialGroupwise
             lDr = gClsDA.GetRecords(gStrSql, gSqlTransaction)
             If lDr.HasRows Then
                 While lDr.Read
-                    lTP = GetOpBal(lDr("SLCD"), lDr("acno"), dtpFrom.Value, False, False, False, False, True)
-                    gStrSql = "update temptrnbal set mamt=mamt-(" & lTP & ") where slcd= '" & lDr("SLCD") & "' and acno = " & lDr("Acno")
+                    lOpBal = GetOpBal(lDr("SLCD"), lDr("acno"), dtpFrom.Value, False, False, False, False, True)
+                    gStrSql = "update temptrnbal set mamt=mamt-(" & lOpBal & ") where slcd= '" & lDr("SLCD") & "' and acno = " & lDr("Acno")
                     ExecuteBCA("", gStrSql, 0)
                 End While
             End If
@@ -277,11 +277,11 @@ Err1:
 
     Private Sub GridTotal()
         Dim lRcnt As Integer
-        Dim lTD, lTC As Double
-        Dim lTBOD, lTBOC As Double
-        Dim lDrcl, lCrcl As Double
+        Dim lOpDr, lOpCr As Double
+        Dim lClDr, lClCr As Double
+        Dim lTrnDr, lTrnCr As Double
 
-        lRcnt = 0 : lTD = 0 : lTC = 0 : lTBOD = 0 : lTBOC = 0 : lCrcl = 0 : lDrcl = 0
+        lRcnt = 0 : lOpDr = 0 : lOpCr = 0 : lClDr = 0 : lClCr = 0 : lTrnCr = 0 : lTrnDr = 0
 
         If FromOK Then
             lblProfit.Text = "" : lblIncome.Text = "" : lblExpense.Text = ""
@@ -294,12 +294,12 @@ Err1:
 
             ' Columns 2-3 are opening amounts, 4-5 are transactions and 6-7 are closing amounts,
             ' following the select at 200.
-            lTD = lTD + Val(Grid.Item(2, lRcnt).Value)
-            lTC = lTC + Val(Grid.Item(3, lRcnt).Value)
-            lTBOD = lTBOD + Val(Grid.Item(6, lRcnt).Value)
-            lTBOC = lTBOC + Val(Grid.Item(7, lRcnt).Value)
-            lDrcl = lDrcl + Val(Grid.Item(4, lRcnt).Value)
-            lCrcl = lCrcl + Val(Grid.Item(5, lRcnt).Value)
+            lOpDr = lOpDr + Val(Grid.Item(2, lRcnt).Value)
+            lOpCr = lOpCr + Val(Grid.Item(3, lRcnt).Value)
+            lClDr = lClDr + Val(Grid.Item(6, lRcnt).Value)
+            lClCr = lClCr + Val(Grid.Item(7, lRcnt).Value)
+            lTrnDr = lTrnDr + Val(Grid.Item(4, lRcnt).Value)
+            lTrnCr = lTrnCr + Val(Grid.Item(5, lRcnt).Value)
             With Grid
                 .CurrentCell = .Item(1, lRcnt)
                 If .Item(11, lRcnt).Value = "G" Then
@@ -325,9 +325,9 @@ Err1:
 
         ' The labels first hold raw numbers. Val reads them back below before formatting, so this
         ' order must stay.
-        lblDff.Text = lTD - lTC
-        Label23.Text = lTBOD - lTBOC
-        Label24.Text = lDrcl - lCrcl
+        lblDff.Text = lOpDr - lOpCr
+        Label23.Text = lClDr - lClCr
+        Label24.Text = lTrnDr - lTrnCr
         If FromOK Then
             lblProfit.Text = Format(Math.Abs(Val(lblIncome.Text)) - Math.Abs(Val(lblExpense.Text)), "0.00")
             lblIncome.Text = Format(Math.Abs(Val(lblIncome.Text)), "0.00")
@@ -376,14 +376,14 @@ Err1:
         Else
             Label24.Visible = False
         End If
-        lblTotalDr.Text = Format(lTD, "0.00")
-        lblTotalCr.Text = Format(lTC, "0.00")
+        lblTotalDr.Text = Format(lOpDr, "0.00")
+        lblTotalCr.Text = Format(lOpCr, "0.00")
 
-        Label20.Text = Format(lDrcl, "0.00")
-        Label19.Text = Format(lCrcl, "0.00")
+        Label20.Text = Format(lTrnDr, "0.00")
+        Label19.Text = Format(lTrnCr, "0.00")
 
-        Label22.Text = Format(lTBOD, "0.00")
-        Label21.Text = Format(lTBOC, "0.00")
+        Label22.Text = Format(lClDr, "0.00")
+        Label21.Text = Format(lClCr, "0.00")
         Grid.CurrentCell = Grid.Item(1, 0)
     End Sub
 
