@@ -243,8 +243,8 @@ Public Class frmrepCommPaymentDetail
 
         Dim Vtype As String
         Dim Vdt As Date
-        Dim VNo As String
-        Dim Narr, Amt, Recd, PercentComm, TDS As String
+        Dim lPartyName As String
+        Dim lTrnNo, Amt, Recd, PercentComm, lCommAmt As String
         Dim i As Integer = 0
 
         gStrSql = "delete from tempreporttable" & _
@@ -258,20 +258,20 @@ Public Class frmrepCommPaymentDetail
                 Exit While
             End If
             Vdt = GridDetails.Item(0, i).Value
-            VNo = GridDetails.Item(1, i).Value
-            Narr = GridDetails.Item(2, i).Value
+            lPartyName = GridDetails.Item(1, i).Value
+            lTrnNo = GridDetails.Item(2, i).Value
             Amt = GridDetails.Item(3, i).Value
             Recd = GridDetails.Item(4, i).Value
             PercentComm = GridDetails.Item(5, i).Value
-            TDS = GridDetails.Item(6, i).Value
+            lCommAmt = GridDetails.Item(6, i).Value
             gStrSql = "insert into tempreporttable" & _
                   " (sysmark,repmark,dtfield1,strfield1,strfield2,decfield1,decfield2,decfield3,decfield4)" & _
-                  "values ('" & gMachineName & sysip & "','" & Me.Name & "', '" & Vdt & "','" & Replace(VNo, "'", "''") & "','" & Replace(Narr, "'", "''") & "'," & Val(Amt) & "," & Val(Recd) & "," & Val(PercentComm) & "," & Val(TDS) & ")"
+                  "values ('" & gMachineName & sysip & "','" & Me.Name & "', '" & Vdt & "','" & Replace(lPartyName, "'", "''") & "','" & Replace(lTrnNo, "'", "''") & "'," & Val(Amt) & "," & Val(Recd) & "," & Val(PercentComm) & "," & Val(lCommAmt) & ")"
             ExecuteBCA("", gStrSql, 0)
             i = i + 1
         End While
-        Dim TdssTotalOutstanding As String = Grid.Item(6, Grid.CurrentRow.Index).Value
-        gStrSql = "update tempreporttable set decfield5=" & TdssTotalOutstanding & " where sysmark='" & gMachineName & sysip & "' and repmark='" & Me.Name & "' and strfield2='" & Replace(GridDetails.Item(2, 0).Value, "'", "''") & "'"
+        Dim lTds As String = Grid.Item(6, Grid.CurrentRow.Index).Value
+        gStrSql = "update tempreporttable set decfield5=" & lTds & " where sysmark='" & gMachineName & sysip & "' and repmark='" & Me.Name & "' and strfield2='" & Replace(GridDetails.Item(2, 0).Value, "'", "''") & "'"
 
         ExecuteBCA("C", gStrSql, 0)
         gRPT.FileName = (My.Application.Info.DirectoryPath & "\Reports\CommisionPaymentDetail.rpt")
