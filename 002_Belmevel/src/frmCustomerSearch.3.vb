@@ -14,11 +14,11 @@ Partial Public Class frmCustomerSearch
         ' Errors jump to ErrHandler. Error 53 resumes at the next statement; any other error shows
         ' its description and re-enables the export button.
         On Error GoTo ErrHandler
-        Dim Rnos As Integer = 1
-        Dim Sno As Integer
+        Dim lSrNo As Integer = 1
+        Dim lRow As Integer
         Dim oexcel1, obook1, osheet1
         Dim rssearch As SqlClient.SqlDataReader
-        Dim adrbo As String
+        Dim lMobiles As String
         BtnExportToExcel.Enabled = False
         ' The filter on machine name, IP and form name keeps each session's staged rows apart in
         ' the shared temp table. intfield2 sets the row order.
@@ -30,48 +30,48 @@ Partial Public Class frmCustomerSearch
 
         ' Data starts at row 5. Rows 1 to 3 are styled as heading lines and row 4 takes the column
         ' titles.
-        Sno = 5
+        lRow = 5
         oexcel1 = CreateObject("Excel.Application")
         obook1 = oexcel1.Workbooks.Add
         osheet1 = oexcel1.Sheets(1)
         With oexcel1
             While rssearch.Read
-                .Cells(Sno, 1).value = Rnos
-                .Cells(Sno, 2).value = rssearch.Item("intfield1").ToString
-                .Cells(Sno, 3).value = rssearch.Item("strfield1").ToString
-                .Cells(Sno, 4).value = rssearch.Item("strfield17").ToString
+                .Cells(lRow, 1).value = lSrNo
+                .Cells(lRow, 2).value = rssearch.Item("intfield1").ToString
+                .Cells(lRow, 3).value = rssearch.Item("strfield1").ToString
+                .Cells(lRow, 4).value = rssearch.Item("strfield17").ToString
 
                 ' The second value and its separator are added only when they are non-empty, so no
                 ' trailing ";" is left.
                 If rssearch.Item("Strfield18").ToString <> "" Then
-                    .Cells(Sno, 5).Value = rssearch.Item("strfield12").ToString & " ; " & rssearch.Item("strfield18").ToString
+                    .Cells(lRow, 5).Value = rssearch.Item("strfield12").ToString & " ; " & rssearch.Item("strfield18").ToString
                 Else
-                    .Cells(Sno, 5).Value = rssearch.Item("strfield12").ToString
+                    .Cells(lRow, 5).Value = rssearch.Item("strfield12").ToString
                 End If
                 If rssearch.Item("Strfield14").ToString <> "" Then
                     ' Column F reads like "(M) : a; b (R) : c", with the (M) part always present.
-                    adrbo = "(M) : " & rssearch.Item("strfield13").ToString & "; " & rssearch.Item("strfield14").ToString
+                    lMobiles = "(M) : " & rssearch.Item("strfield13").ToString & "; " & rssearch.Item("strfield14").ToString
                 Else
-                    adrbo = "(M) : " & rssearch.Item("strfield13").ToString
+                    lMobiles = "(M) : " & rssearch.Item("strfield13").ToString
                 End If
                 If rssearch.Item("Strfield11").ToString <> "" Then
-                    .Cells(Sno, 6).Value = adrbo & " (R) : " & rssearch.Item("strfield10").ToString & "; " & rssearch.Item("strfield11").ToString
+                    .Cells(lRow, 6).Value = lMobiles & " (R) : " & rssearch.Item("strfield10").ToString & "; " & rssearch.Item("strfield11").ToString
                 Else
-                    .Cells(Sno, 6).Value = adrbo & " (R) : " & rssearch.Item("strfield10").ToString
+                    .Cells(lRow, 6).Value = lMobiles & " (R) : " & rssearch.Item("strfield10").ToString
                 End If
-                .Cells(Sno, 7).value = rssearch.Item("strfield15").ToString
+                .Cells(lRow, 7).value = rssearch.Item("strfield15").ToString
                 ' The user is shown only when strfield8 is "Y".
-                .Cells(Sno, 8).value = IIf(rssearch.Item("strfield8").ToString = "Y", rssearch.Item("strfield16").ToString, "")
+                .Cells(lRow, 8).value = IIf(rssearch.Item("strfield8").ToString = "Y", rssearch.Item("strfield16").ToString, "")
                 ' The leading apostrophe makes Excel keep the formatted date as text.
-                .Cells(Sno, 9).value = "'" & Format(rssearch.Item("dtfield1"), "dd-MMM-yyyy")
-                .Cells(Sno, 10).value = "'" & Format(rssearch.Item("dtfield2"), "dd-MMM-yyyy")
-                .Cells(Sno, 11).value = rssearch.Item("strfield19")
+                .Cells(lRow, 9).value = "'" & Format(rssearch.Item("dtfield1"), "dd-MMM-yyyy")
+                .Cells(lRow, 10).value = "'" & Format(rssearch.Item("dtfield2"), "dd-MMM-yyyy")
+                .Cells(lRow, 11).value = rssearch.Item("strfield19")
                 ' A "*" flag colours the whole row from A to Z.
                 If rssearch.Item("Strfield6").ToString = "*" Then
-                    .Range("A" & Sno & ":Z" & Sno & "").font.color = &HFF&
+                    .Range("A" & lRow & ":Z" & lRow & "").font.color = &HFF&
                 End If
-                Sno = Sno + 1
-                Rnos = Rnos + 1
+                lRow = lRow + 1
+                lSrNo = lSrNo + 1
             End While
             rssearch.Close()
 
