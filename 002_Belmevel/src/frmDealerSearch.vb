@@ -111,25 +111,25 @@ Public Class frmDealerSearch
         Grid.RowCount = 30
         Dim i As Integer
         Dim lName As String = Trim(txtSearch.Text)
-        Dim lHistory As String
+        Dim lLike As String
         ' Without a space, "% " makes the pattern match the term only at the start of a later
         ' word. For example, SHARMA becomes "% SHARMA%". Names that begin with the term are
         ' matched by the trimname clause instead.
         If lName.Contains(" ") Then
-            lHistory = "%"
+            lLike = "%"
         Else
-            lHistory = "% "
+            lLike = "% "
         End If
         ' Each space becomes "% ", so "RAM SH" becomes "%RAM% SH%": the words must appear in that
         ' order, each at the start of a word.
-        lHistory = lHistory & Replace(lName, " ", "% ") & "%"
+        lLike = lLike & Replace(lName, " ", "% ") & "%"
 
         gStrSQL = "Select d.name,d.acmcode,d.altercode,a.name as acmname,d.notebook as notebook" _
             & ",Convert(nvarchar,d.commision)+' + '+Convert(nvarchar,d.commAMC) as comm" _
             & ",isnull(d.code,0) as code,1 as Rec, isnull(d.mTag,'') as mtag from dealer d left join acm a on (d.acmcode=a.code)"
         If Trim(txtSearch.Text) <> "" Then
             ' Val of non-numeric text is 0, so that search also matches a dealer whose code is 0.
-            gStrSQL = gStrSQL & " where d.name like '" & Replace(lHistory, "'", "''") & "' or d.trimname like '" & Replace(lName, "'", "''") & "%' or d.Code =" & Val(txtSearch.Text)
+            gStrSQL = gStrSQL & " where d.name like '" & Replace(lLike, "'", "''") & "' or d.trimname like '" & Replace(lName, "'", "''") & "%' or d.Code =" & Val(txtSearch.Text)
         End If
         ' Rows whose trimname starts with the search text are listed first, then everything is
         ' ordered by name.

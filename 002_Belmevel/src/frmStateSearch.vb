@@ -84,8 +84,8 @@ Public Class frmStateSearch
     Public Sub PickDetails()
 
         Dim mDr As SqlClient.SqlDataReader
-        Dim mE1 As String
-        Dim mE2 As String
+        Dim mSrchPatn As String
+        Dim mFullPatn As String
         Dim I As Integer
 
         ' Setting the count to 0 first drops old values; 35 rows are then pre-sized, and the grid
@@ -93,19 +93,19 @@ Public Class frmStateSearch
         grid.RowCount = 0
         grid.RowCount = 35
 
-        mE1 = Trim(txtSearch.Text).Replace("'", "''")
-        If mE1.Contains(" ") = True Then
-            mE2 = "%"
+        mSrchPatn = Trim(txtSearch.Text).Replace("'", "''")
+        If mSrchPatn.Contains(" ") = True Then
+            mFullPatn = "%"
         Else
-            mE2 = "% "
+            mFullPatn = "% "
         End If
         ' Example: "NEW DEL" gives "%NEW% DEL%", and "DEL" gives "% DEL%", so a single word
         ' matches the start of any later word in the name.
-        mE2 = mE2 + Replace(mE1, " ", "% ") + "%"
+        mFullPatn = mFullPatn + Replace(mSrchPatn, " ", "% ") + "%"
 
         gStrSql = "Select * from state "
         If Trim(txtSearch.Text) <> "" Then
-            gStrSql += " where name like '" & mE2 & "' or trimname like '" & mE1 & "%' or Code =" & Val(txtSearch.Text)
+            gStrSql += " where name like '" & mFullPatn & "' or trimname like '" & mSrchPatn & "%' or Code =" & Val(txtSearch.Text)
         End If
         ' Names whose trimmed form starts with the typed text sort first, then the rest by name.
         gStrSql += " order by case when trimname like '" & Replace(TrimText(txtSearch.Text, ""), "'", "''") & "%' then 0 else 1 end,name"

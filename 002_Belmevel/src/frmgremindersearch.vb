@@ -26,22 +26,22 @@ Public Class frmGremindersearch
         Dim LReader As SqlDataReader
         ' Quotes are doubled because the text is spliced into the SQL string.
         Dim lSearchString As String = Trim(txtSearch.Text).Replace("'", "''")
-        Dim stB As String
+        Dim lLike As String
         ' Without a space, "AB" becomes "% AB%", so name matches only where a later word starts
         ' with AB. With a space, "AB CD" becomes "%AB% CD%". Matches at the start of the name come
         ' from the trimname test.
         If lSearchString.Contains(" ") Then
-            stB = "%"
+            lLike = "%"
         Else
-            stB = "% "
+            lLike = "% "
         End If
 
-        stB = stB & Replace(lSearchString, " ", "% ") & "%"
+        lLike = lLike & Replace(lSearchString, " ", "% ") & "%"
         gStrSql = "Select name,altercode,status,code,minterval,mdate,notebook from pdir where slcd = 'GR'"
 
         If Trim(txtSearch.Text) <> "" Then
             ' Val of non-numeric text is 0, so "ABC" also tests Code = 0.
-            gStrSql = gStrSql & " and (name like '" & stB & "' or trimname like '" & lSearchString & "%' or Code =" & Val(txtSearch.Text) & ")"
+            gStrSql = gStrSql & " and (name like '" & lLike & "' or trimname like '" & lSearchString & "%' or Code =" & Val(txtSearch.Text) & ")"
         End If
         ' Rows whose trimname starts with the typed text come first. Within each group, status
         ' '#CRP' sorts as an empty string (first), '*' as 'Z' (near the end), then by name.
