@@ -839,7 +839,7 @@ L1:
     End Sub
 
     Public Sub CompactDatabase()
-        On Error GoTo CommandButton1_Click_err
+        On Error GoTo CompactDatabase_Err
         Dim mLDFname As String
         Dim wrst As SqlDataReader
         mLDFname = ""
@@ -872,7 +872,7 @@ L1:
 
         Exit Sub
 
-CommandButton1_Click_err:
+CompactDatabase_Err:
         Dim X As Integer
         X = Err.Number
         MsgBox(Err.Description, vbOKOnly, "Error In Compacting Database")

@@ -44,7 +44,7 @@ Partial Public Class frmTrialGroupwise
     End Sub
     Private Sub pickdetail()
         Dim i, j As Integer
-        On Error GoTo lBackup
+        On Error GoTo ErrHandler
         gStrSql = "select '---',G.name,case when SUM(g.debitop) <> 0 then convert(nvarchar,SUM(g.debitop)) else ''" & _
                     " end as [DrOP] " & _
                     " , case when SUM(g.creditop) <> 0 then convert(nvarchar,SUM(g.creditop)) else '' end as CrOP " & _
@@ -92,7 +92,7 @@ Partial Public Class frmTrialGroupwise
         mGridrow = Grid.CurrentRow.Index
         btnExit.Text = "<< Back"
         Exit Sub
-lBackup:
+ErrHandler:
         Select Case Err.Number
             ' This one error number resumes at the next statement. Any other error is shown with
             ' its number.
@@ -103,7 +103,7 @@ lBackup:
     End Sub
 
     Private Sub frmTrialGroupwise_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        On Error GoTo lBackup
+        On Error GoTo ErrHandler
 
         ' The table name carries gMachineName, so each workstation drops only its own copy. Error
         ' 5 is skipped so the check-box defaults below are still saved.
@@ -113,7 +113,7 @@ lBackup:
         GenaralDataProcedures.UpdateDefaults(Me, CheckBox1, CheckBox1.CheckState)
         GenaralDataProcedures.UpdateDefaults(Me, CheckBox2, CheckBox2.CheckState)
         Exit Sub
-lBackup:
+ErrHandler:
         Select Case Err.Number
             Case 5
                 Resume Next
@@ -373,7 +373,7 @@ L1:
         Dim iRow As DataRow
         Dim mDt As DataTable = New DataTable
         Dim mlen As Integer
-        On Error GoTo lBackup
+        On Error GoTo ErrHandler
 
 
         gStrSql = "select '','   '+G.name,case when SUM(g.debitop) <> 0 then convert(nvarchar,SUM(g.debitop)) else ''" & _
@@ -462,7 +462,7 @@ L1:
         End If
 
         Exit Sub
-lBackup:
+ErrHandler:
         Select Case Err.Number
             ' This one error number resumes at the next statement. Any other error is shown with
             ' its number.
