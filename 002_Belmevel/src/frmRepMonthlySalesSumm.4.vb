@@ -353,7 +353,7 @@ Partial Public Class frmRepMonthlySalesSumm
         GridBankGroupby.Focus()
     End Sub
 
-    Private Sub btnExitgbBankwise_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExitgbBankwise.Click
+    Private Sub btnExitgbBankwise_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExitgbBankwise.Click
         If gbBankWise.Visible = True Then
             gbBankWise.Visible = False
             GridDetRT.Focus()

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 Public Class frmTrialMisMatch
-    Private Sub frmmismatchtrn_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmTrialMisMatch_Load(sender As Object, e As EventArgs) Handles Me.Load
         call pickmismatch()
 
     End Sub
@@ -58,7 +58,7 @@ Public Class frmTrialMisMatch
         End If
     End Sub
 
-    Private Sub cmdclose_Click_1(sender As Object, e As EventArgs) Handles cmdclose.Click
+    Private Sub cmdclose_Click(sender As Object, e As EventArgs) Handles cmdclose.Click
         Me.Close()
     End Sub
 End Class

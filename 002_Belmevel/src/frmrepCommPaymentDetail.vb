@@ -39,13 +39,13 @@ Public Class frmrepCommPaymentDetail
 
     End Sub
 
-    Private Sub frmrepCommPaymentDue_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frmrepCommPaymentDetail_Activated(sender As Object, e As EventArgs) Handles Me.Activated
 
         dtpfrom.Focus()
 
     End Sub
 
-    Private Sub frmrepCommPaymentDue_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmrepCommPaymentDetail_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         btnPrint.Enabled = False
         pickdetails()
