@@ -25,7 +25,7 @@ Module Declarations
     ''' <summary>
     ''' Request/response log: writes lText as the whole of lFileName in the lFolder folder.
     ''' </summary>
-    Public Sub CreateTextFile1(ByVal lFileName As String, ByVal lText As String, ByVal lFolder As String)
+    Public Sub WriteTextFile(ByVal lFileName As String, ByVal lText As String, ByVal lFolder As String)
         WriteLogFile(lFileName, lText, lFolder, False)
     End Sub
 

@@ -24,7 +24,7 @@ Partial Public Class frmEInvoice
         Dim dt3Control As New DataTable
         Dim dt4 As New DataTable
         Dim dt5 As New DataTable
-        Dim grin As Integer
+        Dim lRow As Integer
         Dim DocTable As Integer = 1
         Dim ok As Boolean
         Dim myBuyerDtls As String = ""
@@ -75,16 +75,16 @@ Partial Public Class frmEInvoice
         ProgressBar1.Maximum = Cnt
 
         Try
-            For grin = 0 To Cnt - 1
+            For lRow = 0 To Cnt - 1
                 Me.ProgressBar1.Value += 1
-                If Me.GridInv.Item("Tag", grin).Value = True Then
-                    Me.GridInv.Rows(grin).DefaultCellStyle.ForeColor = Color.Green
-                    Me.GridInv.Rows(grin).DefaultCellStyle.SelectionForeColor = Color.Green
-                    GSTvno = "'" & Me.GridInv.Item("invoiceNo", grin).Value.ToString & "'"
-                    myFILLGridBillAmt = Me.GridInv.Item("invoiceValue", grin).Value.ToString
-                    myFILLGridvno = Me.GridInv.Item("Vno", grin).Value
-                    myFILLGridvType = Me.GridInv.Item("Vtype", grin).Value
-                    myFILLGridvDate = Format(CDate(Me.GridInv.Item("invoiceDate", grin).Value), "dd-MMM-yy")
+                If Me.GridInv.Item("Tag", lRow).Value = True Then
+                    Me.GridInv.Rows(lRow).DefaultCellStyle.ForeColor = Color.Green
+                    Me.GridInv.Rows(lRow).DefaultCellStyle.SelectionForeColor = Color.Green
+                    GSTvno = "'" & Me.GridInv.Item("invoiceNo", lRow).Value.ToString & "'"
+                    myFILLGridBillAmt = Me.GridInv.Item("invoiceValue", lRow).Value.ToString
+                    myFILLGridvno = Me.GridInv.Item("Vno", lRow).Value
+                    myFILLGridvType = Me.GridInv.Item("Vtype", lRow).Value
+                    myFILLGridvDate = Format(CDate(Me.GridInv.Item("invoiceDate", lRow).Value), "dd-MMM-yy")
                 End If
                 If GSTvno <> "" Then
                     Try
@@ -186,8 +186,8 @@ Partial Public Class frmEInvoice
                                 myJsonMain = "" & myJsonMain & ""
 
                                 mStrResponse = methodRequestGSTCAFFE(mUrl_EINVOICEGSTCAFFE, myJsonMain, "POST", "")
-                                CreateTextFile1("E-Invoice_" & Now.ToString("ddMMyyHHmmssff") & ".txt", myJsonMain, "ErrLog")
-                                CreateTextFile1("E-Invoice_Gov_Response_" & Now.ToString("ddMMyyHHmmssff") & ".txt", mStrResponse, "ErrLog")
+                                WriteTextFile("E-Invoice_" & Now.ToString("ddMMyyHHmmssff") & ".txt", myJsonMain, "ErrLog")
+                                WriteTextFile("E-Invoice_Gov_Response_" & Now.ToString("ddMMyyHHmmssff") & ".txt", mStrResponse, "ErrLog")
 
                                 If CheckStatusErr() Then
                                     CreateTextFile("EINVOICE" & mStatusCode.ToString() & ".txt", mStrResponse, "ErrLog")
@@ -265,7 +265,7 @@ line:               GSTvno = ""
                     DocTable += gBatch
                     myFILLGridBillAmt = ""
                 End If
-            Next grin
+            Next lRow
 
             mload = True
             FillINVOICE()

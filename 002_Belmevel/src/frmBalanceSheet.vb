@@ -467,19 +467,19 @@ Err:
 
         ' Reached only from Enter or Add on the -111 row. The label doubles the ampersand so one
         ' shows, while the Tag uses a single one.
-        Dim frmPurchase As GridPurchase
-        frmPurchase = GridPurchase
-        frmPurchase.lblAsOn.Text = "Profit && Loss A/c As On " & dtpTo.Value.DayOfWeek.ToString & " " & Format(dtpTo.Value, "MMM dd yyyy")
-        frmPurchase.Tag = "Profit & Loss A/c As On " & dtpTo.Value.DayOfWeek.ToString & " " & Format(dtpTo.Value, "MMM dd yyyy")
-        frmPurchase.Code = Grid.Item(2, Grid.CurrentRow.Index).Value
-        frmPurchase.Slcd = "G"
-        frmPurchase.DtFrom = dtpFrom.Value
-        frmPurchase.DtTo = dtpTo.Value.Date
-        frmPurchase.Assets = Grid.Name = GridAssets.Name
-        frmPurchase.MdiParent = MainScreen
-        frmPurchase.Show()
-        frmPurchase.PickDetails()
-        frmPurchase.btnClose.Text = "<< Back"
+        Dim lProfitLoss As GridPurchase
+        lProfitLoss = GridPurchase
+        lProfitLoss.lblAsOn.Text = "Profit && Loss A/c As On " & dtpTo.Value.DayOfWeek.ToString & " " & Format(dtpTo.Value, "MMM dd yyyy")
+        lProfitLoss.Tag = "Profit & Loss A/c As On " & dtpTo.Value.DayOfWeek.ToString & " " & Format(dtpTo.Value, "MMM dd yyyy")
+        lProfitLoss.Code = Grid.Item(2, Grid.CurrentRow.Index).Value
+        lProfitLoss.Slcd = "G"
+        lProfitLoss.DtFrom = dtpFrom.Value
+        lProfitLoss.DtTo = dtpTo.Value.Date
+        lProfitLoss.Assets = Grid.Name = GridAssets.Name
+        lProfitLoss.MdiParent = MainScreen
+        lProfitLoss.Show()
+        lProfitLoss.PickDetails()
+        lProfitLoss.btnClose.Text = "<< Back"
         GoTo Out
 
 Ledger:
