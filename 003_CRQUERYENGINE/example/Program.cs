@@ -27,7 +27,7 @@ class Program
         Console.WriteLine("new QEConnectionClass():");
         try
         {
-            var connection = new QEConnectionClass();
+            new QEConnectionClass();
             Console.WriteLine("  activated: the query engine's COM server is installed here.");
         }
         catch (DllNotFoundException e)
