@@ -3,7 +3,7 @@ using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
 // The interfaces, event types and enums that the classes in Interop.CRQUERYENGINE.cs,
-// Interop.CRQUERYENGINE.2.cs and CRQUERYENGINE.cs implement or name. Each interface holds only
+// Interop.CRQUERYENGINE.CoClasses.cs and CRQUERYENGINE.cs implement or name. Each interface holds only
 // what its class declares, with the class's DispIds and signatures; an interface whose class
 // declares nothing of its own is empty. The IQE* interfaces and the event interfaces carry no
 // [Guid]/[ComImport]: their IIDs are not given anywhere in these files and none is made up.
