@@ -197,7 +197,7 @@ Public Class frmCashDepositedWithdrawn
 
     Private Sub dtDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtDate.Validating
         If GenaralDataProcedures.DtValidation(dtDate.Value.ToShortDateString, False, False) Then
-            e.Cancel = True
+            dtDate.Focus()
             Exit Sub
         End If
     End Sub
