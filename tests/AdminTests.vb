@@ -173,6 +173,8 @@ Public Class AdminTests
                                                             f.btnAdd.PerformClick()
                                                             f.Grid.CurrentCell = f.Grid(1, RowOf(f.Grid, lTo, 1))
                                                             Fire(f.Grid, "Click", EventArgs.Empty)
+                                                            ' The form loses the focus once (another window) before Send.
+                                                            Fire(f, "Deactivate")
                                                             f.btnSend.PerformClick()
                                                         End Sub)
                         Forms.frmDueList.btnMail.PerformClick()
@@ -187,6 +189,7 @@ Public Class AdminTests
                     Forms.frmDueList.btnPrint.PerformClick()
                     CloseAll(Of Belmevel.frmViewReport)()
                 End Sub)
+            IO.File.Delete("D:\Estemp\Reports\DueList.pdf")
             Run(lSend)
             Dim lEml = IO.Directory.GetFiles(lMail, "*.eml").Select(Function(x) IO.File.ReadAllText(x)).Single(Function(x) x.Contains("To: " & lTo))
             Assert.Contains("Subject: DorreTra-Due List", lEml)

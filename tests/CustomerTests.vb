@@ -229,6 +229,27 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub SupportCategoryPickedInTheSearchListsItsCustomers()
+        Dim lCat = NewCode("SupportCat")
+        TestDb.Execute("insert into SupportCat(code,name) values(@p0,@p1)", lCat, "CAT " & U)
+        NewCustomer("SUPPORTED " & U, 0, "sysrec", CStr(lCat))
+        NewCustomer("UNSUPPORTED " & U, 0)
+        Run(Sub()
+                Dim s = Search("")
+                Try
+                    WhenShown(Of Belmevel.FrmSupportCategory)(Sub(f)
+                                                                  f.Grid.CurrentCell = f.Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells("Grname").Value = "CAT " & U).Cells("Grname")
+                                                                  f.btnsave.PerformClick()
+                                                              End Sub)
+                    s.btnSupportCat.PerformClick()
+                    Assert.Equal({"SUPPORTED " & U}, Names(s.Grid))
+                Finally
+                    s.Close()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EInvoiceCountEnteredShowsInThePendingList()
         Dim lCode = NewCustomer("EINV " & U, 0, "einvbilling", "Y")
         Run(Sub()

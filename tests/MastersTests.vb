@@ -302,6 +302,15 @@ Public Class MastersTests
                     Forms.frmAreaSearch.txtSearch.Text = "H2 MERGE FROM " & U
                     Key(Forms.frmAreaSearch.txtSearch, Keys.Enter)
                     Assert.Equal({CStr(lSource), "H2 MERGE FROM " & U}, {m.txtSourceCode.Text, m.txtsource.Text})
+                    ' After a valid pick, letters or a code with no area are refused in the box they were typed in,
+                    ' and Merge with that box empty does nothing.
+                    For Each lTyped In {"ABC", "999999"}
+                        m.txtDestCode.Text = lTyped
+                        Key(m.txtDestCode, Keys.Enter)
+                        Assert.Equal({"Invalid Type", "", CStr(lSource)}, {LastMessage(), m.txtDestCode.Text, m.txtSourceCode.Text})
+                    Next
+                    m.btnMerge.PerformClick()
+                    Assert.Equal("Invalid Type", LastMessage())
                     m.txtDestCode.Text = CStr(lDest)
                     Key(m.txtDestCode, Keys.Enter)
                     Answer(DialogResult.OK, "ESPL")

@@ -393,7 +393,11 @@ Public Class ReportTests
                 Dim f = Forms.frmBalanceSheet
                 Try
                     Forms.MainScreen.BalanceSheetMenu.PerformClick()
-                    f.dtpTo.Focus()
+                    ' Enter and + on the blank sheet do nothing.
+                    f.GridAssets.CurrentCell = f.GridAssets(0, 0)
+                    Key(f, "ALLGridKeyDown", f.GridAssets, Keys.Enter)
+                    Key(f, "ALLGridKeyDown", f.GridAssets, Keys.Add)
+                    ' From, which has the focus at load, set after As On before As On was ever left.
                     f.dtpFrom.Focus()
                     f.dtpFrom.Value = Today.AddDays(1)
                     Dim lShown = Messages.Count

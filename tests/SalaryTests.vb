@@ -5,8 +5,8 @@ Public Class SalaryTests
     ''' <summary>A staff ledger as the staff master saves it, joined on 1 April 2026.</summary>
     Private Shared Function SalaryStaff(name As String, basic As Double, hra As Double, conv As Double, esi As String) As Integer
         Dim lCode = NewCode()
-        TestDb.Execute("insert into acm (code,slcd,name,trimname,gltype,groupcode,rootcode,status,joindt,basic,hra,cca,conveyance,deduction,tds,pf,esi,cccharges,addonpf,creditcard,bank,branch,bankacno,email,gstno) " &
-                       "values (@p0,'GL',@p1,@p2,'S',1018,1,'','01-Apr-2026',@p3,@p4,0,@p5,0,0,'Y',@p6,1,0,'','SBI','MAIN',@p7,'staff@mail.example','')",
+        TestDb.Execute("insert into acm (code,slcd,name,trimname,gltype,groupcode,rootcode,status,joindt,appdt,dob,basic,hra,cca,conveyance,deduction,tds,pf,esi,cccharges,addonpf,creditcard,bank,branch,bankacno,email,gstno) " &
+                       "values (@p0,'GL',@p1,@p2,'S',1018,1,'','01-Apr-2026','01-Apr-2026','01-Jan-1990',@p3,@p4,0,@p5,0,0,'Y',@p6,1,0,'','SBI','MAIN',@p7,'staff@mail.example','')",
                        lCode, name, Replace(name, " ", "") & lCode, basic, hra, conv, esi, "AC" & lCode)
         Return lCode
     End Function
@@ -179,6 +179,30 @@ Public Class SalaryTests
                 End Sub)
             Assert.Equal(0, CInt(TestDb.Scalar(lJournal, #7/31/2026#)))
             Assert.Equal(0, CInt(TestDb.Scalar("select count(*) from SalaryTrn where mMonth = @p0 and PFVno <> 0", lMonth)))
+        Finally
+            CloseForms("frmSalary")
+        End Try
+    End Sub
+
+    ''' <summary>The month's Excel salary sheet (Excel, then mail): its totals row adds the staff's amounts,
+    ''' paise included.</summary>
+    <Fact>
+    Public Sub SalarySheetTotalsKeepThePaise()
+        LoginAsMaster()
+        SalaryStaff("SALARY PAISE A", 10000.5, 0, 0, "N")
+        SalaryStaff("SALARY PAISE B", 10000.25, 0, 0, "N")
+        Dim lMonth = #9/1/2026#
+        Dim lSheet = "\EsTemp\Reports\SALARY SHEET For Sep-2026.xlsx"
+        IO.File.Delete(lSheet)
+        Try
+            Run(Sub()
+                    OpenMonth(lMonth)
+                    WhenShown(Of Belmevel.frmEmail)(Sub(f) f.btnCancel.PerformClick())
+                    Forms.frmSalary.cmdExcel.PerformClick()
+                End Sub)
+            Dim lTotal = CDbl(TestDb.Scalar("select sum(Basic) from SalaryTrn where mMonth = @p0 and acno not in (2198,2199) and Mode <> '#'", lMonth))
+            Dim lRow = IO.File.ReadAllLines(lSheet).Single(Function(l) l.Contains("Total :"))
+            Assert.Equal(lTotal, CDbl(lRow.Split(vbTab)(7)))
         Finally
             CloseForms("frmSalary")
         End Try

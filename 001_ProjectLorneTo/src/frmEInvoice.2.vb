@@ -191,7 +191,8 @@ Partial Public Class frmEInvoice
 
                                 If CheckStatusErr() Then
                                     CreateTextFile("EINVOICE" & mStatusCode.ToString() & ".txt", mStrResponse, "ErrLog")
-                                    gda.InsertUpdateDeleteRecord("delete  from EInvoice   where GStvno = '" & EscapeSqlLiteral(myFILLGridAckNo) & "'")
+                                    myJsonMain = String.Empty
+                                    gda.InsertUpdateDeleteRecord("delete  from EInvoice   where GStvno = " & GSTvno)
                                     myitem = "insert into Einvoice(Vtype,Vno,Vdt,GSTVno,Acno,GSTNo,Name,Amt,Amt01,Taxamt,CgstAmt,  SgstAmt,IgstAmt,CessAmt,Status,UploadMsg,AckNo,AckDt,Irn,SignedInvoice,SignedQRCode) select vtyp,vno,vdt,gstvno,code,GSTNo,PartyName,amt,amt01,taxamt,cgsttax,SGSTTax,igsttax,Sum(gstcessamt) As gstcessamt,'0','error code " & mStatusCode & "',  '','','','','' from zzTmpUploadEINVOICE where Gstvno = (" & GSTvno & ") and Sysip='" & gMachineName & "'   group by vtyp,vno,vdt,GSTNo,gstvno,code,PartyName,amt,amt01,taxamt,cgsttax,SGSTTax,igsttax"
                                     gda.InsertUpdateDeleteRecord(myitem)
                                 Else

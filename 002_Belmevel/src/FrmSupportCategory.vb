@@ -91,6 +91,7 @@ Public Class FrmSupportCategory
                 mFrm.pSupportCatCode = Grid.Item("Grcode", Grid.CurrentRow.Index).Value
                 Me.Close()
                 Me.Dispose()
+                Exit Sub
             Else
                 SaveSuppCat()
                 Grid.Focus()

@@ -229,7 +229,7 @@ Step_2:
     Public Function CheckDeletePassword()
         Dim lDeletePW As String
         lDeletePW = UCase(InputBox("Enter Delete Password", "DorreTra", ""))
-        If lDeletePW <> "ESPL" Then
+        If lDeletePW <> My.Settings.DeletePassword Then
             MsgBox("Password Incorrect")
             CheckDeletePassword = False
         Else
@@ -241,9 +241,9 @@ Step_2:
     Public Function CheckDateLockPW(ByVal lUnlockDate As Date)
         Dim lDateLockPW As String
         lDateLockPW = UCase(InputBox("Enter Date Lock Password", "DorreTra: " & lUnlockDate))
-        If lDateLockPW = "UNLOCKDATE" Then
+        If lDateLockPW = My.Settings.UnlockDatePassword Then
             gS0UnlockDate = lUnlockDate
-        ElseIf lDateLockPW = "7589" Then
+        ElseIf lDateLockPW = My.Settings.DateLockPassword Then
             CheckDateLockPW = True
         ElseIf lDateLockPW <> "" Then
             MsgBox("Password Incorrect")

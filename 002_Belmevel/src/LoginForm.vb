@@ -49,7 +49,7 @@ SkipStaffPwdMsg:
         Connect()
         ConnectMaster()
 
-        If TempUserPwd = "IT" Then
+        If TempUserPwd = My.Settings.ITPassword Then
             gUser = "USER"
             gStaffName = "IT"
             gStaffPWD = "IT"

@@ -32,15 +32,13 @@ Public Class frmAreaMerge
                 ShowForm(frmAreaSearch, Me.MdiParent)
                 Me.Hide()
             Else
-                Pick(Trim(txtSourceCode.Text))
+                Pick(Val(Trim(txtSourceCode.Text)))
             End If
         End If
 
     End Sub
-    ''' <summary>
-    ''' The code text is converted to Long, so non-numeric text fails before the query runs.
-    ''' </summary>
     Function Pick(Optional ByVal LCode As Long = 0) As Boolean
+        mtype = 0
         gStrSql = "Select code,name from area where code = " & LCode
         Dim sReader As SqlDataReader
 
@@ -59,7 +57,7 @@ Public Class frmAreaMerge
         sReader.Close()
         If mtype = 0 Then
             MsgBox("Invalid Type", MsgBoxStyle.Information)
-            txtSourceCode.Clear()
+            If mpick = "source" Then txtSourceCode.Clear() Else txtDestCode.Clear()
         Else
             ' A valid pick moves focus to the next control.
             SendKeys.Send("{tab}")
@@ -77,7 +75,7 @@ Public Class frmAreaMerge
                 ShowForm(frmAreaSearch, Me.MdiParent)
                 Me.Hide()
             Else
-                Pick(Trim(txtDestCode.Text))
+                Pick(Val(Trim(txtDestCode.Text)))
             End If
         End If
 
@@ -94,12 +92,16 @@ Public Class frmAreaMerge
             txtSourceCode.Focus()
             Exit Sub
         End If
+        If Val(txtSourceCode.Text) = 0 Or Val(txtDestCode.Text) = 0 Then
+            MsgBox("Invalid Type", MsgBoxStyle.Information)
+            Exit Sub
+        End If
 
         ' DefaultButton2 makes Cancel the default, so pressing Enter does not start the merge.
         If MsgBox("Want to Merge", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Cancel Then Exit Sub
         If CheckDeletePassword() = False Then Exit Sub
-        mSource = CInt(txtSourceCode.Text)
-        mDest = CInt(txtDestCode.Text)
+        mSource = Val(txtSourceCode.Text)
+        mDest = Val(txtDestCode.Text)
         ' If the destination has no row, mCity stays 0 and the state lookup then leaves mState at
         ' 0.
         gStrSql = "select city from area where code=" & mDest & ""

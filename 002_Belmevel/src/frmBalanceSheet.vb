@@ -366,6 +366,7 @@ Err:
         mObject = lblAssetsCaption
         lds = gClsDA.GetRecordsGrid("select '' as name,'' as Amount,'','','','' ")
         dtpFrom.Value = "01-Apr-" & FinancialYear(gServerDate)
+        mDefFromDt = dtpFrom.Value
         dtpTo.Value = gServerDate
         For I As Integer = 0 To 34
             lds.Tables(0).Rows.Add("", "", "", "", "", "")
@@ -428,9 +429,9 @@ Err:
                 GoTo Out
 
             Case Keys.Enter
-                ' A null code means a padding row. Codes 0 and -300 do nothing, and -111 falls
-                ' past the Select to the profit and loss screen. Every other row goes to Ledger.
-                If IsDBNull(Grid.Item(2, Grid.CurrentRow.Index).Value) Then
+                ' A null or empty code means a padding row. Codes 0 and -300 do nothing, and -111
+                ' falls past the Select to the profit and loss screen. Every other row goes to Ledger.
+                If Grid.Item(2, Grid.CurrentRow.Index).Value.ToString = "" Then
                     Exit Sub
                 ElseIf Grid.Item(2, Grid.CurrentRow.Index).Value = 0 Or Grid.Item(2, Grid.CurrentRow.Index).Value = -300 Then
                     Exit Sub
@@ -440,6 +441,7 @@ Err:
                 End If
 
             Case Keys.Add
+                If Grid.Item(2, Grid.CurrentRow.Index).Value.ToString = "" Then Exit Sub
                 ' Val("") is 0, so an empty marker counts as collapsed. Children with a nonzero
                 ' balance come back with four extra leading spaces, which Collapse uses to find
                 ' the rows to remove. Their amounts are absolute, so child rows carry no sign.
@@ -741,9 +743,8 @@ Err:
 
     Private Sub dtpFrom_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles dtpFrom.Validating
         mFromDt = dtpFrom.Value
-        ' From must lie between that earliest date and As On; otherwise it is reset and focus
-        ' stays. Until As On is first validated, mDefFromDt holds the Date default, so only the
-        ' upper bound applies.
+        ' From must lie between that earliest date (set by Load for the server date until As On is
+        ' validated) and As On; otherwise it is reset and focus stays.
         If Date.Compare(dtpFrom.Value, dtpTo.Value) > 0 Or Date.Compare(dtpFrom.Value, mDefFromDt) < 0 Then
             MsgBox("Invalid Date")
             dtpFrom.Value = mDefFromDt

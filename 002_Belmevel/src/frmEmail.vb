@@ -124,10 +124,10 @@ Public Class frmEmail
     End Sub
 
     ''' <summary>
-    ''' The address parameters and caption are wiped on every deactivation. Callers must set them
+    ''' The address parameters and caption are wiped when the form closes. Callers must set them
     ''' again before each showing, since Load and PickDetails read them.
     ''' </summary>
-    Private Sub frmEmail_Deactivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Deactivate
+    Private Sub frmEmail_FormClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         pCustMailAddress = ""
         pEmailAddress = ""
         LCaption = ""
@@ -236,11 +236,13 @@ Public Class frmEmail
             gStrSql = "Select * from MailID where emailId='" & Replace(txtEMail.Text, "'", "''") & " '"
             LReader = gClsDA.GetRecords(gStrSql)
             If LReader.HasRows Then
+                LReader.Close()
                 MsgBox("Email-ID Already Exists..")
                 txtEMail.Text = ""
                 txtEMail.Focus()
                 Exit Sub
             End If
+            LReader.Close()
 
             LMail = txtEMail.Text
             gStrSql = "Insert into MailID(EmailID) Values('" & Replace(LMail, "'", "''") & "')"
@@ -276,10 +278,9 @@ Public Class frmEmail
     Private Sub cmdbrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdbrowse.Click
         Dim LRow As Integer = 0
 
-        OpenFileDialog1.Multiselect = True
-        OpenFileDialog1.ShowDialog()
+        OpenFileDialog1.Multiselect = False
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
-        ' With Multiselect on, FileName holds only the first chosen file.
         txtFile.Text = OpenFileDialog1.FileName
         btn = "Browse"
     End Sub

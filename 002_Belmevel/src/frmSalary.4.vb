@@ -3,9 +3,9 @@ Imports System.Data.SqlClient
 Partial Public Class frmSalary
     Inherits System.Windows.Forms.Form
     Private Sub ToExcel()
-        ' Error 53 resumes at the next statement; any other error shows its description and leaves
-        ' the sub, so the message hide and button re-enable at the end run only when every step
-        ' succeeds.
+        ' Error 53 resumes at the next statement; any other error shows its description, closes
+        ' the reader, quits Excel and leaves the sub, so the message hide and button re-enable at
+        ' the end run only when every step succeeds.
         On Error GoTo ErrPart
 
         Dim oExcel As Object
@@ -36,27 +36,25 @@ Partial Public Class frmSalary
 
         ExecuteBCA("C", gStrSql, 0)
 
-        ' These totals are Integer, so each running sum is rounded to a whole number after every
-        ' row; 100 + 0.75 stores 101.
-        Dim BasicAmt As Integer = 0
-        Dim HRAAmt As Integer = 0
-        Dim ConvAmt As Integer = 0
-        Dim CCAAmt As Integer = 0
-        Dim GrslAmt As Integer = 0
-        Dim BasicPyblAmt As Integer = 0
-        Dim HRAPyblAmt As Integer = 0
-        Dim ConvPyblAmt As Integer = 0
-        Dim EsiSalAmt As Integer = 0
-        Dim CCAPyblAmt As Integer = 0
-        Dim NetAmt As Integer = 0
-        Dim PFAmt As Integer = 0
-        Dim ESIAmt As Integer = 0
-        Dim ConvRemAmt As Integer = 0
-        Dim TdsAmt As Integer = 0
-        Dim AdvAmt As Integer = 0
-        Dim LoneAmt As Integer = 0
-        Dim PyblAmt As Integer = 0
-        Dim PftSalAmt As Integer = 0
+        Dim BasicAmt As Double = 0
+        Dim HRAAmt As Double = 0
+        Dim ConvAmt As Double = 0
+        Dim CCAAmt As Double = 0
+        Dim GrslAmt As Double = 0
+        Dim BasicPyblAmt As Double = 0
+        Dim HRAPyblAmt As Double = 0
+        Dim ConvPyblAmt As Double = 0
+        Dim EsiSalAmt As Double = 0
+        Dim CCAPyblAmt As Double = 0
+        Dim NetAmt As Double = 0
+        Dim PFAmt As Double = 0
+        Dim ESIAmt As Double = 0
+        Dim ConvRemAmt As Double = 0
+        Dim TdsAmt As Double = 0
+        Dim AdvAmt As Double = 0
+        Dim LoneAmt As Double = 0
+        Dim PyblAmt As Double = 0
+        Dim PftSalAmt As Double = 0
 
         ' Sorting by strfield5 (ChqClearType) before name groups employees by that value in the
         ' sheet.
@@ -242,10 +240,9 @@ Partial Public Class frmSalary
             .Cells(Rows + 3, 20).Value = txtAdminchg.Text
             .Cells(Rows + 5, 18).Value = "Total:"
             ' Text boxes are added as numbers, so PF 5000 with company share "1200" and admin
-            ' charge "150" gives 6350. A non-numeric box raises an error and ends the export with
-            ' a message.
-            .Cells(Rows + 5, 20).Value = PFAmt + txtCompPFamt.Text + txtAdminchg.Text
-            .Cells(Rows + 5, 21).Value = ESIAmt + txtCompESIamt.Text
+            ' charge "150" gives 6350. A blank box (no admin charge before the PF/ESI JV) counts as 0.
+            .Cells(Rows + 5, 20).Value = PFAmt + Val(txtCompPFamt.Text) + Val(txtAdminchg.Text)
+            .Cells(Rows + 5, 21).Value = ESIAmt + Val(txtCompESIamt.Text)
 
             .range("A" & Rows & ":AB" & Rows & "").Interior.ColorIndex = 6
             .range("A" & Rows & ":AB" & Rows & "").Font.Colorindex = 11
@@ -316,6 +313,8 @@ ErrPart:
                 Resume Next
             Case Else
                 MsgBox(Err().Description)
+                If rsResult IsNot Nothing AndAlso Not rsResult.IsClosed Then rsResult.Close()
+                If oExcel IsNot Nothing Then oExcel.Quit()
         End Select
     End Sub
 

@@ -90,7 +90,7 @@ Public Class frmStandardSettings
                 Me.dtpCashLock.Value = .Item("CashLock")
                 Me.dtpBankLock.Value = .Item("BankLock")
                 Me.dtpCurrDate.Value = .Item("CurrDate")
-                txtOutlook.Text = .Item("EmailOutlook")
+                txtOutlook.Text = .Item("EmailOutlook").ToString
                 txtCinNO.Text = .Item("CINNo").ToString
                 txtGSTNo.Text = .Item("GSTNo").ToString
                 txtHSNCode.Text = .Item("HSNCode").ToString

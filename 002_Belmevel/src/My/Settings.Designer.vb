@@ -80,6 +80,42 @@ Namespace My
                 Me("time1") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ESPL")>  _
+        Public ReadOnly Property DeletePassword() As String
+            Get
+                Return CType(Me("DeletePassword"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("7589")>  _
+        Public ReadOnly Property DateLockPassword() As String
+            Get
+                Return CType(Me("DateLockPassword"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("UNLOCKDATE")>  _
+        Public ReadOnly Property UnlockDatePassword() As String
+            Get
+                Return CType(Me("UnlockDatePassword"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("IT")>  _
+        Public ReadOnly Property ITPassword() As String
+            Get
+                Return CType(Me("ITPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
