@@ -193,7 +193,7 @@ Public Class SalaryTests
         SalaryStaff("SALARY PAISE B", 10000.25, 0, 0, "N")
         Dim lMonth = #9/1/2026#
         Dim lSheet = "\EsTemp\Reports\SALARY SHEET For Sep-2026.xlsx"
-        IO.File.Delete(lSheet)
+        If IO.File.Exists(lSheet) Then IO.File.Delete(lSheet)
         Try
             Run(Sub()
                     OpenMonth(lMonth)
